@@ -1,0 +1,4 @@
+Partial Class frmCatheterMng
+    Inherits System.Windows.Forms.Form
+
+End Class

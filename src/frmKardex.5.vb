@@ -1,0 +1,317 @@
+Imports cspModCommon
+Imports cspModCommon.modCommon
+Imports FarPoint.Win.Spread
+Imports MySql.Data.MySqlClient
+
+Partial Public Class frmKardex
+    Inherits DevComponents.DotNetBar.OfficeForm
+    Implements ComPublic.IPublicMainBy
+
+    Public Function abNormalCheck(ByVal Nai As String, ByVal Sex As String, ByVal Values As String, ByVal maleHigh As String, ByVal maleLow As String, ByVal femaleHigh As String, ByVal femaleLow As String, ByVal childHigh As String, ByVal childLow As String, Optional ByRef oSign As String = "") As String
+        Try
+            Dim high As Single
+            Dim low As Single
+            ' Patients under 8 are checked against the child range regardless of sex.
+            If CInt(Nai) < 8 Then
+                '8세 미만 소아로 체크
+                If IsNumeric(childHigh) Then high = childHigh Else high = 0
+                If IsNumeric(childLow) Then low = childLow Else low = 0
+            Else
+                ' Any sex value other than "M", including blank, falls through to the female
+                ' range.
+                If Trim(Sex) = "M" Then
+                    '남자 범위 체크
+                    If IsNumeric(maleHigh) Then high = maleHigh Else high = 0
+                    If IsNumeric(maleLow) Then low = maleLow Else low = 0
+                Else
+                    '여자 범위 체크
+                    If IsNumeric(femaleHigh) Then high = femaleHigh Else high = 0
+                    If IsNumeric(femaleLow) Then low = femaleLow Else low = 0
+                End If
+            End If
+
+            Dim val As Single = 0
+            ' A non-numeric result counts as 0, so it can still be flagged as below a positive low
+            ' bound.
+            If IsNumeric(Values) Then val = Values
+            ' Example: childLow 3.5, childHigh 5.0, result 5.2 returns "1" with oSign "▲". When
+            ' the result is in range, oSign keeps whatever value the caller passed in.
+            If (high = 0 And low = 0) = False And (val > high Or val < low) Then
+                If val > high Then oSign = "▲"
+                If val < low Then oSign = "▼"
+                Return "1"
+            End If
+            Return "0"
+
+        Catch ex As Exception
+            ' Any conversion error, such as a non-numeric age in CInt, is reported as normal
+            ' ("0").
+            Return "0"
+        End Try
+    End Function
+
+    Public Function GetLabResultColor(ByVal oSign As String) As System.Drawing.Color
+        ' Every sign other than "▼", including an empty one, is shown in red.
+        If oSign <> "▼" Then
+            Return Drawing.Color.Red
+        Else
+            Return System.Drawing.Color.Blue
+        End If
+    End Function
+
+    Public Function normalRangeCheck(ByVal ysCode As String, ByVal subCode As String, ByVal normalRange As String) As LaRec
+        Dim trsArr As String() = Nothing
+        Dim rangeRec As LaRec = New LaRec
+
+        trsArr = Split(normalRange, "|")
+        ' Only exactly six pipe-separated fields count as an inline range. Any other count falls
+        ' back to the ranges stored in kgs.
+        If UBound(trsArr) <> 5 Then
+            '기존방식과 같음...공백포함 몇개인지 알수 없으므로...
+            KgsRead(ysCode, subCode, rangeRec.maleHigh, rangeRec.maleLow, rangeRec.femaleHigh, rangeRec.femaleLow, rangeRec.childHigh, rangeRec.childLow, calTarget:=rangeRec.calTarget, autoCalculate:=rangeRec.autoCalculate, eGFRType:=rangeRec.eGFRType)
+            Return rangeRec
+        Else
+            'kgs 다시읽음...항목 세분화로 인한 조정.. 2020.01.16
+            KgsRead(ysCode, subCode, calTarget:=rangeRec.calTarget, autoCalculate:=rangeRec.autoCalculate, eGFRType:=rangeRec.eGFRType)
+
+            ' The inline order is low before high for each group:
+            ' maleLow|maleHigh|femaleLow|femaleHigh|childLow|childHigh.
+            rangeRec.maleLow = trsArr(0)
+            rangeRec.maleHigh = trsArr(1)
+            rangeRec.femaleLow = trsArr(2)
+            rangeRec.femaleHigh = trsArr(3)
+            rangeRec.childLow = trsArr(4)
+            rangeRec.childHigh = trsArr(5)
+            Return rangeRec
+        End If
+    End Function
+
+    Public Sub KgsRead(ByVal ysCode As String, ByVal subCode As String, Optional ByRef maleHigh As String = "", Optional ByRef maleLow As String = "", Optional ByRef femaleHigh As String = "", Optional ByRef femaleLow As String = "", Optional ByRef childHigh As String = "", Optional ByRef childLow As String = "", Optional ByRef Danwi As String = "", Optional ByRef SampleType As String = "", Optional ByRef Labs As String = "", Optional ByRef BarType As String = "", Optional ByRef StatCode As String = "", Optional ByRef calTarget As String = "", Optional ByRef autoCalculate As String = "", Optional ByRef eGFRType As String = "")
+        Dim SqlStr As String
+        Dim dt As DataTable = Nothing
+        Dim strEtc3 As String = ""
+        Dim strTemp As String = ""
+
+        SqlStr = " SELECT * FROM kgs "
+        SqlStr += " WHERE gs_code = '" & MySqlHelper.EscapeString(ysCode & "") & "' "
+        SqlStr += " AND gs_subcode = '" & MySqlHelper.EscapeString(subCode & "") & "' "
+
+        dt = My_SELECT(myCon, SqlStr, WSREC.DBDir)
+        ' When no kgs row is found, every range is blank and all three flags are "0", so nothing
+        ' is flagged or auto-calculated.
+        If dt.Rows.Count = 0 Then
+            maleHigh = "" : maleLow = "" : femaleHigh = "" : femaleLow = "" : childHigh = "" : childLow = ""
+            Danwi = "" : SampleType = "" : Labs = "" : BarType = "" : StatCode = ""
+            calTarget = "0"
+            autoCalculate = "0"
+            eGFRType = "0"
+        Else
+            ' Only the first matching row is used.
+            maleHigh = Trim(dt.Rows(0).Item("gs_malehigh") & "")
+            maleLow = Trim(dt.Rows(0).Item("gs_malelow") & "")
+            femaleHigh = Trim(dt.Rows(0).Item("gs_femalehigh") & "")
+            femaleLow = Trim(dt.Rows(0).Item("gs_femalelow") & "")
+            childHigh = Trim(dt.Rows(0).Item("gs_childhigh") & "")
+            childLow = Trim(dt.Rows(0).Item("gs_childlow") & "")
+            Danwi = Trim(dt.Rows(0).Item("gs_danwi") & "")
+            SampleType = Trim(dt.Rows(0).Item("gs_sampletype") & "")
+            Labs = Trim(dt.Rows(0).Item("gs_labs") & "")
+            BarType = Trim(dt.Rows(0).Item("gs_bartype") & "")
+            StatCode = Trim(dt.Rows(0).Item("gs_statcode") & "")
+
+            strEtc3 = Trim(dt.Rows(0).Item("gs_etc3") & "")
+
+            '1번부터 계산대상 
+            calTarget = Microsoft.VisualBasic.Left(strEtc3, 1)
+            If Trim(calTarget) <> "1" Then calTarget = "0"
+            '2번째 자리는 자동계산 
+            autoCalculate = Mid(strEtc3, 2, 1)
+            If Trim(autoCalculate) <> "1" Then autoCalculate = "0"
+            '3번째 자리는 eGFR 계산방법
+            eGFRType = Mid(strEtc3, 3, 1)
+            ' This is a string comparison, so only "1", "2" or "3" are kept. A missing third
+            ' character gives "", which becomes "0".
+            If Trim(eGFRType) < "1" Or Trim(eGFRType) > "3" Then eGFRType = "0"
+            '자동계산에 체크하지 않은 경우 eGFR도 선택해제! 
+            If Trim(autoCalculate) <> "1" Then eGFRType = "0"
+
+
+        End If
+
+        dt = Nothing
+    End Sub
+
+    Private Sub XrayLoad(ByVal kR As KardexRec)
+        sprData2.Sheets("Xray").RowCount = 0
+
+        Dim oDatas As List(Of ChModel2) = ChRepositoryP.GetXrayDatas(kR, dteSymd.DateTime, EndDateEdit.DateTime)
+        If oDatas.Count = 0 Then Exit Sub
+
+        Dim i As Integer = -1
+
+        Dim xraySheet As SheetView = sprData2.Sheets("Xray")
+        Dim preNai As String = Nothing
+        With sprData2.Sheets("Xray")
+            For Each oRec In oDatas.OrderByDescending(Function(s) s.Ymd).ThenBy(Function(s) s.Dup1).ThenBy(Function(s) s.Dup)
+                i += 1
+                ' Rows are added 100 at a time as needed, and the unused rows are trimmed after
+                ' the loop.
+                If .RowCount <= i Then .RowCount += 100
+                WriteYmdToCell(xraySheet, i, oRec.Ymd, preNai, "일자")
+                ' Rows with gubun "M" are shaded and leave the 일투 and D columns empty.
+                If oRec.Mcodegubun = "M" Then
+                    .Cells(i, .Columns("코드").Index).Value = oRec.Yscode
+                    .Cells(i, .Columns("명칭").Index).Value = oRec.Myung
+                    .Cells(i, .Columns("용법").Index).Value = oRec.Yongbup
+                    .Cells(i, .Columns("참고사항").Index).Value = oRec.Chamgo
+                    .Cells(i, 0, i, .ColumnCount - 1).BackColor = System.Drawing.Color.FromArgb(255, 224, 192)
+                Else
+                    .Cells(i, .Columns("코드").Index).Value = oRec.Yscode
+                    .Cells(i, .Columns("명칭").Index).Value = oRec.Myung
+                    .Cells(i, .Columns("일투").Index).Value = oRec.Ilto
+                    .Cells(i, .Columns("D").Index).Value = oRec.Haesu
+                    .Cells(i, .Columns("용법").Index).Value = oRec.Yongbup
+                    .Cells(i, .Columns("참고사항").Index).Value = oRec.Chamgo
+                End If
+                .Rows(i).Height = .GetPreferredRowHeight(i)
+            Next
+            .RowCount = .GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1
+        End With
+    End Sub
+
+    Private Sub TreatmentLoad(ByVal kR As KardexRec)
+        sprData2.Sheets("처치기록").RowCount = 0
+
+        Dim oDatas As List(Of JyModel) = JyRepositoryP.GetTreatments(kR, dteSymd.DateTime, EndDateEdit.DateTime)
+        If oDatas.Count = 0 Then Exit Sub
+
+        Dim i As Integer = 0
+
+        Dim treatSheet As SheetView = sprData2.Sheets("처치기록")
+        Dim preNai As String = Nothing
+        With treatSheet
+            ' The row count is set up front, so the rows need no trimming.
+            .RowCount = oDatas.Count
+            For Each oRec In oDatas.OrderByDescending(Function(s) s.Ymd).ThenBy(Function(s) s.Saup).ThenBy(Function(s) s.Dup)
+                Dim strYongbup As String = ""
+                ' For code "03" the usage name is looked up with a "13" prefix. Code "04" shows
+                ' the stored text, and any other code leaves usage blank.
+                If oRec.Hcode = "03" Then
+                    strYongbup = YongbupNameSeek1("13" & oRec.Yongbup)
+                ElseIf oRec.Hcode = "04" Then
+                    strYongbup = oRec.Yongbup
+                End If
+
+                WriteYmdToCell(treatSheet, i, oRec.Ymd, preNai, "일자")
+                .Cells(i, .Columns("코드").Index).Value = oRec.Yscode
+                .Cells(i, .Columns("명칭").Index).Value = oRec.Myung
+                .Cells(i, .Columns("일투").Index).Value = oRec.Ilto
+                .Cells(i, .Columns("D").Index).Value = oRec.Haesu
+                .Cells(i, .Columns("용법").Index).Value = strYongbup
+                .Cells(i, .Columns("참고사항").Index).Value = oRec.Chamgo
+                .Rows(i).Height = .GetPreferredRowHeight(i)
+                i += 1
+            Next
+        End With
+    End Sub
+
+    Private Sub ProgressLoad(ByVal kR As KardexRec, ByVal progGubun As String, ByVal SheetName As String)
+        Dim dt As DataTable
+        Dim SqlStr As String
+        Dim preDay As String = ""
+        Dim ymd1 As String
+        Dim loopCount As Integer
+        Dim idate As Date = getDate(kR.Ymd, Date.MinValue)
+
+        ' The window runs from 30 days before the record date up to the record date, both
+        ' inclusive.
+        idate = idate.AddDays(-30)
+        ymd1 = idate.ToString("yyyyMMdd")
+
+        sprRecord.Sheets(SheetName).RowCount = 0
+
+        SqlStr = " SELECT prog_ymd, prog_progress "
+        SqlStr += " FROM progressnote "
+        SqlStr += " WHERE prog_gubun = '" & MySqlHelper.EscapeString(progGubun & "") & "' "
+        SqlStr += " AND prog_weibgu = '1' "
+        SqlStr += " AND prog_chart = '" & MySqlHelper.EscapeString(kR.Chart & "") & "' "
+        SqlStr += " AND prog_yuhyung = '" & MySqlHelper.EscapeString(kR.Yuhyung & "") & "' "
+        SqlStr += " AND prog_ymd >= '" & ymd1 & "' "
+        SqlStr += " AND prog_ymd <= '" & MySqlHelper.EscapeString(kR.Ymd & "") & "' "
+        SqlStr += " AND prog_dc <> '1' "
+        SqlStr += " ORDER BY prog_ymd DESC, prog_dup ASC "
+        dt = My_SELECT(myCon, SqlStr, WSREC.DBDir)
+        If dt.Rows.Count = 0 Then
+            dt = Nothing
+            Exit Sub
+        End If
+
+        loopCount = 0
+        With sprRecord.Sheets(SheetName)
+            .RowCount = dt.Rows.Count
+            For Each tRow As DataRow In dt.Rows
+                Dim ymd As String = Trim(tRow.Item("prog_ymd") & "")
+                Dim progress As String = Trim(tRow.Item("prog_progress") & "")
+                ' Rows arrive newest first, so the date is written only on the first note of each
+                ' day.
+                If preDay <> ymd Then
+                    ' An eight-digit yyyyMMdd value is shown with dashes after the fourth and
+                    ' sixth digits.
+                    .Cells(loopCount, .Columns("일자").Index).Value = Format(Val(ymd), "0000-00-00")
+                    preDay = ymd
+                End If
+                .Cells(loopCount, .Columns("내용").Index).Value = progress
+                .Rows(loopCount).Height = .GetPreferredRowHeight(loopCount)
+                loopCount += 1
+            Next
+        End With
+
+        dt = Nothing
+    End Sub
+
+    Private Sub cmbShift_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbShift.SelectedIndexChanged
+        ' Shift changes are ignored until loading has finished, so filling the combo during setup
+        ' does not trigger a reload.
+        If FormLoadChk = True Then
+            ' The shift code is the first character of the combo text.
+            Dim sftGubun As String = Trim(Microsoft.VisualBasic.Left(cmbShift.Text, 1))
+
+            If _kardexRecord.Chart <> "" And sftGubun <> "" Then
+                _kardexRecord.nShift = sftGubun
+                Clear(False)
+                KardexLoad(_kardexRecord)
+            End If
+        End If
+    End Sub
+
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+        If Trim(_kardexRecord.Chart) = "" Then Exit Sub
+        If KardexSave() = True Then
+            ' The ward list is updated before Clear resets the screen.
+            KardexChk()
+            Clear(True)
+        End If
+    End Sub
+
+    Private Sub btnReSave_Click(sender As Object, e As EventArgs) Handles btnReSave.Click
+        If Trim(_kardexRecord.Chart) = "" Then Exit Sub
+        If KardexSave() = True Then
+            ' Re-save reloads the same patient instead of clearing the screen.
+            KardexLoad(_kardexRecord)
+            KardexChk()
+        End If
+    End Sub
+
+    Private Sub KardexChk()
+        With sprIb.Sheets(0)
+            For i As Integer = 0 To .RowCount - 1
+                ' Only the first ward row with a matching chart number is updated. Its check is
+                ' recomputed for the date currently selected.
+                If Trim(.Cells(i, .Columns("차트번호").Index).Value) = _kardexRecord.Chart Then
+                    .Cells(i, .Columns("Chk").Index).Value = KardexExist(_kardexRecord.Saup, _kardexRecord.Chart, _kardexRecord.Ibymd, Format(dtiYmd.Value, "yyyyMMdd"))
+                    Exit For
+                End If
+            Next
+        End With
+    End Sub
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmKardex
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents btnExit As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnCancel As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnDelete As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnSave As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnReSave As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents sprInfo As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprInfo_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Splitter1 As System.Windows.Forms.Splitter
+    Friend WithEvents pnlData2 As System.Windows.Forms.Panel
+    Friend WithEvents sprData2 As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprData2_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprData2_Sheet2 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprData2_Sheet3 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprData2_Sheet4 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprData2_Sheet5 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents tabData2 As DevComponents.DotNetBar.TabStrip
+    Friend WithEvents tabi투약주사기록 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents tabi검사기록 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents tabiXray As DevComponents.DotNetBar.TabItem
+    Friend WithEvents tabi처치기록 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents tabiPRN처방 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Panel6 As System.Windows.Forms.Panel
+    Friend WithEvents sprSK As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprSK_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents LabelX2 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents pnlHistory As System.Windows.Forms.Panel
+    Friend WithEvents txtHistory As DevComponents.DotNetBar.Controls.RichTextBoxEx
+    Friend WithEvents LabelX1 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents sprRecord As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprRecord_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprRecord_Sheet2 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprRecord_Sheet3 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents Splitter3 As System.Windows.Forms.Splitter
+    Friend WithEvents Splitter2 As System.Windows.Forms.Splitter
+    Friend WithEvents Splitter4 As System.Windows.Forms.Splitter
+    Friend WithEvents pnlData1 As System.Windows.Forms.Panel
+    Friend WithEvents Splitter5 As System.Windows.Forms.Splitter
+    Friend WithEvents sprIb As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprIb_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents tab간호기록 As DevComponents.DotNetBar.TabControl
+    Friend WithEvents pnl간호기록 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents tabi간호기록 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents pnl바이탈사인 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents tabi바이탈사인 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents TabControlPanel3 As DevComponents.DotNetBar.TabControlPanel
+    Friend WithEvents tabi식이 As DevComponents.DotNetBar.TabItem
+    Friend WithEvents pnl식이임상관찰 As DevComponents.DotNetBar.TabControlPanel
+End Class

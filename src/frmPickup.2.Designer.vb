@@ -1,0 +1,56 @@
+Partial Class frmPickup
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    Friend WithEvents PanelEx1 As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents cmbWard As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cmbJinchal As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents cmbWard2 As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents cmbGroup As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtChart As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents EndDateInput As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents dtiSymd As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents btn1Month As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btn7Day As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btn1Day As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents chkType0 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkType1 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkType2 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkType3 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkType4 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkType5 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkType6 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkOrderDay As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents chkDC As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents btnExit As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnPrint As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnSave As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents btnSearch As DevComponents.DotNetBar.ButtonX
+    Friend WithEvents optSort0 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents optSort1 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents optSort2 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents optOk0 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents optOk1 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents optOk2 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Friend WithEvents spr_Pickup As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents spr_Pickup_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ctmsDC As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 미처리 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DC처방 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 처방착오 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ctmsPickup As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 픽업 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 픽업취소 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Hold As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnlSave As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents LabelX4 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents cmbSil_e As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents cmbSil_s As DevComponents.DotNetBar.Controls.ComboBoxEx
+End Class
