@@ -1,6 +1,6 @@
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModComSpread.modComSpread
-Imports pelnodexVarSetup.clsVarSetup
+Imports cspModCommon.modCommon
+Imports cspModComSpread.modComSpread
+Imports cspVarSetup.clsVarSetup
 Imports FarPoint.Win
 Imports FarPoint.Win.Spread.CellType
 
@@ -323,7 +323,7 @@ Public Class frmNtpCode
     Private Sub btn_mDelete_Click(sender As Object, e As EventArgs) Handles btn_mDelete.Click
 
         If Trim(mUsrR.aDelete) <> "1" Then
-            pelnodexModCommon.modCommon.Msg(mUsrR.Name + "님은 `삭제`권한이 없습니다.!!" & vbCrLf & vbCrLf & "권한관리자에게 문의하세요.!!", MessageBoxButtons.OK, 1, "")
+            cspModCommon.modCommon.Msg(mUsrR.Name + "님은 `삭제`권한이 없습니다.!!" & vbCrLf & vbCrLf & "권한관리자에게 문의하세요.!!", MessageBoxButtons.OK, 1, "")
             Exit Sub
         End If
 

@@ -2,8 +2,8 @@ Option Strict Off
 Option Explicit On
 
 Imports System.Windows.Forms
-Imports pelnodexCalculateStructure.PatCalculateStructure
-Imports pelnodexModCommon
+Imports cspCalculateStructure.PatCalculateStructure
+Imports cspModCommon
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.Model
 Imports MySql.Data.MySqlClient

@@ -1,4 +1,4 @@
-Imports pelnodexModCommon
+Imports cspModCommon
 
 Partial Public Class WardRecordForm
     Inherits DevComponents.DotNetBar.OfficeForm

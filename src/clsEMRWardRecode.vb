@@ -2,8 +2,8 @@ Option Strict Off
 Option Explicit On
 Imports MySql.Data.MySqlClient
 Imports MySql.Data
-Imports pelnodexModCommon
-Imports pelnodexModCommon.modCommon
+Imports cspModCommon
+Imports cspModCommon.modCommon
 
 ''' <summary>
 ''' Entry points that open the ward nursing windows. Most of them check a permission first and copy
@@ -14,7 +14,7 @@ Public Class clsEMRWardRecode
     ''' Opens the ward record for one patient. Patient fields are copied only when Chart is
     ''' non-empty. Otherwise the form opens with no patient preset.
     ''' </summary>
-    Public Sub GanhoApp(ByVal Saup As String, ByVal Chart As String, ByVal Suname As String, ByVal Yuhyung As String, ByVal Jinchal As String, ByVal Ymd As String, ByVal Ibymd As String, ByVal bsCode As String, ByVal Teymd As String, ByVal Sex As String, ByVal Age As String, ByVal Kwamok As String, Optional ByVal tUsrR As pelnodexVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal Han As Boolean = False, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSIGNFile As String = "", Optional ByVal tappPath As String = "", Optional ByVal certID As String = "", Optional ByVal certPass As String = "", Optional ByVal certDN As String = "", Optional ByVal certIndex As Integer = 0, Optional ByVal certYes As Boolean = False, Optional ByVal certLib As Object = Nothing, Optional ByVal CalYmd As String = "")
+    Public Sub GanhoApp(ByVal Saup As String, ByVal Chart As String, ByVal Suname As String, ByVal Yuhyung As String, ByVal Jinchal As String, ByVal Ymd As String, ByVal Ibymd As String, ByVal bsCode As String, ByVal Teymd As String, ByVal Sex As String, ByVal Age As String, ByVal Kwamok As String, Optional ByVal tUsrR As cspVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal Han As Boolean = False, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSIGNFile As String = "", Optional ByVal tappPath As String = "", Optional ByVal certID As String = "", Optional ByVal certPass As String = "", Optional ByVal certDN As String = "", Optional ByVal certIndex As Integer = 0, Optional ByVal certYes As Boolean = False, Optional ByVal certLib As Object = Nothing, Optional ByVal CalYmd As String = "")
         If modCommon.authReadFromID(tUsrR, "병동기록지") = False Then Exit Sub
         ' These values live on modEMRWardRecord rather than on one form, so every entry point
         ' overwrites whatever the previous call left there. They are set before the form is
@@ -59,7 +59,7 @@ Public Class clsEMRWardRecode
         f = Nothing
     End Sub
 
-    Public Sub WorkList(ByVal wSurec As pelnodexVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, ByVal Ymd As String, ByVal saup As String, ByVal jinchal As String, Optional ByVal tUsrR As pelnodexVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal Han As Boolean = False, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
+    Public Sub WorkList(ByVal wSurec As cspVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, ByVal Ymd As String, ByVal saup As String, ByVal jinchal As String, Optional ByVal tUsrR As cspVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal Han As Boolean = False, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
         If modCommon.authReadFromID(tUsrR, "Work List") = False Then Exit Sub
         modEMRWardRecord.EMRSIGN = tEMRSIGN
         modEMRWardRecord.EMRSignAuto = tEMRSignAuto
@@ -80,7 +80,7 @@ Public Class clsEMRWardRecode
     ''' Opens the kardex. No permission is checked here. A True result from FormActing ends the call
     ''' before any sign setting or table creation.
     ''' </summary>
-    Public Sub EMRKardex(ByVal wSurec As pelnodexVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, ByVal saup As String, Optional ByVal tUsrR As pelnodexVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal Han As Boolean = False, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal chart As String = Nothing, Optional ByVal CalYmd As String = "")
+    Public Sub EMRKardex(ByVal wSurec As cspVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, ByVal saup As String, Optional ByVal tUsrR As cspVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal Han As Boolean = False, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal chart As String = Nothing, Optional ByVal CalYmd As String = "")
         If modCommon.FormActing("frmKardex", True) Then Exit Sub
         modEMRWardRecord.EMRSIGN = tEMRSIGN
         modEMRWardRecord.EMRSignAuto = tEMRSignAuto
@@ -88,10 +88,10 @@ Public Class clsEMRWardRecode
 
         ' The kardex, kardexlog and po tables are created in WSREC.DBDir before frmKardex is
         ' built, so the form never starts ahead of its tables.
-        TableCreate(modCommon.myCon, New List(Of pelnodexVarSetup.clsVarSetup.CreateTableRecord) From {
-            New pelnodexVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "kardex"),
-            New pelnodexVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "kardexlog"),
-            New pelnodexVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "po")})
+        TableCreate(modCommon.myCon, New List(Of cspVarSetup.clsVarSetup.CreateTableRecord) From {
+            New cspVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "kardex"),
+            New cspVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "kardexlog"),
+            New cspVarSetup.clsVarSetup.CreateTableRecord(WSREC.DBDir, "po")})
 
         Dim calYmdStr As String = ""
         If CalYmd <> "" AndAlso SettingsBool.병동_새창당력일자적용 Then
@@ -109,7 +109,7 @@ Public Class clsEMRWardRecode
         f.LoadChartFromList(chart)
     End Sub
 
-    Public Sub BatchBST(ByVal wSurec As pelnodexVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, ByVal SAUP As String, Optional ByVal tUsrR As pelnodexVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal Bu As String = "", Optional ByVal sBu As String = "", Optional ByVal Han As Boolean = False, Optional ByVal tappPath As String = "", Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
+    Public Sub BatchBST(ByVal wSurec As cspVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, ByVal SAUP As String, Optional ByVal tUsrR As cspVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal Bu As String = "", Optional ByVal sBu As String = "", Optional ByVal Han As Boolean = False, Optional ByVal tappPath As String = "", Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
         If modCommon.authReadFromID(tUsrR, "병동별BST결과등록") = False Then Exit Sub
         modEMRWardRecord.EMRSIGN = tEMRSIGN
         modEMRWardRecord.EMRSignAuto = tEMRSignAuto
@@ -130,7 +130,7 @@ Public Class clsEMRWardRecode
     ''' Opens drug acting without a permission check. A business number outside 1 to 4 is replaced
     ''' by a default from WKSREC.
     ''' </summary>
-    Public Sub Acting(ByVal tUsrR As pelnodexVarSetup.clsVarSetup.userRecord, ByVal Hanbang As Boolean, ByVal Saup As String, ByVal Chart As String, Optional ByVal ToyakJusa As Boolean = False, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
+    Public Sub Acting(ByVal tUsrR As cspVarSetup.clsVarSetup.userRecord, ByVal Hanbang As Boolean, ByVal Saup As String, ByVal Chart As String, Optional ByVal ToyakJusa As Boolean = False, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
         modEMRWardRecord.EMRSIGN = tEMRSIGN
         modEMRWardRecord.EMRSignAuto = tEMRSignAuto
         modEMRWardRecord.EMRSignFile = tEMRSignFile
@@ -170,7 +170,7 @@ Public Class clsEMRWardRecode
         f.FirstSetting(Chart, ToyakJusa)
     End Sub
 
-    Public Sub Pickup(ByVal tUsrR As pelnodexVarSetup.clsVarSetup.userRecord, ByVal Hanbang As Boolean, ByVal Saup As String, ByVal Chart As String, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
+    Public Sub Pickup(ByVal tUsrR As cspVarSetup.clsVarSetup.userRecord, ByVal Hanbang As Boolean, ByVal Saup As String, ByVal Chart As String, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
         modEMRWardRecord.EMRSIGN = tEMRSIGN
         modEMRWardRecord.EMRSignAuto = tEMRSignAuto
         modEMRWardRecord.EMRSignFile = tEMRSignFile
@@ -214,7 +214,7 @@ Public Class clsEMRWardRecode
         f = Nothing
     End Sub
 
-    Public Sub BatchPickup(ByVal wSurec As pelnodexVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, ByVal saup As String, ByVal chart As String, ByVal jinchal As String, ByVal bysill As String, Optional ByVal tUsrR As pelnodexVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal Han As Boolean = False, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
+    Public Sub BatchPickup(ByVal wSurec As cspVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, ByVal saup As String, ByVal chart As String, ByVal jinchal As String, ByVal bysill As String, Optional ByVal tUsrR As cspVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal Han As Boolean = False, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
         modEMRWardRecord.EMRSIGN = tEMRSIGN
         modEMRWardRecord.EMRSignAuto = tEMRSignAuto
         modEMRWardRecord.EMRSignFile = tEMRSignFile
@@ -236,7 +236,7 @@ Public Class clsEMRWardRecode
         f = Nothing
     End Sub
 
-    Public Sub BatchActing(ByVal wSurec As pelnodexVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, ByVal saup As String, ByVal chart As String, ByVal jinchal As String, ByVal bysill As String, Optional ByVal tUsrR As pelnodexVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal Han As Boolean = False, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal ToyakRecord As Boolean = False, Optional ByVal CalYmd As String = "")
+    Public Sub BatchActing(ByVal wSurec As cspVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, ByVal saup As String, ByVal chart As String, ByVal jinchal As String, ByVal bysill As String, Optional ByVal tUsrR As cspVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal Han As Boolean = False, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal ToyakRecord As Boolean = False, Optional ByVal CalYmd As String = "")
         modEMRWardRecord.EMRSIGN = tEMRSIGN
         modEMRWardRecord.EMRSignAuto = tEMRSignAuto
         modEMRWardRecord.EMRSignFile = tEMRSignFile
@@ -251,7 +251,7 @@ Public Class clsEMRWardRecode
         f.Show()
     End Sub
 
-    Public Sub dementiaResultList(ByVal wSurec As pelnodexVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, ByVal Weibgu As String, Optional ByVal tUsrR As pelnodexVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal onlyList As Boolean = False, Optional ByVal Han As Boolean = False, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
+    Public Sub dementiaResultList(ByVal wSurec As cspVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, ByVal Weibgu As String, Optional ByVal tUsrR As cspVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal onlyList As Boolean = False, Optional ByVal Han As Boolean = False, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
         If modCommon.authReadFromID(tUsrR, "치매검사결과등록") = False Then Exit Sub
         modEMRWardRecord.EMRSIGN = tEMRSIGN
         modEMRWardRecord.EMRSignAuto = tEMRSignAuto
@@ -277,7 +277,7 @@ Public Class clsEMRWardRecode
     End Sub
 
 
-    Public Sub NsNHApp(ByVal wSuRec As pelnodexVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, Optional ByVal tUsrR As pelnodexVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal HAN As Boolean = False,
+    Public Sub NsNHApp(ByVal wSuRec As cspVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, Optional ByVal tUsrR As cspVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal HAN As Boolean = False,
                             Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
         If modCommon.authReadFromID(tUsrR, "간호력(정신과)") = False Then Exit Sub
         modEMRWardRecord.EMRSIGN = tEMRSIGN
@@ -293,7 +293,7 @@ Public Class clsEMRWardRecode
         f.Show()
     End Sub
 
-    Public Sub NsApp(ByVal wSurec As pelnodexVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, Optional ByVal tUsrR As pelnodexVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal HAN As Boolean = False,
+    Public Sub NsApp(ByVal wSurec As cspVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, Optional ByVal tUsrR As cspVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal HAN As Boolean = False,
                      Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal Chart As String = "", Optional ByVal CalYmd As String = "")
         If modCommon.authReadFromID(tUsrR, "입퇴원간호기록지") = False Then Exit Sub
         modEMRWardRecord.EMRSIGN = tEMRSIGN
@@ -312,7 +312,7 @@ Public Class clsEMRWardRecode
         f.Show()
     End Sub
 
-    Public Sub PainList(ByVal wSurec As pelnodexVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, ByVal Saup As String, ByVal Chart As String, ByVal Suname As String, ByVal Ibymd As String, ByVal bsCode As String, Optional ByVal tUsrR As pelnodexVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
+    Public Sub PainList(ByVal wSurec As cspVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, ByVal Saup As String, ByVal Chart As String, ByVal Suname As String, ByVal Ibymd As String, ByVal bsCode As String, Optional ByVal tUsrR As cspVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
         If modCommon.authReadFromID(tUsrR, "통증") = False Then Exit Sub
         modEMRWardRecord.EMRSIGN = tEMRSIGN
         modEMRWardRecord.EMRSignAuto = tEMRSignAuto
@@ -332,7 +332,7 @@ Public Class clsEMRWardRecode
         f = Nothing
     End Sub
 
-    Public Sub BatchInsulin(ByVal tCon As MySqlConnection, ByVal sRec As pelnodexVarSetup.clsVarSetup.SuRec, ByVal KSRec() As pelnodexVarSetup.clsVarSetup.KwaSuRec, Optional ByVal tUser As pelnodexVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal tHanbang As Boolean = False, Optional ByVal callProgram As String = "", Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
+    Public Sub BatchInsulin(ByVal tCon As MySqlConnection, ByVal sRec As cspVarSetup.clsVarSetup.SuRec, ByVal KSRec() As cspVarSetup.clsVarSetup.KwaSuRec, Optional ByVal tUser As cspVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal tHanbang As Boolean = False, Optional ByVal callProgram As String = "", Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
         modEMRWardRecord.EMRSIGN = tEMRSIGN
         modEMRWardRecord.EMRSignAuto = tEMRSignAuto
         modEMRWardRecord.EMRSignFile = tEMRSignFile
@@ -353,7 +353,7 @@ Public Class clsEMRWardRecode
         End With
     End Sub
 
-    Public Sub BatchNursingRecord(ByVal tCon As MySqlConnection, ByVal sRec As pelnodexVarSetup.clsVarSetup.SuRec, ByVal KSRec() As pelnodexVarSetup.clsVarSetup.KwaSuRec, Optional ByVal tUsrR As pelnodexVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal Han As Boolean = False, Optional ByVal callProgram As String = "", Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
+    Public Sub BatchNursingRecord(ByVal tCon As MySqlConnection, ByVal sRec As cspVarSetup.clsVarSetup.SuRec, ByVal KSRec() As cspVarSetup.clsVarSetup.KwaSuRec, Optional ByVal tUsrR As cspVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal Han As Boolean = False, Optional ByVal callProgram As String = "", Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
 
         ' Any already open frmBatchNursingRecord is closed, so the new one is the only instance.
         If modCommon.authReadFromID(tUsrR, "병동기록지") = False Then Exit Sub
@@ -377,7 +377,7 @@ Public Class clsEMRWardRecode
         f = Nothing
     End Sub
 
-    Public Sub BatchVitalSign(ByVal tCon As MySqlConnection, ByVal sRec As pelnodexVarSetup.clsVarSetup.SuRec, ByVal KSRec() As pelnodexVarSetup.clsVarSetup.KwaSuRec, Optional ByVal tUsrR As pelnodexVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal Han As Boolean = False, Optional ByVal callProgram As String = "", Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
+    Public Sub BatchVitalSign(ByVal tCon As MySqlConnection, ByVal sRec As cspVarSetup.clsVarSetup.SuRec, ByVal KSRec() As cspVarSetup.clsVarSetup.KwaSuRec, Optional ByVal tUsrR As cspVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal Han As Boolean = False, Optional ByVal callProgram As String = "", Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
         Dim fm As Form
         If modCommon.authReadFromID(tUsrR, "병동기록지") = False Then Exit Sub
         ' The open instance is both closed and disposed before the replacement is built.
@@ -401,7 +401,7 @@ Public Class clsEMRWardRecode
         f = Nothing
     End Sub
 
-    Public Sub nsStatistics(ByVal wSurec As pelnodexVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, Optional ByVal tUser As pelnodexVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal Han As Boolean = False, Optional ByVal CalYmd As String = "")
+    Public Sub nsStatistics(ByVal wSurec As cspVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, Optional ByVal tUser As cspVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal Han As Boolean = False, Optional ByVal CalYmd As String = "")
         Dim tfrmTongNs As New frmTongNs
         If modCommon.FormActing("frmTongNs") = True Then
             tfrmTongNs.Close()
@@ -418,7 +418,7 @@ Public Class clsEMRWardRecode
         End With
     End Sub
 
-    Public Sub NtpCode(ByVal wSurec As pelnodexVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, Optional ByVal tUser As pelnodexVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
+    Public Sub NtpCode(ByVal wSurec As cspVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, Optional ByVal tUser As cspVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
         modEMRWardRecord.EMRSIGN = tEMRSIGN
         modEMRWardRecord.EMRSignAuto = tEMRSignAuto
         modEMRWardRecord.EMRSignFile = tEMRSignFile
@@ -429,7 +429,7 @@ Public Class clsEMRWardRecode
     End Sub
 
 
-    Public Sub CatheterMng(ByVal tCon As MySqlConnection, ByVal tUser As pelnodexVarSetup.clsVarSetup.userRecord, ByVal Chart As String, ByVal IbYmd As String, ByVal Bs As String, ByVal Saup As String, ByVal Weibgu As String, ByVal Yuhyung As String, ByVal Jinchal As String)
+    Public Sub CatheterMng(ByVal tCon As MySqlConnection, ByVal tUser As cspVarSetup.clsVarSetup.userRecord, ByVal Chart As String, ByVal IbYmd As String, ByVal Bs As String, ByVal Saup As String, ByVal Weibgu As String, ByVal Yuhyung As String, ByVal Jinchal As String)
         TableCreate(modCommon.myCon, "", WSREC.DBDir, "catheterlist")
         Dim tfrm As New frmCatheterMng
 
@@ -444,7 +444,7 @@ Public Class clsEMRWardRecode
         tfrm.Show()
     End Sub
 
-    Public Sub MixPrint(ByVal wSurec As pelnodexVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, Optional ByVal tUser As pelnodexVarSetup.clsVarSetup.userRecord = Nothing,
+    Public Sub MixPrint(ByVal wSurec As cspVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, Optional ByVal tUser As cspVarSetup.clsVarSetup.userRecord = Nothing,
                     Optional ByVal Chart As String = "", Optional ByVal Weibgu As String = "", Optional ByVal pgName As String = "",
                     Optional ByVal Han As Boolean = False, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "",
                     Optional ByVal tEMRSignFile As String = "", Optional ByVal JusaYmd As String = "")
@@ -483,7 +483,7 @@ Public Class clsEMRWardRecode
     ''' <summary>
     ''' Opens modally. A True result from FormActing ends the call before the sign settings change.
     ''' </summary>
-    Public Sub NsPsyShow(ByVal tUser As pelnodexVarSetup.clsVarSetup.userRecord, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
+    Public Sub NsPsyShow(ByVal tUser As cspVarSetup.clsVarSetup.userRecord, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "", Optional ByVal CalYmd As String = "")
         If modCommon.FormActing("frmBatchNsPsy", True) = True Then
             Exit Sub
         End If
@@ -503,7 +503,7 @@ Public Class clsEMRWardRecode
         f = Nothing
     End Sub
 
-    Public Sub NsDRGShow(ByVal Chart As String, ByVal tUser As pelnodexVarSetup.clsVarSetup.userRecord, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "")
+    Public Sub NsDRGShow(ByVal Chart As String, ByVal tUser As cspVarSetup.clsVarSetup.userRecord, Optional ByVal tEMRSIGN As Integer = 0, Optional ByVal tEMRSignAuto As String = "", Optional ByVal tEMRSignFile As String = "")
         ' A blank or all-space chart shows a message and stops before the form check or any
         ' sign-setting change.
         If Trim(Chart) = "" Then
@@ -530,7 +530,7 @@ Public Class clsEMRWardRecode
     ''' The default #12:00:00 AM# is Date's default value and stands for "no date given". That is
     ''' why a caller cannot request that exact date.
     ''' </summary>
-    Public Sub GumsaResultReadLoad(tUsrR As pelnodexVarSetup.clsVarSetup.userRecord, Optional tDate As Date = #12:00:00 AM#, Optional CalYmd As String = "")
+    Public Sub GumsaResultReadLoad(tUsrR As cspVarSetup.clsVarSetup.userRecord, Optional tDate As Date = #12:00:00 AM#, Optional CalYmd As String = "")
         Dim f As New frmGumsaResultRead
         f.mUsrR = tUsrR
 

@@ -1,7 +1,7 @@
-Imports pelnodexModCommon
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModels
-Imports pelnodexCalculateStructure.clsCalculateStructure
+Imports cspModCommon
+Imports cspModCommon.modCommon
+Imports cspModels
+Imports cspCalculateStructure.clsCalculateStructure
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
 Imports FarPoint.Win.Spread.FlagNameType

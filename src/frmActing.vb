@@ -41,7 +41,7 @@ Partial Public Class frmActing
     ''' These three fields are Friend, not Private, so other code in the same assembly can read or
     ''' assign them.
     ''' </summary>
-    Friend mUsrR As pelnodexVarSetup.clsVarSetup.userRecord
+    Friend mUsrR As cspVarSetup.clsVarSetup.userRecord
     Friend Hanbang As Boolean
     Friend Saup As String
 

@@ -1,8 +1,8 @@
-Imports pelnodexCalculateStructure.clsCalculateStructure
-Imports pelnodexControls
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModComRecord.modComRecord
-Imports pelnodexModComSpread.modComSpread
+Imports cspCalculateStructure.clsCalculateStructure
+Imports cspControls
+Imports cspModCommon.modCommon
+Imports cspModComRecord.modComRecord
+Imports cspModComSpread.modComSpread
 Imports DevComponents.DotNetBar
 Imports FarPoint.Win.Spread.CellType
 Imports System.Windows.Forms.VisualStyles.VisualStyleElement.Tab

@@ -9,7 +9,7 @@ Imports cspModComSpread.modComSpread
 Imports cspModComRecord.modComRecord
 Imports cspDrawPrint.modDrawPrint
 Imports lannoLia.modEMRWardRecord
-Imports lannoLia.modDataSeek
+Imports cspModComRecord.modDataSeek
 Imports GrapeCity.Win.PluginInputMan
 Imports GrapeCity.Spreadsheet
 Imports GrapeCity.Spreadsheet.Win

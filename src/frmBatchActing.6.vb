@@ -1,7 +1,7 @@
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModComSpread.modComSpread
+Imports cspModCommon.modCommon
+Imports cspModComSpread.modComSpread
 
 Partial Public Class frmBatchActing
     Inherits DevComponents.DotNetBar.OfficeForm

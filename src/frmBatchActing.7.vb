@@ -1,7 +1,7 @@
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
 Imports FarPoint.Win.Spread.Model
-Imports pelnodexModCommon
+Imports cspModCommon
 
 Partial Public Class frmBatchActing
     Inherits DevComponents.DotNetBar.OfficeForm

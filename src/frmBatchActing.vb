@@ -15,7 +15,7 @@ Partial Public Class frmBatchActing
     ''' Nothing in this file assigns CurrentUser or the other public fields, so the caller must set
     ''' them after New and before the form relies on them.
     ''' </summary>
-    Public CurrentUser As pelnodexVarSetup.clsVarSetup.userRecord
+    Public CurrentUser As cspVarSetup.clsVarSetup.userRecord
     Public ToyakRecord As Boolean = False
     Public Cell_Temp As String = ""
     Public Hanbang As Boolean = False

@@ -1,7 +1,7 @@
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModCommon.modConstant
-Imports pelnodexModComRecord.modComRecord
-Imports pelnodexModComSpread.modComSpread
+Imports cspModCommon.modCommon
+Imports cspModCommon.modConstant
+Imports cspModComRecord.modComRecord
+Imports cspModComSpread.modComSpread
 Imports FarPoint.Win.Spread
 Partial Public Class frmBatchDementiaResult
     Inherits DevComponents.DotNetBar.OfficeForm

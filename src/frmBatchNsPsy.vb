@@ -1,6 +1,6 @@
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModComSpread.modComSpread
-Imports pelnodexVarSetup.clsVarSetup
+Imports cspModCommon.modCommon
+Imports cspModComSpread.modComSpread
+Imports cspVarSetup.clsVarSetup
 Imports FarPoint.Win.Spread
 
 Public Class frmBatchNsPsy
@@ -280,7 +280,7 @@ Public Class frmBatchNsPsy
             '간호기록을 사용하는 경우 처리구분 ( emrsign )
             '---------------------------------------------------------------
             esTable = "emrsign" & Mid(WYmd, 1, 4)
-            Call pelnodexModCommon.modCommon.TableCreate(myCon, "emrsign", WSREC.DBDir, esTable)
+            Call cspModCommon.modCommon.TableCreate(myCon, "emrsign", WSREC.DBDir, esTable)
 
             Select Case EMRSIGN
                 Case 1

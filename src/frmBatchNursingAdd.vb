@@ -1,4 +1,4 @@
-Imports pelnodexModCommon.modCommon
+Imports cspModCommon.modCommon
 Imports DevComponents.AdvTree
 ''' <summary>
 ''' Dialog whose caller reads nsRecord1, nsRecord2 and AddClicked after it closes.

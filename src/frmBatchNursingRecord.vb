@@ -1,11 +1,11 @@
-Imports pelnodexModCommon
-Imports pelnodexModCommon.Cert
+Imports cspModCommon
+Imports cspModCommon.Cert
 Imports ComPublic
 Imports ComPublic.PublicFn
-Imports pelnodexModComSpread
-Imports pelnodexModComRecord
-Imports pelnodexModels
-Imports pelnodexCalculateStructure
+Imports cspModComSpread
+Imports cspModComRecord
+Imports cspModels
+Imports cspCalculateStructure
 
 Public Class frmBatchNursingRecord
     Implements ComPublic.IPublicMainBy
@@ -14,7 +14,7 @@ Public Class frmBatchNursingRecord
 
     Dim FormLoadChk As Boolean = False
     Friend Hanbang As Boolean = False
-    Public mUsrR As pelnodexVarSetup.clsVarSetup.userRecord = New pelnodexVarSetup.clsVarSetup.userRecord
+    Public mUsrR As cspVarSetup.clsVarSetup.userRecord = New cspVarSetup.clsVarSetup.userRecord
     Public Temp As String = ""
     Private frmNurseCode As New frmNurseCode(0, False)
 
@@ -1060,7 +1060,7 @@ AND ( ch_endymd = '' OR ( ch_endymd <> '' AND ch_endymd >= '{3}' )) ",
         End If
     End Sub
 
-    Public Function Read_HistoryToNurse(ddR As pelnodexCalculateStructure.clsCalculateStructure.ddRecord) As Boolean Implements IPublicMainBy.Read_HistoryToNurse
+    Public Function Read_HistoryToNurse(ddR As cspCalculateStructure.clsCalculateStructure.ddRecord) As Boolean Implements IPublicMainBy.Read_HistoryToNurse
         Return False
     End Function
 

@@ -1,11 +1,11 @@
-Imports pelnodexModCommon.modCommon
-Imports pelnodexControls.controlCommon
-Imports pelnodexModComRecord.ComRec
-Imports pelnodexModComSpread
-Imports pelnodexCalculateStructure.Structure_CalcProgram
-Imports pelnodexDrawPrint
-Imports pelnodexCalculateStructure
-Imports pelnodexModels
+Imports cspModCommon.modCommon
+Imports cspControls.controlCommon
+Imports cspModComRecord.ComRec
+Imports cspModComSpread
+Imports cspCalculateStructure.Structure_CalcProgram
+Imports cspDrawPrint
+Imports cspCalculateStructure
+Imports cspModels
 
 Partial Public Class frmBatchPickup : Inherits DevComponents.DotNetBar.OfficeForm
 

@@ -1,6 +1,6 @@
 Imports lannoLia.modEMRWardRecord
-Imports pelnodexModCommon.modCommon
-Imports pelnodexVarSetup.clsVarSetup
+Imports cspModCommon.modCommon
+Imports cspVarSetup.clsVarSetup
 Imports System.Data.SqlClient
 Imports FarPoint.Win
 Imports FarPoint.Win.Spread.CellType
@@ -192,7 +192,7 @@ Partial Public Class frmBatchPickup
         Dim qry As String
         Dim dt As DataTable
         Dim MyChart As String
-        MyChart = pelnodexModCommon.modCommon.NumFormat(txt_chart.Text)
+        MyChart = cspModCommon.modCommon.NumFormat(txt_chart.Text)
         txt_chart.Text = MyChart
         If MyChart = "" Then
             txt_suName.Text = ""
@@ -496,7 +496,7 @@ Partial Public Class frmBatchPickup
         ' yyyyMM strings have a fixed width, so text comparison follows calendar order. One
         ' subquery is built per month table, from the start month through the end month inclusive.
         While Trim(bYmd) <= Microsoft.VisualBasic.Left(Eymd, 6)
-            Call pelnodexModCommon.clsCalcModule.monthTermSeek(bYmd, Symd, Eymd, bSymd, bEymd)
+            Call cspModCommon.clsCalcModule.monthTermSeek(bYmd, Symd, Eymd, bSymd, bEymd)
             sTable = DBNAME & Saup & ".jy" & bYmd
 
             Bqry = " (

@@ -3,7 +3,7 @@ Partial Public Class frmBatchVitalSign
 
     '세로기록 저장......
     Private Function vsSave(Optional NewSave As Boolean = False) As Boolean
-        If pelnodexModCommon.clsCert.Permission(mUsrR) = False Then vsSave = False : Exit Function
+        If cspModCommon.clsCert.Permission(mUsrR) = False Then vsSave = False : Exit Function
 
         Dim nurse As String = Trim(com_Nurse.Text) : If nurse = "" Then nurse = mUsrR.Name
 
@@ -18,7 +18,7 @@ Partial Public Class frmBatchVitalSign
 
         '바이탈 사인과 간호사특이사항......
         If vTime Is Nothing Then
-            pelnodexModCommon.modCommon.Msg("시간이 올바르지 않습니다..!!")
+            cspModCommon.modCommon.Msg("시간이 올바르지 않습니다..!!")
             Return False
 
         End If
@@ -26,7 +26,7 @@ Partial Public Class frmBatchVitalSign
         ' An empty or blank time stops the whole save before any row is written.
         If String.IsNullOrWhiteSpace(vTime) = True Then
 
-            pelnodexModCommon.modCommon.Msg("시간이 올바르지 않습니다..!!")
+            cspModCommon.modCommon.Msg("시간이 올바르지 않습니다..!!")
             Return False
 
         End If
@@ -43,7 +43,7 @@ Partial Public Class frmBatchVitalSign
             ' Conflict checks run only for rows with entered values, only when Setup153 is "Y"
             ' (any case), and only for new rows (Auto = 0). Answering No skips the row entirely:
             ' it is not saved, deleted or certified.
-            If checkValue = True And UCase(pelnodexModCommon.modCommon.WSREC.Setup153) = "Y" And vsR.Auto = 0 Then
+            If checkValue = True And UCase(cspModCommon.modCommon.WSREC.Setup153) = "Y" And vsR.Auto = 0 Then
                 If ptScheduleCheck(vsR.Chart, vsR.Ymd, vsR.Time, repeatCheckStr) = True Then
                     If MsgBox(vsR.Suname & "님은 " & repeatCheckStr & vbCrLf & vbCrLf & "그래도 계속하시겠습니까?", vbYesNo) = vbNo Then
                         Continue For
@@ -73,7 +73,7 @@ Partial Public Class frmBatchVitalSign
             End If
             ' saveKind stays NONE for inserts and updates; only the delete branch marks DELETE_ONE
             ' for the certificate request.
-            Dim saveKind As pelnodexModCommon.SaveLogKind = pelnodexModCommon.SaveLogKind.NONE
+            Dim saveKind As cspModCommon.SaveLogKind = cspModCommon.SaveLogKind.NONE
 
             ' Decision per row: values and Auto > 0 update; values and Auto = 0 insert; no values
             ' and Auto > 0 delete; no values and Auto = 0 do nothing. With NewSave, Auto was
@@ -81,22 +81,22 @@ Partial Public Class frmBatchVitalSign
             If checkValue Or vsR.Auto > 0 Then
 
                 If vsR.Auto > 0 And checkValue = False Then
-                    saveKind = pelnodexModCommon.SaveLogKind.DELETE_ONE
+                    saveKind = cspModCommon.SaveLogKind.DELETE_ONE
 
-                    Dim vsTableSet As New pelnodexModCommon.VsRepository(mUsrR.ID)
+                    Dim vsTableSet As New cspModCommon.VsRepository(mUsrR.ID)
                     vsTableSet.DeleteOne(vsR.Auto, EMRSignAuto)
 
                 Else
                     ' A new row gets the server time as its input time. An existing row keeps its
                     ' input time unless that is blank, and gets an update user and time.
                     If vsR.Auto = 0 Then
-                        vsR.inDate = pelnodexModCommon.modCommon.ServerTimeSeek
+                        vsR.inDate = cspModCommon.modCommon.ServerTimeSeek
                     Else
                         If Trim(vsR.inDate) = "" Then
-                            vsR.inDate = pelnodexModCommon.modCommon.ServerTimeSeek
+                            vsR.inDate = cspModCommon.modCommon.ServerTimeSeek
                         End If
                         vsR.upUser = mUsrR.ID
-                        vsR.Update = pelnodexModCommon.modCommon.ServerTimeSeek
+                        vsR.Update = cspModCommon.modCommon.ServerTimeSeek
                     End If
 
                     ' Etc1 = "1" marks batch-entered records; the batch-time list in
@@ -108,7 +108,7 @@ Partial Public Class frmBatchVitalSign
 
                 End If
                 'Certificate...
-                If pelnodexModCommon.clsCert.RequestE(mUsrR, saveKind, pelnodexModCommon.RequestKind.request일반전실기록, New pelnodexModCommon.Cert.RequestKey(vsAuto)) = True Then VistalSignCertUpdate(vsAuto)
+                If cspModCommon.clsCert.RequestE(mUsrR, saveKind, cspModCommon.RequestKind.request일반전실기록, New cspModCommon.Cert.RequestKey(vsAuto)) = True Then VistalSignCertUpdate(vsAuto)
                 ' Runs for every inserted, updated or deleted row, after the certificate step.
                 ComPublic.frmVital.nstprAddFromVs(vsR, mUsrR.ID)
 
@@ -130,7 +130,7 @@ UPDATE vs SET
   vs_etc5 = '2'
 WHERE vs_auto = {auto}"
 
-        pelnodexModCommon.modCommon.My_EXECUTE(pelnodexModCommon.modCommon.myCon, CertStr, pelnodexModCommon.modCommon.WSREC.DBDir)
+        cspModCommon.modCommon.My_EXECUTE(cspModCommon.modCommon.myCon, CertStr, cspModCommon.modCommon.WSREC.DBDir)
 
     End Sub
 
@@ -140,7 +140,7 @@ WHERE vs_auto = {auto}"
     ''' refused.
     ''' </summary>
     Private Function vsDelete() As Boolean
-        If pelnodexModCommon.clsCert.Permission(mUsrR) = False Then vsDelete = False : Exit Function
+        If cspModCommon.clsCert.Permission(mUsrR) = False Then vsDelete = False : Exit Function
         Dim nurse As String = Trim(com_Nurse.Text)
 
         Dim sYmd As String = Format(dt_sYmd.Value, "yyyyMMdd")
@@ -153,9 +153,9 @@ WHERE vs_auto = {auto}"
             Dim vsR As ComPublic.frmVital.vitalSignRecord = vsReadFromSpread(i, sYmd, nurse, vTime)
 
             If vsR.Auto > 0 Then
-                Dim vsTableSet As New pelnodexModCommon.VsRepository(mUsrR.ID)
+                Dim vsTableSet As New cspModCommon.VsRepository(mUsrR.ID)
                 vsTableSet.DeleteOne(vsR.Auto, EMRSignAuto)
-                pelnodexModCommon.clsCert.RequestE(mUsrR, pelnodexModCommon.SaveLogKind.DELETE_ONE, pelnodexModCommon.RequestKind.request일반전실기록, New pelnodexModCommon.Cert.RequestKey(vsR.Auto))
+                cspModCommon.clsCert.RequestE(mUsrR, cspModCommon.SaveLogKind.DELETE_ONE, cspModCommon.RequestKind.request일반전실기록, New cspModCommon.Cert.RequestKey(vsR.Auto))
                 nstprAddFromVs(vsR, mUsrR.ID)
             End If
 
@@ -302,7 +302,7 @@ WHERE vs_auto = {auto}"
 
             ' Val reads the leading number of the first three characters; a result beginning with
             ' a non-digit gives 0.
-            vital.Nai = Val(Mid(pelnodexModCommon.modCommon.AgeCalculate(vital.Ymd, Birth), 1, 3))
+            vital.Nai = Val(Mid(cspModCommon.modCommon.AgeCalculate(vital.Ymd, Birth), 1, 3))
 
         End With
 
@@ -418,7 +418,7 @@ WHERE vs_auto = {auto}"
     Private Sub frmBatchVitalSign_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Me.DesktopLocation = New Point(0, 0)
 
-        Call pelnodexModComSpread.modComSpread.SpreadSetCursor(Me)
+        Call cspModComSpread.modComSpread.SpreadSetCursor(Me)
 
         Environment_Setting()
 
@@ -472,10 +472,10 @@ WHERE vs_auto = {auto}"
         qry = qry & vbLf & "   AND vs_dc <> '1' "
         qry = qry & vbLf & "ORDER BY vs_time ASC "
 
-        Dt = pelnodexModCommon.modCommon.My_SELECT(pelnodexModCommon.modCommon.myCon, qry, pelnodexModCommon.modCommon.WSREC.DBDir)
+        Dt = cspModCommon.modCommon.My_SELECT(cspModCommon.modCommon.myCon, qry, cspModCommon.modCommon.WSREC.DBDir)
         If Dt.Rows.Count > 0 Then
             For Each row As DataRow In Dt.Rows
-                com_hTime.Items.Add(pelnodexModCommon.modCommon.Ttrim(row("batchTime")))
+                com_hTime.Items.Add(cspModCommon.modCommon.Ttrim(row("batchTime")))
             Next
         End If
         Dt = Nothing
@@ -502,7 +502,7 @@ WHERE vs_auto = {auto}"
         ' Offers to save only in new-entry mode (no past time selected) when some row has values.
         ' The save happens before the grid is searched again.
         If com_hTime.Text = "" And existData = True Then
-            If pelnodexModCommon.modCommon.Msg(" 입력된 Vital Sign기록이 존재합니다!!" & vbCrLf & " Vital Sign을 저장하시겠습니까?", MessageBoxButtons.YesNo, 1, "") = DialogResult.Yes Then
+            If cspModCommon.modCommon.Msg(" 입력된 Vital Sign기록이 존재합니다!!" & vbCrLf & " Vital Sign을 저장하시겠습니까?", MessageBoxButtons.YesNo, 1, "") = DialogResult.Yes Then
                 vsSave()
             End If
         End If
@@ -515,7 +515,7 @@ WHERE vs_auto = {auto}"
     Private Sub btn_mSave_Click(sender As System.Object, e As System.EventArgs) Handles btn_mSave.Click
 
         ' mSave runs inside a transaction on myCon, so all rows of one save are one unit.
-        pelnodexModCommon.modCommon.Transaction(pelnodexModCommon.modCommon.myCon, New Func(Of Boolean)(Function() Me.mSave(False)))
+        cspModCommon.modCommon.Transaction(cspModCommon.modCommon.myCon, New Func(Of Boolean)(Function() Me.mSave(False)))
 
     End Sub
 
@@ -524,11 +524,11 @@ WHERE vs_auto = {auto}"
         ' GetLastNonEmptyRow returns -1 when the sheet holds no data.
         If sprList.Sheets("조회").GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data) >= 0 Then
         Else
-            pelnodexModCommon.modCommon.Msg("삭제할 자료가 없습니다. ", MessageBoxButtons.OK, 1, "")
+            cspModCommon.modCommon.Msg("삭제할 자료가 없습니다. ", MessageBoxButtons.OK, 1, "")
             Exit Sub
         End If
         If Trim(mUsrR.aDelete) <> "1" Then
-            pelnodexModCommon.modCommon.Msg(mUsrR.Name & _
+            cspModCommon.modCommon.Msg(mUsrR.Name & _
                             "님은 `삭제`권한이 없습니다.!!" & vbCrLf & vbCrLf & "권한관리자에게 문의하세요.!!",
                             MessageBoxButtons.OK, 1, "")
 
@@ -537,18 +537,18 @@ WHERE vs_auto = {auto}"
         End If
 
         If Trim(com_bydong.Text) = "" Then
-            pelnodexModCommon.modCommon.Msg("병동을 선택하시고, 삭제하여 주십시요.", MessageBoxButtons.OK, 1, "")
+            cspModCommon.modCommon.Msg("병동을 선택하시고, 삭제하여 주십시요.", MessageBoxButtons.OK, 1, "")
             Exit Sub
         End If
 
         ' Deletion requires a loaded past batch time, so only records that were loaded are
         ' removed.
         If Trim(com_hTime.Text) = "" Then
-            pelnodexModCommon.modCommon.Msg("과거력을 선택하시고, 삭제하여 주십시요.", MessageBoxButtons.OK, 1, "")
+            cspModCommon.modCommon.Msg("과거력을 선택하시고, 삭제하여 주십시요.", MessageBoxButtons.OK, 1, "")
             Exit Sub
         End If
 
-        If pelnodexModCommon.modCommon.Msg(dt_sYmd.Value & "  " & com_hTime.Text & "  " & com_bydong.Text & "  Vital Sign을 삭제하시겠습니까?", MessageBoxButtons.YesNo, 1, "") = DialogResult.No Then
+        If cspModCommon.modCommon.Msg(dt_sYmd.Value & "  " & com_hTime.Text & "  " & com_bydong.Text & "  Vital Sign을 삭제하시겠습니까?", MessageBoxButtons.YesNo, 1, "") = DialogResult.No Then
             Exit Sub
         End If
 
@@ -561,7 +561,7 @@ WHERE vs_auto = {auto}"
     '삭제....
     Private Sub btn_mDelete_Click(sender As System.Object, e As System.EventArgs) Handles btn_mDelete.Click
 
-        pelnodexModCommon.modCommon.Transaction(pelnodexModCommon.modCommon.myCon, New Action(AddressOf Me.mDeleteClick))
+        cspModCommon.modCommon.Transaction(cspModCommon.modCommon.myCon, New Action(AddressOf Me.mDeleteClick))
 
     End Sub
 

@@ -1,9 +1,9 @@
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModComSpread.modComSpread
+Imports cspModCommon.modCommon
+Imports cspModComSpread.modComSpread
 Imports FarPoint.Excel
 Imports FarPoint.Win.Spread
 Imports GrapeCity.Win.Editors.Fields
-Imports pelnodexVarSetup.clsVarSetup
+Imports cspVarSetup.clsVarSetup
 
 Partial Public Class frmCatheterMng
     Inherits System.Windows.Forms.Form

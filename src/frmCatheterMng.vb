@@ -1,5 +1,5 @@
-Imports pelnodexModCommon
-Imports pelnodexModComSpread
+Imports cspModCommon
+Imports cspModComSpread
 
 Partial Public Class frmCatheterMng
     Inherits System.Windows.Forms.Form

@@ -1,9 +1,9 @@
-Imports pelnodexCalculateStructure.clsCalc1
-Imports pelnodexModCommon
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModComSpread.modComSpread
-Imports pelnodexModels.Base
-Imports pelnodexModels.Rec
+Imports cspCalculateStructure.clsCalc1
+Imports cspModCommon
+Imports cspModCommon.modCommon
+Imports cspModComSpread.modComSpread
+Imports cspModels.Base
+Imports cspModels.Rec
 
 Partial Public Class frmEMRWardRecord
     Inherits DevComponents.DotNetBar.OfficeForm

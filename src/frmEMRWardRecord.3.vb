@@ -1,5 +1,5 @@
 Imports System.ComponentModel.DataAnnotations
-Imports pelnodexModCommon
+Imports cspModCommon
 Imports lannoLia.clsEMRWardRecode
 
 Partial Public Class frmEMRWardRecord
@@ -105,7 +105,7 @@ Partial Public Class frmEMRWardRecord
 
 	'환자 정보 입력하기,작업자정보.......
 	Public Sub Read_IB(ByVal jdR As ComPublic.JdIbRecord) Implements ComPublic.IPublicMainBy.Read_IB
-		Dim PatientData As pelnodexCalculateStructure.clsCalculateStructure.PatientDataForGan
+		Dim PatientData As cspCalculateStructure.clsCalculateStructure.PatientDataForGan
 		Dim sPatientCheck As String
 
 		' Clear first so no field from the previously selected patient survives into this one.

@@ -10,7 +10,7 @@ Imports ComPublic.clsPublicPatientBatchInfo
 
 Partial Public Class frmEMRWardRecord
     Implements IPublicMainBy, IPublicMainSchedule
-    Public mUsrR As pelnodexVarSetup.clsVarSetup.userRecord
+    Public mUsrR As cspVarSetup.clsVarSetup.userRecord
     Public SAUP As String
     Structure GanhoRec
         Dim CryptNo, SifrNo(), ACRead As String

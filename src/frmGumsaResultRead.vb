@@ -1,8 +1,8 @@
-Imports pelnodexModCommon
-Imports pelnodexModComSpread
+Imports cspModCommon
+Imports cspModComSpread
 
 Public Class frmGumsaResultRead
-    Friend mUsrR As pelnodexVarSetup.clsVarSetup.userRecord
+    Friend mUsrR As cspVarSetup.clsVarSetup.userRecord
     ''' <summary>
     ''' ToString supplies the text shown in cmbKind, and ListyCode holds that kind's test codes.
     ''' </summary>

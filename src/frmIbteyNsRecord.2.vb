@@ -1,8 +1,8 @@
 Imports ComPublic.frmJdIb
 Imports lannoLia.Controller.입퇴원간호기록지
 Imports lannoLia.Model.입퇴원간호기록지
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModComSpread.modComSpread
+Imports cspModCommon.modCommon
+Imports cspModComSpread.modComSpread
 Imports FarPoint.Win.Spread
 
 Partial Public Class frmIbteyNsRecord
@@ -11,7 +11,7 @@ Partial Public Class frmIbteyNsRecord
 
     Public WithEvents com_saup As DevComponents.DotNetBar.Controls.ComboBoxEx
 
-    Dim dPrt As New pelnodexDrawPrint.clsDrawPrint
+    Dim dPrt As New cspDrawPrint.clsDrawPrint
     Public Chart$
 
     Public Sub New(Optional CalYmd$ = "")
@@ -58,7 +58,7 @@ Partial Public Class frmIbteyNsRecord
 #Region "IIbteyNsRecord 구현"
 
     Private Property CurrentRecord As IbteModel Implements IIbteyNsRecord.CurrentRecord
-    Private Property CurrentUser As pelnodexVarSetup.clsVarSetup.userRecord Implements IIbteyNsRecord.CurrentUser
+    Private Property CurrentUser As cspVarSetup.clsVarSetup.userRecord Implements IIbteyNsRecord.CurrentUser
 
     ''' <summary>
     ''' Reads and writes the date picker directly, so setting it changes the shown date.

@@ -1,6 +1,6 @@
 Imports lannoLia.Controller.입퇴원간호기록지
 Imports lannoLia.Model.입퇴원간호기록지
-Imports pelnodexModCommon
+Imports cspModCommon
 Imports FarPoint.Win.Spread
 Imports System.Drawing.Printing
 

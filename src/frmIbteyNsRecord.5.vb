@@ -8,7 +8,7 @@ Partial Public Class frmIbteyNsRecord
     ''' Only labels, checkboxes and boxes are printed, so every field is left empty for handwriting.
     ''' </summary>
     Private Sub IbteyNsRecordH(ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-        Dim m_obj As New pelnodexDrawPrint.clsDrawPrint     '객체 생성
+        Dim m_obj As New cspDrawPrint.clsDrawPrint     '객체 생성
 
         ' Every coordinate below stays within 0–100 across and 0–155 down, the extents passed
         ' here. Moving a row means keeping it inside that range.
@@ -211,7 +211,7 @@ Partial Public Class frmIbteyNsRecord
         objImg = Nothing
         ' The logo is looked up through the helper and drawn centred in 30–70 across, below the
         ' frame.
-        pelnodexModCommon.modCommon.LogoSearch(objImg)
+        cspModCommon.modCommon.LogoSearch(objImg)
 
         m_obj.myDrawPic(objImg, 30, 148, 70, 153, 0, 0, 0, 0)
     End Sub

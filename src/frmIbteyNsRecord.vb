@@ -73,5 +73,5 @@ Partial Public Class frmIbteyNsRecord
     ''' Nothing until assigned, so reading a member of it before a record is set throws.
     ''' </summary>
     Private _IbTe As Model.입퇴원간호기록지.IbteModel
-    Private _mUsrR As pelnodexVarSetup.clsVarSetup.userRecord
+    Private _mUsrR As cspVarSetup.clsVarSetup.userRecord
 End Class

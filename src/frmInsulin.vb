@@ -1,7 +1,7 @@
-Imports pelnodexVarSetup.clsVarSetup
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModCommon.modSPREAD
-Imports pelnodexModComRecord.modDBComRecord
+Imports cspVarSetup.clsVarSetup
+Imports cspModCommon.modCommon
+Imports cspModCommon.modSPREAD
+Imports cspModComRecord.modDBComRecord
 Imports ConvenientLib.WithoutCrLg
 
 Imports DevComponents.DotNetBar.SuperGrid

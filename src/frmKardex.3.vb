@@ -1,10 +1,10 @@
 Imports FarPoint.Win.Spread.CellType
 Imports FarPoint.Win.Spread
 Imports ComPublic.ComFunction
-Imports pelnodexModels
-Imports pelnodexModels.Cs2002
-Imports pelnodexModCommon
-Imports pelnodexModComSpread
+Imports cspModels
+Imports cspModels.Cs2002
+Imports cspModCommon
+Imports cspModComSpread
 
 Partial Public Class frmKardex
     Inherits DevComponents.DotNetBar.OfficeForm

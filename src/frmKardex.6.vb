@@ -1,8 +1,8 @@
 Option Strict Off
 Option Explicit On
 
-Imports pelnodexModCommon
-Imports pelnodexModComSpread
+Imports cspModCommon
+Imports cspModComSpread
 
 Partial Public Class frmKardex
     Inherits DevComponents.DotNetBar.OfficeForm
@@ -426,7 +426,7 @@ Partial Public Class frmKardex
     Public Sub Read_Nurse(chk As String, nurseString1 As String, nurseString2 As String) Implements ComPublic.IPublicMainBy.Read_Nurse
         frmNurseRecord.CodeRecord2(chk, nurseString1, nurseString2)
     End Sub
-    Public Function Read_HistoryToNurse(ddR As pelnodexCalculateStructure.clsCalculateStructure.ddRecord) As Boolean Implements ComPublic.IPublicMainBy.Read_HistoryToNurse
+    Public Function Read_HistoryToNurse(ddR As cspCalculateStructure.clsCalculateStructure.ddRecord) As Boolean Implements ComPublic.IPublicMainBy.Read_HistoryToNurse
         ' History is never sent to the nursing record from this screen.
         Return False
     End Function

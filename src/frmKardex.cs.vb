@@ -1,10 +1,10 @@
-Imports pelnodexDrawPrint.modPrint
-Imports lannoLia.JyRepository
+Imports cspDrawPrint.modPrint
+Imports lannoLia.JyRepositoryP
 Imports DevExpress.XtraEditors
 Imports ComPublic.ComFunc
-Imports pelnodexControls
-Imports pelnodexModComSpread
-Imports pelnodexModCommon
+Imports cspControls
+Imports cspModComSpread
+Imports cspModCommon
 Imports FarPoint.Win.Spread
 
 Partial Public Class frmKardex
@@ -16,7 +16,7 @@ Partial Public Class frmKardex
     ''' Each loop keeps only the last row's values. When the data comes from nsTprQuery, which sorts
     ''' by date ascending, that is the latest day in the range.
     ''' </summary>
-    Private Sub NstprSprData_Respiration(PlusNum As Integer, nsTprData As IEnumerable(Of pelnodexModels.Cs2002.Nstpr))
+    Private Sub NstprSprData_Respiration(PlusNum As Integer, nsTprData As IEnumerable(Of cspModels.Cs2002.Nstpr))
         Dim CPRStart = "" '심폐소생 Start
         Dim CPREnd = "" '종결
         Dim OxyKeep = "" '현재 산소사용중
@@ -24,7 +24,7 @@ Partial Public Class frmKardex
         Dim Oxy = "" '산소
         Dim ArtiKeep = "" '인공호흡
         Dim ArtiOut = ""
-        For Each bs As pelnodexModels.Cs2002.Nstpr In nsTprData
+        For Each bs As cspModels.Cs2002.Nstpr In nsTprData
             CPRStart = bs.CPRStart
             CPREnd = bs.CPREnd
             OxyKeep = bs.OxygenKeep
@@ -50,11 +50,11 @@ Partial Public Class frmKardex
             If ArtiOut <> "" Then CellX(sv, PlusNum + 7, 2).Value = Format(Val(ArtiOut), "00:00")
         End With
     End Sub
-    Private Sub NstprSprData_SM(PlusNum As Integer, nsTprData As IEnumerable(Of pelnodexModels.Cs2002.Nstpr))
+    Private Sub NstprSprData_SM(PlusNum As Integer, nsTprData As IEnumerable(Of cspModels.Cs2002.Nstpr))
         ' Index 0 is never used; slots 1 to 3 map to rows PlusNum+1 to PlusNum+3. With no input
         ' rows the slots stay Nothing and the cells are cleared.
         Dim tpr(3) As String
-        For Each bs As pelnodexModels.Cs2002.Nstpr In nsTprData
+        For Each bs As cspModels.Cs2002.Nstpr In nsTprData
             tpr(1) = bs.Mixed1
             tpr(2) = bs.Mixed2
             tpr(3) = bs.Mixed3
@@ -66,9 +66,9 @@ Partial Public Class frmKardex
             Next
         End With
     End Sub
-    Private Sub NstprSprData_Fluid(PlusNum As Integer, nsTprData As IEnumerable(Of pelnodexModels.Cs2002.Nstpr))
+    Private Sub NstprSprData_Fluid(PlusNum As Integer, nsTprData As IEnumerable(Of cspModels.Cs2002.Nstpr))
         Dim tpr(3) As String
-        For Each bs As pelnodexModels.Cs2002.Nstpr In nsTprData
+        For Each bs As cspModels.Cs2002.Nstpr In nsTprData
             tpr(1) = bs.Fluid1
             tpr(2) = bs.Fluid2
             tpr(3) = bs.Fluid3
@@ -80,13 +80,13 @@ Partial Public Class frmKardex
             Next
         End With
     End Sub
-    Private Sub NstprSprData_InOut(PlusNum As Integer, nsTprData As IEnumerable(Of pelnodexModels.Cs2002.Nstpr))
+    Private Sub NstprSprData_InOut(PlusNum As Integer, nsTprData As IEnumerable(Of cspModels.Cs2002.Nstpr))
         ' Slots 1 to 3 go to columns 0 to 2 of each row. The totals are single values and go only
         ' in column 0.
         Dim Oral(3), Parenteral(3), Urine(3), Stool(3), Stooltimes(3), Drainage(3) As String
         Dim TIn = ""
         Dim TOut = ""
-        For Each bs As pelnodexModels.Cs2002.Nstpr In nsTprData
+        For Each bs As cspModels.Cs2002.Nstpr In nsTprData
             Oral(1) = bs.Oral1
             Oral(2) = bs.Oral2
             Oral(3) = bs.Oral3
@@ -124,10 +124,10 @@ Partial Public Class frmKardex
             Next
         End With
     End Sub
-    Private Sub NstprSprData_Insulin(PlusNum As Integer, nsTprData As IEnumerable(Of pelnodexModels.Cs2002.Nstpr))
+    Private Sub NstprSprData_Insulin(PlusNum As Integer, nsTprData As IEnumerable(Of cspModels.Cs2002.Nstpr))
         ' Slots 1 to 4 map to columns 0 to 3.
         Dim Tm(4), Insulin(4), Ninsulin(4) As String
-        For Each bs As pelnodexModels.Cs2002.Nstpr In nsTprData
+        For Each bs As cspModels.Cs2002.Nstpr In nsTprData
             Tm(1) = bs.InsulinTime1
             Tm(2) = bs.InsulinTime2
             Tm(3) = bs.InsulinTime3
@@ -156,9 +156,9 @@ Partial Public Class frmKardex
             Next
         End With
     End Sub
-    Private Sub NstprSprData_Glucose(PlusNum As Integer, nsTprData As IEnumerable(Of pelnodexModels.Cs2002.Nstpr))
+    Private Sub NstprSprData_Glucose(PlusNum As Integer, nsTprData As IEnumerable(Of cspModels.Cs2002.Nstpr))
         Dim Tm(4), Glucose(4) As String
-        For Each bs As pelnodexModels.Cs2002.Nstpr In nsTprData
+        For Each bs As cspModels.Cs2002.Nstpr In nsTprData
             Tm(1) = bs.GlucoseTime1
             Tm(2) = bs.GlucoseTime2
             Tm(3) = bs.GlucoseTime3
@@ -178,7 +178,7 @@ Partial Public Class frmKardex
             Next
         End With
     End Sub
-    Private Sub NstprSprData_Meal(PlusNum As Integer, nsTprData As IEnumerable(Of pelnodexModels.Cs2002.Nstpr))
+    Private Sub NstprSprData_Meal(PlusNum As Integer, nsTprData As IEnumerable(Of cspModels.Cs2002.Nstpr))
         Dim Breakfast(3), Lunch(3), Dinner(3), Tube(3), Tubefeeding(3), ymd As String
         With spr식이임상관찰
             ' With no rows the sheet is not touched at all. Count may enumerate the sequence once
@@ -186,7 +186,7 @@ Partial Public Class frmKardex
             If nsTprData.Count = 0 Then
                 Return
             End If
-            For Each bs As pelnodexModels.Cs2002.Nstpr In nsTprData
+            For Each bs As cspModels.Cs2002.Nstpr In nsTprData
                 Breakfast(1) = bs.Breakfast1
                 Breakfast(2) = bs.Breakfast2
                 Breakfast(3) = bs.Breakfast3
@@ -284,7 +284,7 @@ Partial Public Class frmKardex
     End Sub
 
 
-    Private Function nsTprQuery(kR As KardexRec) As IEnumerable(Of pelnodexModels.Cs2002.Nstpr)
+    Private Function nsTprQuery(kR As KardexRec) As IEnumerable(Of cspModels.Cs2002.Nstpr)
         Dim Sql As String
         Dim strChart = kR.Chart
         Dim strYmd = kR.Ymd
@@ -298,7 +298,7 @@ Partial Public Class frmKardex
              AND ntpr_ymd <= @Ymd
              AND ntpr_ymd >= @Prevymd
              ORDER BY ntpr_ymd ASC "
-        Return DpQuery(Of pelnodexModels.Cs2002.Nstpr)(myCon, Sql, New With {.Chart = strChart, .Ymd = strYmd, .Prevymd = strYmd2}, "cs2002")
+        Return DpQuery(Of cspModels.Cs2002.Nstpr)(myCon, Sql, New With {.Chart = strChart, .Ymd = strYmd, .Prevymd = strYmd2}, "cs2002")
     End Function
 
     ''' <summary>

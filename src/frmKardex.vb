@@ -5,7 +5,7 @@ Imports ComPublic
 Imports DevComponents.DotNetBar
 Imports ComBase
 Imports FarPoint.Win.Spread.Model
-Imports pelnodexModComSpread
+Imports cspModComSpread
 Imports System.ComponentModel
 Imports FarPoint.Win.Spread
 Imports DevExpress.XtraPrinting
@@ -32,7 +32,7 @@ Partial Public Class frmKardex
     Private WithEvents Label3 As System.Windows.Forms.Label
     Private WithEvents Label2 As System.Windows.Forms.Label
     Private WithEvents Label1 As System.Windows.Forms.Label
-    Private WithEvents fontCtrH As pelnodexControls.userFontController
+    Private WithEvents fontCtrH As cspControls.userFontController
     Private WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Private WithEvents Panel3 As System.Windows.Forms.Panel
     Private WithEvents Splitter6 As System.Windows.Forms.Splitter
@@ -75,7 +75,7 @@ Partial Public Class frmKardex
     Private WithEvents Panel4 As Panel
     Private WithEvents Panel2 As Panel
     Private WithEvents txtBigo As DevComponents.DotNetBar.Controls.RichTextBoxEx
-    Private WithEvents fontCtrB As pelnodexControls.userFontController
+    Private WithEvents fontCtrB As cspControls.userFontController
     Private WithEvents LabelX3 As DevComponents.DotNetBar.LabelX
     Private WithEvents Splitter7 As Splitter
     Private WithEvents pnlBigo As Panel
@@ -87,7 +87,7 @@ Partial Public Class frmKardex
     Private WithEvents Panel7 As Panel
     Private WithEvents Panel8 As Panel
     Private WithEvents txtBigo2 As DevComponents.DotNetBar.Controls.RichTextBoxEx
-    Private WithEvents fontCtrB2 As pelnodexControls.userFontController
+    Private WithEvents fontCtrB2 As cspControls.userFontController
     Private WithEvents LabelX4 As DevComponents.DotNetBar.LabelX
     Private WithEvents Splitter9 As Splitter
     Private WithEvents Panel9 As Panel
@@ -118,7 +118,7 @@ Partial Public Class frmKardex
 	''' <summary>
 	''' Public, so code outside the assembly can replace this value at any time.
 	''' </summary>
-	Public mUsrR As pelnodexVarSetup.clsVarSetup.userRecord
+	Public mUsrR As cspVarSetup.clsVarSetup.userRecord
 	''' <summary>
 	''' As a Friend field, this can be set by any code in the assembly, not only by this form.
 	''' </summary>

@@ -1,4 +1,4 @@
-Imports pelnodexModCommon.modCommon
+Imports cspModCommon.modCommon
 
 Public Class frmKardexHistory
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click

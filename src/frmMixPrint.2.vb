@@ -57,7 +57,7 @@ Partial Public Class frmMixPrint
         ' Windows Form 디자이너에서 이 호출이 필요합니다.
         InitializeComponent()
 
-        pelnodexModComSpread.modComSpread.SpreadSetCursor(Me)
+        cspModComSpread.modComSpread.SpreadSetCursor(Me)
 
         ChkCell = New FarPoint.Win.Spread.CellType.CheckBoxCellType
         imgCell = New FarPoint.Win.Spread.CellType.ImageCellType
@@ -77,7 +77,7 @@ Partial Public Class frmMixPrint
         JinchalComboset()
         BDComboSet()
 
-        ToyakLocal = pelnodexModCommon.modCommon.clientSetupRead("0002", "99")
+        ToyakLocal = cspModCommon.modCommon.clientSetupRead("0002", "99")
         ToyakMethod = "N"
 
         If Trim(ToyakLocal) <> "" Then
@@ -102,7 +102,7 @@ Partial Public Class frmMixPrint
         ' clinic combo is set to that code and name and then locked.
         If Trim(CurrentUser.Bu) = "11" And Trim(CurrentUser.Jinchal) <> "00" Then
             With cmbBD
-                .Text = CurrentUser.Jinchal & " " & pelnodexModCommon.modCommon.bsBaseNameSeek("1", CurrentUser.Jinchal)
+                .Text = CurrentUser.Jinchal & " " & cspModCommon.modCommon.bsBaseNameSeek("1", CurrentUser.Jinchal)
                 .Enabled = False
             End With
         End If
@@ -122,11 +122,11 @@ Partial Public Class frmMixPrint
 
         ' Hanbang decides the database: JinryoDir for the regular screen and MisDir for 한방.
         If Hanbang = False Then
-            DBNAME = pelnodexModCommon.modCommon.WSREC.JinryoDir
+            DBNAME = cspModCommon.modCommon.WSREC.JinryoDir
             If Trim(VisitKind) = "1" Then
-                Me.Text = $"(입원)바코드출력 [{CurrentUser.ID}-{CurrentUser.Name}({pelnodexModCommon.modCommon.buCodeNameSeek(pelnodexModCommon.modCommon.myCon, CurrentUser.Bu)})]"
+                Me.Text = $"(입원)바코드출력 [{CurrentUser.ID}-{CurrentUser.Name}({cspModCommon.modCommon.buCodeNameSeek(cspModCommon.modCommon.myCon, CurrentUser.Bu)})]"
             Else
-                Me.Text = $"(외래)바코드출력 [{CurrentUser.ID}-{CurrentUser.Name}({pelnodexModCommon.modCommon.buCodeNameSeek(pelnodexModCommon.modCommon.myCon, CurrentUser.Bu)})]"
+                Me.Text = $"(외래)바코드출력 [{CurrentUser.ID}-{CurrentUser.Name}({cspModCommon.modCommon.buCodeNameSeek(cspModCommon.modCommon.myCon, CurrentUser.Bu)})]"
                 ' On the outpatient screen the clinic combo is locked, even when it was not pinned
                 ' above.
                 cmbBD.Enabled = False
@@ -134,7 +134,7 @@ Partial Public Class frmMixPrint
             pnlTop.Text = "부서별 바코드출력"
             tabi첩약.Visible = False
         Else
-            DBNAME = pelnodexModCommon.modCommon.WSREC.MisDir
+            DBNAME = cspModCommon.modCommon.WSREC.MisDir
             ' In 한방 mode only the 첩약 tab is shown. Its sheet is picked by name, so the sheet must
             ' be named "첩약".
             stabList.SelectedTab = tabi첩약

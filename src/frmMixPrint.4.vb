@@ -1,8 +1,8 @@
 Imports ComPublic
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModCommon.clsJiwon
-Imports pelnodexModComRecord.modComRecord
-Imports pelnodexModels
+Imports cspModCommon.modCommon
+Imports cspModCommon.clsJiwon
+Imports cspModComRecord.modComRecord
+Imports cspModels
 Imports FarPoint.Win
 
 Partial Public Class frmMixPrint
@@ -55,7 +55,7 @@ Partial Public Class frmMixPrint
             Dim lilto As String = CStr(dr("jy_lilto"))
             Dim inRow As Integer = row
 
-            Dim status As Cs2002.Printstatus = pelnodexModCommon.PrintstatusRepository.Find(Ymd, CLng(jyAuto), CurrentUser.Bu, "")
+            Dim status As Cs2002.Printstatus = cspModCommon.PrintstatusRepository.Find(Ymd, CLng(jyAuto), CurrentUser.Bu, "")
             Dim printed As Boolean = False
             Dim chk As String
             If status IsNot Nothing Then
@@ -157,7 +157,7 @@ Partial Public Class frmMixPrint
                 haesu = CInt(dr("jy_haesu"))
                 lilto = CInt(dr("jy_lilto"))
 
-                Dim status As Cs2002.Printstatus = pelnodexModCommon.PrintstatusRepository.Find(Ymd, CLng(jyAuto), CurrentUser.Bu, "")
+                Dim status As Cs2002.Printstatus = cspModCommon.PrintstatusRepository.Find(Ymd, CLng(jyAuto), CurrentUser.Bu, "")
                 Dim printed As Boolean = False
                 Dim chk As String
                 If status IsNot Nothing Then

@@ -5,8 +5,8 @@ Imports FarPoint.Win.Spread
 Imports FarPoint.Win
 Imports System.Drawing.Printing
 Imports DevComponents.DotNetBar
-Imports pelnodexModCommon
-Imports pelnodexModComSpread
+Imports cspModCommon
+Imports cspModComSpread
 
 Partial Public Class frmMixPrint
     Inherits DevComponents.DotNetBar.OfficeForm

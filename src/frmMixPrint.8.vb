@@ -1,14 +1,14 @@
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
 Imports MySql.Data.MySqlClient
-Imports pelnodexControls
-Imports pelnodexCalculateStructure
-Imports pelnodexModComRecord
-Imports pelnodexModCommon
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModComSpread
-Imports pelnodexModels
-Imports pelnodexDrawPrint
+Imports cspControls
+Imports cspCalculateStructure
+Imports cspModComRecord
+Imports cspModCommon
+Imports cspModCommon.modCommon
+Imports cspModComSpread
+Imports cspModels
+Imports cspDrawPrint
 Imports lannoLia.modEMRWardRecord
 Partial Public Class frmMixPrint
     Inherits DevComponents.DotNetBar.OfficeForm

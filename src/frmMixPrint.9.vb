@@ -1,14 +1,14 @@
 Imports System.Data.OleDb
 Imports MySql.Data.MySqlClient
-Imports pelnodexModCommon
-Imports pelnodexModCommon.clsJiwon
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModComRecord.modJeguptb
-Imports pelnodexModComSpread.modComSpread
-Imports pelnodexVarSetup
-Imports pelnodexModels
-Imports pelnodexModels.Cs2002
-Imports pelnodexModels.Cs2002.Models
+Imports cspModCommon
+Imports cspModCommon.clsJiwon
+Imports cspModCommon.modCommon
+Imports cspModComRecord.modJeguptb
+Imports cspModComSpread.modComSpread
+Imports cspVarSetup
+Imports cspModels
+Imports cspModels.Cs2002
+Imports cspModels.Cs2002.Models
 
 Partial Public Class frmMixPrint
     Inherits DevComponents.DotNetBar.OfficeForm

@@ -65,7 +65,7 @@ Partial Public Class frmMixPrint
     Friend WithEvents cmbMok As DevExpress.XtraEditors.ComboBoxEdit
 
     Public VisitKind As String
-    Public CurrentUser As pelnodexVarSetup.clsVarSetup.userRecord
+    Public CurrentUser As cspVarSetup.clsVarSetup.userRecord
 
     Private ToyakLocal As String
     Private ToyakMethod As String

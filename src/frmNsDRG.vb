@@ -1,5 +1,5 @@
 Imports System.Windows.Forms
-Imports pelnodexModCommon.modCommon
+Imports cspModCommon.modCommon
 Imports DevComponents.DotNetBar.Controls
 
 ''' <summary>
@@ -7,7 +7,7 @@ Imports DevComponents.DotNetBar.Controls
 ''' nsdrg rows after the chart number is resolved.
 ''' </summary>
 Public Class frmNsDRG
-    Friend mUsrR As pelnodexVarSetup.clsVarSetup.userRecord
+    Friend mUsrR As cspVarSetup.clsVarSetup.userRecord
 
     Public Sub New()
         ' 이 호출은 디자이너에 필요합니다.

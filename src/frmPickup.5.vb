@@ -1,15 +1,15 @@
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.Model
-Imports pelnodexVarSetup
-Imports pelnodexModels.Jinryo
+Imports cspVarSetup
+Imports cspModels.Jinryo
 Imports System.ComponentModel.DataAnnotations
-Imports pelnodexModCommon.clsCalcModule
+Imports cspModCommon.clsCalcModule
 Imports System.ComponentModel.DataAnnotations.Schema
-Imports pelnodexModComRecord.clsRecord
-Imports pelnodexModCommon.modCommon
-Imports pelnodexModComSpread.modComSpread
-Imports pelnodexModCommon.SysBase
-Imports pelnodexModCommon.csForm
+Imports cspModComRecord.clsRecord
+Imports cspModCommon.modCommon
+Imports cspModComSpread.modComSpread
+Imports cspModCommon.SysBase
+Imports cspModCommon.csForm
 Imports ConvenientLib
 Imports System.Drawing.Drawing2D
 Imports GrapeCity.Win.PluginInputMan
@@ -73,7 +73,7 @@ Partial Public Class frmPickup
         End With
     End Sub
     Private Sub cmbSil_s_Enter(sender As Object, e As EventArgs) Handles cmbSil_e.Enter, cmbSil_s.Enter
-        clsEMRWardRecode.ComboSet_Sil(CType(sender, DevComponents.DotNetBar.Controls.ComboBoxEx), CStr(pelnodexModCommon.csCombo.SelectedValue(cmbWard, 0)), CStr(pelnodexModCommon.csCombo.SelectedValue(cmbWard2, 0)))
+        clsEMRWardRecode.ComboSet_Sil(CType(sender, DevComponents.DotNetBar.Controls.ComboBoxEx), CStr(cspModCommon.csCombo.SelectedValue(cmbWard, 0)), CStr(cspModCommon.csCombo.SelectedValue(cmbWard2, 0)))
     End Sub
 #End Region
 

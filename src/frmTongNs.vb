@@ -3,10 +3,10 @@ Imports FarPoint.Win
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.Model
 Imports MySql.Data.MySqlClient
-Imports pelnodexModCommon
+Imports cspModCommon
 
 Public Class frmTongNs
-    Public mUsrR As pelnodexVarSetup.clsVarSetup.userRecord
+    Public mUsrR As cspVarSetup.clsVarSetup.userRecord
     Public Hanbang As Boolean = False   '한방여부
 
     Private DBNAME As String = ""

@@ -8,7 +8,7 @@ Public Interface IIbteyNsRecord
     ''' These properties are read-write, so a controller can set the user, date and record on the
     ''' screen.
     ''' </summary>
-    Property CurrentUser As pelnodexVarSetup.clsVarSetup.userRecord
+    Property CurrentUser As cspVarSetup.clsVarSetup.userRecord
     Property MainDate As Date
     Property CurrentRecord As Model.입퇴원간호기록지.IbteModel
     ''' <summary>
@@ -23,12 +23,12 @@ Public Interface IIbteyNsRecord
     Sub Clear()
 
     '''<summary>데이타 화면 출력</summary>
-    Sub ViewData(ibte As Model.입퇴원간호기록지.IbteModel, it As pelnodexModCommon.ItModel, ich As pelnodexModCommon.IchModel, bsh As pelnodexModCommon.BshModel, wj As pelnodexModCommon.WjModel, ins As pelnodexModCommon.InsModel)
+    Sub ViewData(ibte As Model.입퇴원간호기록지.IbteModel, it As cspModCommon.ItModel, ich As cspModCommon.IchModel, bsh As cspModCommon.BshModel, wj As cspModCommon.WjModel, ins As cspModCommon.InsModel)
 
     ''' <summary>
     ''' Returns an InsModel from the screen, the same type ViewData takes as input.
     ''' </summary>
-    Function GetInsModel() As pelnodexModCommon.InsModel
+    Function GetInsModel() As cspModCommon.InsModel
 End Interface
 #End Region
 End Namespace
