@@ -6,7 +6,7 @@ Imports cspVarSetup.clsVarSetup
 Partial Public Class WardRecordForm
     Inherits DevComponents.DotNetBar.OfficeForm
 
-    Private Sub frmNsNH_Load(sender As System.Object, e As System.EventArgs)
+    Private Sub frmNsNH_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
 
         If Trim(CurrentUser.Bu) = "11" Then

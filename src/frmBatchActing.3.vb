@@ -361,11 +361,6 @@ Partial Public Class frmBatchActing
         Msg("병동별 Acting기록 저장을 완료하였습니다.!!")
     End Sub
 
-    Private Shared Function SqlText(ByVal value As String) As String
-        If value Is Nothing Then Return ""
-        Return value.Replace("\", "\\").Replace("'", "''")
-    End Function
-
 #End Region
 
 End Class

@@ -421,7 +421,7 @@ Partial Public Class frmBatchActing
         End With
     End Sub
 
-    Private Sub dt_sYmd_Leave(sender As Object, e As EventArgs) Handles dt_sYmd.Leave
+    Private Sub dt_sYmd_Leave(sender As Object, e As EventArgs) Handles ActingDate.Leave
         ComboTimeSet()
     End Sub
 

@@ -29,8 +29,6 @@ Partial Public Class frmEMRWardRecord
         End Set
     End Property
     Public Schedule As Date
-    Public Hanbang As Boolean = False
-    Public Weibgu As String = "1"
     Public EMRSignAuto As String = ""
     Public CalYmd As String = "" '20230216 화면처음 호칭시 날짜 셋팅
 

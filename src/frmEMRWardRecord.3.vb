@@ -7,7 +7,7 @@ Partial Public Class frmEMRWardRecord
 	Implements ComPublic.IPublicMainBy
 	Implements ComPublic.IPublicMainSchedule
 
-	Public Sub Environment_Setting() Implements ComPublic.PublicMainScheduleLink.Environment_Setting
+	Public Sub Environment_Setting()
 
 
 		' Hosts a user control in a panel. When the flag is set, the control gets a back-reference

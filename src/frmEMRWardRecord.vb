@@ -3,8 +3,6 @@ Option Explicit On
 Imports System.ComponentModel.Design.ObjectSelectorEditor
 Imports System.Security.Permissions
 Imports ComPublic
-Imports ComPublic.IPublicMainBy
-Imports ComPublic.IPublicMainSchedule
 Imports ComPublic.clsPublic
 Imports ComPublic.clsPublicPatientBatchInfo
 
@@ -12,20 +10,12 @@ Partial Public Class frmEMRWardRecord
     Implements IPublicMainBy, IPublicMainSchedule
     Public mUsrR As cspVarSetup.clsVarSetup.userRecord
     Public SAUP As String
-    Structure GanhoRec
-        Dim CryptNo, SifrNo(), ACRead As String
-    End Structure
-    ''' <summary>
-    ''' Implements IPublicMainSchedule, so code that holds this form only through that interface can
-    ''' set or read this date.
-    ''' </summary>
-    Public Property Schedule As Date Implements IPublicMainSchedule.Schedule
     ''' <summary>
     ''' Hanbang and Weibgu fulfil IPublicMainBy, so their names and types must stay matched to that
     ''' interface.
     ''' </summary>
-    Public Property Hanbang As Boolean Implements IPublicMainBy.Hanbang
-    Public Property Weibgu As String Implements IPublicMainBy.Weibgu
+    Public Property Hanbang As Boolean = False Implements IPublicMainBy.Hanbang
+    Public Property Weibgu As String = "1" Implements IPublicMainBy.Weibgu
     Public Gan As GanhoRec
     Public EMRSIGN As Integer
     Public EMRSignFile As String

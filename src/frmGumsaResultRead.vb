@@ -18,7 +18,7 @@ Public Class frmGumsaResultRead
     Private ReadOnly Property Saup As String
         Get
             Saup = ""
-            Dim [iS] As String = Left(cmbSaup.Text, 2)
+            Dim [iS] As String = Strings.Left(cmbSaup.Text, 2)
             ' Only a numeric prefix from 1 to 4 is accepted. "03 ..." gives "03", while "05 ..."
             ' or non-numeric text falls back to "01".
             Saup = If(Val([iS]) > 0 And Val([iS]) < 5, [iS], "01")
@@ -76,11 +76,11 @@ Public Class frmGumsaResultRead
         Dim EndDate As Date = dtiEym.Value()
         Dim StartDate As Date = dtiSym.Value
         Dim ProcDate As Date = StartDate
-        Dim sJinchal As String = Left(cmbJinchal.Text, 2)
+        Dim sJinchal As String = Strings.Left(cmbJinchal.Text, 2)
         ' Text whose first two characters are below 1, such as "00" or non-numeric text, means no
         ' room filter.
         If Val(sJinchal) < 1 Then sJinchal = ""
-        Dim sWard As String = Left(cmbWard.Text, 2)
+        Dim sWard As String = Strings.Left(cmbWard.Text, 2)
         If Val(sWard) < 1 Then sWard = ""
         Dim swBsCode As String = stationSeek(sWard)
         Dim sChart As String = Val(txtChart.Text)
@@ -192,7 +192,7 @@ Finded:
                     Dim suName As String = Trim(r.Item("wj_suname") & "")
                     Dim sex As String = Trim(r.Item("wj_sex") & "")
                     Dim sBirthday As String = Trim(r.Item("wj_birthday") & "")
-                    Dim iAge As Integer = Val(Left(AgeCalculate(Ymd, sBirthday), 3))
+                    Dim iAge As Integer = Val(Strings.Left(AgeCalculate(Ymd, sBirthday), 3))
                     Dim bsDiv As String = Trim(r.Item("ycode") & "")
                     Dim bsCode As String = Trim(r.Item("bsCode") & "")
 
@@ -245,7 +245,7 @@ Finded:
         ' A 9-digit numeric code splits 3/4/2, so "101020301" becomes "101/0203/01". Anything else
         ' gets the fallback text.
         If bsCode.Length = 9 And IsNumeric(bsCode) = True Then
-            Return Left(bsCode, 3) & "/" & Mid(bsCode, 4, 4) & "/" & Mid(bsCode, 8, 2)
+            Return Strings.Left(bsCode, 3) & "/" & Mid(bsCode, 4, 4) & "/" & Mid(bsCode, 8, 2)
         Else
             Return Unregistered_Text
         End If
@@ -255,9 +255,9 @@ Finded:
                                 Weibgu As String, Yuhyung As String,
                                 Jinchal As String, ysCode As String,
                                 ByRef Values As String, ByRef Jungsang As String) As Boolean
-        Dim cTable As String = "ch" & Left(Ymd, 6)
+        Dim cTable As String = "ch" & Strings.Left(Ymd, 6)
         If TableExists(WSREC.DBDir, cTable) = False Then Return False
-        Dim lTable As String = "la" & Left(Ymd, 6)
+        Dim lTable As String = "la" & Strings.Left(Ymd, 6)
         If TableExists(WSREC.DBDir, lTable) = False Then Return False
 
         Dim suf As Boolean = False

@@ -280,7 +280,7 @@ Partial Public Class frmIbteyNsRecord
     ''' </summary>
     Sub Clear() Implements Controller.입퇴원간호기록지.IIbteyNsRecord.Clear
         ' Drops the held record along with the on-screen values.
-        IbTe = Nothing
+        CurrentRecord = Nothing
 
         txt_chart.Text = ""
         txt_suName.Text = ""

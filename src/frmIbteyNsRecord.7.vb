@@ -32,22 +32,22 @@ Partial Public Class frmIbteyNsRecord
 
         '******************************* Public 값으로 선별된 값을 Nsrec 으로 다시 불러오기 ***************************
         If txt_chart.Text <> "" Then
-            ' An empty chart box leaves Ns.Chart as it was, so the query then runs for the
+            ' An empty chart box leaves NursingRecordData.Chart as it was, so the query then runs for the
             ' previously loaded chart.
-            Ns.Chart = txt_chart.Text
+            NursingRecordData.Chart = txt_chart.Text
         End If
         If dti입원일자.Value.ToString("yyyyMMdd") <> "" Then
             ' ins_ibymd is matched as eight-digit yyyyMMdd text with no separators, so stored
             ' values in any other form never match.
-            Ns.Ibymd = Replace(dti입원일자.Value.ToString("yyyyMMdd"), "-", "")
+            NursingRecordData.Ibymd = Replace(dti입원일자.Value.ToString("yyyyMMdd"), "-", "")
         End If
 
         Dim Sql As String
         Sql = " SELECT * from ins "
         ' Backslashes are doubled before quotes are doubled so that both reach MySQL as literal
         ' characters: chart a\'b is sent as 'a\\''b', which the server reads back as a\'b.
-        Sql = Sql & " WHERE ins_chart = '" & Replace(Replace(Ns.Chart, "\", "\\"), "'", "''") & "'"
-        Sql = Sql & " AND ins_ibymd = '" & Ns.Ibymd & "'"
+        Sql = Sql & " WHERE ins_chart = '" & Replace(Replace(NursingRecordData.Chart, "\", "\\"), "'", "''") & "'"
+        Sql = Sql & " AND ins_ibymd = '" & NursingRecordData.Ibymd & "'"
 
         Dim dt As DataTable
         dt = cspModCommon.modCommon.My_SELECT(modCommon.myCon, Sql, WSREC.DBDir)
@@ -58,22 +58,22 @@ Partial Public Class frmIbteyNsRecord
 
             ' Every listed column must be non-NULL: Trim takes a String, and converting a DBNull
             ' item to String raises InvalidCastException, leaving Ns only partly filled.
-            Ns.Sex = Trim(dt.Rows(0).Item("ins_sex"))
-            Ns.Nai = Trim(dt.Rows(0).Item("ins_nai"))      : Ns.Suname = Trim(dt.Rows(0).Item("ins_suname"))    : Ns.Marry = Trim(dt.Rows(0).Item("ins_marry"))
-            Ns.Edu = Trim(dt.Rows(0).Item("ins_edu"))    : Ns.Ibkyung = Trim(dt.Rows(0).Item("ins_ibkyung"))      : Ns.Ibtahos = Trim(dt.Rows(0).Item("ins_ibtahos"))      : Ns.Webufilm = Trim(dt.Rows(0).Item("ins_webufilm"))
-            Ns.Ibbang = Trim(dt.Rows(0).Item("ins_ibbang"))      : Ns.Balymd = Trim(dt.Rows(0).Item("ins_balymd"))      : Ns.Jujung = Trim(dt.Rows(0).Item("ins_jujung"))      : Ns.Tuyak = Trim(dt.Rows(0).Item("ins_tuyak"))
-            Ns.Tuyakjong = Trim(dt.Rows(0).Item("ins_tuyakjong"))      : Ns.Kwa = Trim(dt.Rows(0).Item("ins_kwa"))       : Ns.Family = Trim(dt.Rows(0).Item("ins_family"))      : Ns.Familykwa = Trim(dt.Rows(0).Item("ins_familykwa"))
-            Ns.Allergy = Trim(dt.Rows(0).Item("ins_allergy"))      : Ns.Besul = Trim(dt.Rows(0).Item("ins_besul"))    : Ns.Besulbojo = Trim(dt.Rows(0).Item("ins_besulbojo"))       : Ns.Lastbesul = Trim(dt.Rows(0).Item("ins_lastbesul"))     : Ns.Benyo = Trim(dt.Rows(0).Item("ins_benyo"))
-            Ns.Benyofr = Trim(dt.Rows(0).Item("ins_benyofr"))      : Ns.Sleep = Trim(dt.Rows(0).Item("ins_sleep"))     : Ns.Sleepbojo = Trim(dt.Rows(0).Item("ins_sleepbojo"))      : Ns.Sikdan = Trim(dt.Rows(0).Item("ins_sikdan"))
-            Ns.Sikdanymd = Trim(dt.Rows(0).Item("ins_sikdanymd"))      : Ns.Drink = Trim(dt.Rows(0).Item("ins_drink"))     : Ns.Drinksu = Trim(dt.Rows(0).Item("ins_drinksu"))      : Ns.Smoke = Trim(dt.Rows(0).Item("ins_smoke"))
-            Ns.Smokesu = Trim(dt.Rows(0).Item("ins_smokesu"))      : Ns.Hyulab = Trim(dt.Rows(0).Item("ins_hyulab"))     : Ns.Mekbak = Trim(dt.Rows(0).Item("ins_mekbak"))      : Ns.Hohb = Trim(dt.Rows(0).Item("ins_hohb"))
-            Ns.Cheon = Trim(dt.Rows(0).Item("ins_cheon"))      : Ns.Height = Trim(dt.Rows(0).Item("ins_height"))    : Ns.Weight = Trim(dt.Rows(0).Item("ins_weight"))       : Ns.Youngyang = Trim(dt.Rows(0).Item("ins_youngyang"))
-            Ns.Usik = Trim(dt.Rows(0).Item("ins_usik"))      : Ns.Sojang = Trim(dt.Rows(0).Item("ins_sojang"))      : Ns.Sojangkita = Trim(dt.Rows(0).Item("ins_sojangkita"))       : Ns.Hojang = Trim(dt.Rows(0).Item("ins_hojang"))
-            Ns.Hojangkita = Trim(dt.Rows(0).Item("ins_hojangkita"))      : Ns.Mabi = Trim(dt.Rows(0).Item("ins_mabi"))      : Ns.Hbumwi = Trim(dt.Rows(0).Item("ins_hbumwi"))      : Ns.Bogigu = Trim(dt.Rows(0).Item("ins_bogigu"))
-            Ns.Bogigukita = Trim(dt.Rows(0).Item("ins_bogigukita"))      : Ns.Yokchang = Trim(dt.Rows(0).Item("ins_yokchang"))      : Ns.Yokchangbu = Trim(dt.Rows(0).Item("ins_yokchangbu"))      : Ns.Yokchangc = Trim(dt.Rows(0).Item("ins_yokchangc"))
+            NursingRecordData.Sex = Trim(dt.Rows(0).Item("ins_sex"))
+            NursingRecordData.Nai = Trim(dt.Rows(0).Item("ins_nai"))      : NursingRecordData.Suname = Trim(dt.Rows(0).Item("ins_suname"))    : NursingRecordData.Marry = Trim(dt.Rows(0).Item("ins_marry"))
+            NursingRecordData.Edu = Trim(dt.Rows(0).Item("ins_edu"))    : NursingRecordData.Ibkyung = Trim(dt.Rows(0).Item("ins_ibkyung"))      : NursingRecordData.Ibtahos = Trim(dt.Rows(0).Item("ins_ibtahos"))      : NursingRecordData.Webufilm = Trim(dt.Rows(0).Item("ins_webufilm"))
+            NursingRecordData.Ibbang = Trim(dt.Rows(0).Item("ins_ibbang"))      : NursingRecordData.Balymd = Trim(dt.Rows(0).Item("ins_balymd"))      : NursingRecordData.Jujung = Trim(dt.Rows(0).Item("ins_jujung"))      : NursingRecordData.Tuyak = Trim(dt.Rows(0).Item("ins_tuyak"))
+            NursingRecordData.Tuyakjong = Trim(dt.Rows(0).Item("ins_tuyakjong"))      : NursingRecordData.Kwa = Trim(dt.Rows(0).Item("ins_kwa"))       : NursingRecordData.Family = Trim(dt.Rows(0).Item("ins_family"))      : NursingRecordData.Familykwa = Trim(dt.Rows(0).Item("ins_familykwa"))
+            NursingRecordData.Allergy = Trim(dt.Rows(0).Item("ins_allergy"))      : NursingRecordData.Besul = Trim(dt.Rows(0).Item("ins_besul"))    : NursingRecordData.Besulbojo = Trim(dt.Rows(0).Item("ins_besulbojo"))       : NursingRecordData.Lastbesul = Trim(dt.Rows(0).Item("ins_lastbesul"))     : NursingRecordData.Benyo = Trim(dt.Rows(0).Item("ins_benyo"))
+            NursingRecordData.Benyofr = Trim(dt.Rows(0).Item("ins_benyofr"))      : NursingRecordData.Sleep = Trim(dt.Rows(0).Item("ins_sleep"))     : NursingRecordData.Sleepbojo = Trim(dt.Rows(0).Item("ins_sleepbojo"))      : NursingRecordData.Sikdan = Trim(dt.Rows(0).Item("ins_sikdan"))
+            NursingRecordData.Sikdanymd = Trim(dt.Rows(0).Item("ins_sikdanymd"))      : NursingRecordData.Drink = Trim(dt.Rows(0).Item("ins_drink"))     : NursingRecordData.Drinksu = Trim(dt.Rows(0).Item("ins_drinksu"))      : NursingRecordData.Smoke = Trim(dt.Rows(0).Item("ins_smoke"))
+            NursingRecordData.Smokesu = Trim(dt.Rows(0).Item("ins_smokesu"))      : NursingRecordData.Hyulab = Trim(dt.Rows(0).Item("ins_hyulab"))     : NursingRecordData.Mekbak = Trim(dt.Rows(0).Item("ins_mekbak"))      : NursingRecordData.Hohb = Trim(dt.Rows(0).Item("ins_hohb"))
+            NursingRecordData.Cheon = Trim(dt.Rows(0).Item("ins_cheon"))      : NursingRecordData.Height = Trim(dt.Rows(0).Item("ins_height"))    : NursingRecordData.Weight = Trim(dt.Rows(0).Item("ins_weight"))       : NursingRecordData.Youngyang = Trim(dt.Rows(0).Item("ins_youngyang"))
+            NursingRecordData.Usik = Trim(dt.Rows(0).Item("ins_usik"))      : NursingRecordData.Sojang = Trim(dt.Rows(0).Item("ins_sojang"))      : NursingRecordData.Sojangkita = Trim(dt.Rows(0).Item("ins_sojangkita"))       : NursingRecordData.Hojang = Trim(dt.Rows(0).Item("ins_hojang"))
+            NursingRecordData.Hojangkita = Trim(dt.Rows(0).Item("ins_hojangkita"))      : NursingRecordData.Mabi = Trim(dt.Rows(0).Item("ins_mabi"))      : NursingRecordData.Hbumwi = Trim(dt.Rows(0).Item("ins_hbumwi"))      : NursingRecordData.Bogigu = Trim(dt.Rows(0).Item("ins_bogigu"))
+            NursingRecordData.Bogigukita = Trim(dt.Rows(0).Item("ins_bogigukita"))      : NursingRecordData.Yokchang = Trim(dt.Rows(0).Item("ins_yokchang"))      : NursingRecordData.Yokchangbu = Trim(dt.Rows(0).Item("ins_yokchangbu"))      : NursingRecordData.Yokchangc = Trim(dt.Rows(0).Item("ins_yokchangc"))
             ' The three free-text fields come from the generic columns ins_etc1, ins_etc2 and
             ' ins_etc3, in that order.
-            Ns.Anjun = Trim(dt.Rows(0).Item("ins_anjun"))    : Ns.Anjunkita = Trim(dt.Rows(0).Item("ins_anjunkita"))     : Ns.Histext = Trim(dt.Rows(0).Item("ins_etc1"))     : Ns.Altext = Trim(dt.Rows(0).Item("ins_etc2"))      : Ns.Mabitext = Trim(dt.Rows(0).Item("ins_etc3"))
+            NursingRecordData.Anjun = Trim(dt.Rows(0).Item("ins_anjun"))    : NursingRecordData.Anjunkita = Trim(dt.Rows(0).Item("ins_anjunkita"))     : NursingRecordData.Histext = Trim(dt.Rows(0).Item("ins_etc1"))     : NursingRecordData.Altext = Trim(dt.Rows(0).Item("ins_etc2"))      : NursingRecordData.Mabitext = Trim(dt.Rows(0).Item("ins_etc3"))
 
         End If
 

@@ -68,7 +68,7 @@ Partial Public Class frmIbteyNsRecord
     ''' Nothing until assigned; a call through it before then throws NullReferenceException.
     ''' </summary>
     Private cont As Controller.입퇴원간호기록지.IbteController
-    Private Ns As Nsrec
+    Private NursingRecordData As Nsrec
     ''' <summary>
     ''' Nothing until assigned, so reading a member of it before a record is set throws.
     ''' </summary>

@@ -62,4 +62,33 @@ Partial Public Class frmPickup
 
     Private _searchRecord As SearchRecord
 
+    Private Structure SearchRecord
+        Public DcPickup As Boolean
+        Public Symd As String
+        Public Eymd As String
+        Public ChkGubun As String
+        Public Station As String
+    End Structure
+
+    ''' <summary>A dose-reduction row (jyreduce) shown under its order.</summary>
+    Private Class jyrData
+        Public jyAuto As Integer
+        Public jyCode As String
+        Public jyName As String
+        Public jyIlto As Double
+        Public jyHaesu As Double
+        Public jyYongbup As String
+        Public jyoilto As Double
+        Public jyoHaesu As Double
+        Public jyoYongbup As String
+        Public jyYmd As String
+        Public jyOrderday As String
+        Public bsCode As String
+        Public Chart As String
+        Public SuName As String
+        Public Age As String
+        Public Gender As String
+        Public Churi As Integer
+    End Class
+
 End Class

@@ -1,0 +1,22 @@
+#!/usr/bin/env bash
+# The README's test command: installs what is missing, starts MariaDB (db/ loaded) and the PDF printer,
+# builds everything and runs the xunit tests under Mono and Xvfb. Prints "N passed, N failed" last.
+set -e
+here=$(cd "$(dirname "$0")/.." && pwd)
+bash "$here/tools/setup.sh"
+cd "$here"
+dotnet build tests/lannoLia.Tests.vbproj -c Release -v:q -clp:NoSummary -nologo
+runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48)/xunit.console.exe
+export MONO_IOMAP=all
+set +e
+xvfb-run -a -s "-screen 0 1600x1000x24" mono "$runner" tests/bin/Release/net48/lannoLia.Tests.dll \
+  -parallel none -noshadow -xml /tmp/lannolia-tests.xml
+rc=$?
+set -e
+python3 - <<'PY'
+import xml.etree.ElementTree as ET
+a = ET.parse('/tmp/lannolia-tests.xml').getroot().find('assembly')
+t, f, s = int(a.get('total')), int(a.get('failed')) + int(a.get('errors', 0)), int(a.get('skipped'))
+print(f"{t - f - s} passed, {f} failed" + (f", {s} skipped" if s else ""))
+PY
+exit $rc
