@@ -9,6 +9,7 @@ Imports DevComponents.DotNetBar
 Imports cspModCommon.modCommon
 Imports MySql.Data.MySqlClient
 Imports ComPublic
+Imports cspModComSpread.modComSpread
 
 Partial Public Class frmActing
     Inherits DevComponents.DotNetBar.OfficeForm

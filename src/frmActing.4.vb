@@ -4,7 +4,6 @@ Imports cspModels
 Imports cspCalculateStructure.clsCalculateStructure
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
-Imports FarPoint.Win.Spread.FlagNameType
 Imports MySql.Data.MySqlClient
 
 Partial Public Class frmActing
@@ -382,11 +381,11 @@ Partial Public Class frmActing
         ComPublic.frmPrescriptions.SelectedCellChecking(sprActing.Sheets("Acting"), "1", ComPublic.frmPrescriptions.SelectGubun.Yes)
     End Sub
 
-    Private Sub 취소_Click(sender As Object, e As EventArgs)
+    Private Sub 취소_Click(sender As Object, e As EventArgs) Handles 취소.Click
         ComPublic.frmPrescriptions.SelectedCellChecking(sprActing.Sheets("Acting"), "0", ComPublic.frmPrescriptions.SelectGubun.Yes)
     End Sub
 
-    Private Sub 시간수정_Click(sender As Object, e As EventArgs)
+    Private Sub 시간수정_Click(sender As Object, e As EventArgs) Handles 시간수정.Click
         Dim Chk As String
 
         Chk = InputBox("수정하고자 하는 시간을 입력하세요." & vbCrLf _
@@ -396,7 +395,7 @@ Partial Public Class frmActing
         ComPublic.frmPrescriptions.SelectedCellChecking(sprActing.Sheets("Acting"), Chk, ComPublic.frmPrescriptions.SelectGubun.No)
     End Sub
 
-    Private Sub chk기간_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chk기간_CheckedChanged(sender As Object, e As EventArgs) Handles chk기간.CheckedChanged
 
         If FormLoadChk = False Then Exit Sub
 
@@ -406,7 +405,7 @@ Partial Public Class frmActing
         If chk기간.Checked = True Then dtiEymd.Value = Date.Now
     End Sub
 
-    Private Sub optOk0_MouseClick(sender As Object, e As MouseEventArgs) Handles optOk2.MouseClick, optOk1.MouseClick, optOk0.MouseClick, optOk3.MouseClick
+    Private Sub optOk0_MouseClick(sender As Object, e As MouseEventArgs) Handles optOk2.MouseClick, optOk1.MouseClick, optOk0.MouseClick, optOk3.MouseClick, opt미처리부분.MouseClick
         If e.Button <> Windows.Forms.MouseButtons.Right Then Exit Sub
 
         ' Case Else covers optOk0, saved as "전체".
@@ -423,7 +422,7 @@ Partial Public Class frmActing
         ctmsSearch.Show(MousePosition)
     End Sub
 
-    Private Sub 기본항목으로설정_Click(sender As Object, e As EventArgs)
+    Private Sub 기본항목으로설정_Click(sender As Object, e As EventArgs) Handles 기본항목으로설정.Click
         ' 기본항목으로 설정을 눌렀을 때 해당 항목을 기본설정으로 설정
         With New My.MySettings
             ' The stored text must match the cases in mySettingLoad, or the saved default has no
@@ -447,16 +446,17 @@ Partial Public Class frmActing
         End With
     End Sub
 
-    Private Sub cmbSil_s_Enter(sender As Object, e As EventArgs)
-        clsEMRWardRecode.ComboSet_Sil(sender, CStr(csCombo.SelectedValue(cmbWard, 0)), CStr(csCombo.SelectedValue(cmbWard2, 0)))
+    Private Sub cmbSil_s_Enter(sender As Object, e As EventArgs) Handles cmbSil_s.Enter, cmbSil_e.Enter
+        Dim ward As String = CStr(csCombo.SelectedValue(cmbWard2, 0))
+        clsEMRWardRecode.ComboSet_Sil(sender, CStr(csCombo.SelectedValue(cmbWard, 0)), If(Val(ward) > 0, ward, ""))
     End Sub
 
 
-    Private Sub btn화면저장_Click(sender As Object, e As EventArgs)
+    Private Sub btn화면저장_Click(sender As Object, e As EventArgs) Handles btn화면저장.Click
         sizeCtr.Save()
     End Sub
 
-    Private Sub btn화면초기화_Click(sender As Object, e As EventArgs)
+    Private Sub btn화면초기화_Click(sender As Object, e As EventArgs) Handles btn화면초기화.Click
         sizeCtr.Clear()
     End Sub
 

@@ -102,7 +102,7 @@ Partial Public Class frmBatchActing
                     If Not IsDBNull(mrow(0)) AndAlso Not dict.ContainsKey(CStr(mrow(0))) Then
                         ' A stored time such as "0830" is shown as "08:30" and keeps "0830" as its
                         ' key.
-                        dict.Add(mrow(0), Left(mrow(0), 2) & ":" & Mid(mrow(0), 3))
+                        dict.Add(mrow(0), Strings.Left(mrow(0), 2) & ":" & Mid(mrow(0), 3))
                     End If
                 Next
             End If

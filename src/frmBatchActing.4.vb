@@ -103,7 +103,7 @@ Partial Public Class frmBatchActing
                     End If
                     eR.tsR(i).User = Trim(Row.Cells("간호사" & i & "").Value)
                     ' "09:30" becomes "0930"; only the first four characters are kept.
-                    eR.tsR(i).tTime = Left(Replace(Row.Cells("시간" & i & "").Value, ":", ""), 4)
+                    eR.tsR(i).tTime = Strings.Left(Replace(Row.Cells("시간" & i & "").Value, ":", ""), 4)
                     ' A slot without a time is never saved as checked, whatever its checkbox
                     ' shows.
                     If Trim(eR.tsR(i).tTime) = "" Then eR.tsR(i).Chk = "0"

@@ -278,7 +278,7 @@ Partial Public Class frmBatchActing
                     .Cells(iRow, .Columns(sUser).Index).Value = Trim(clR(i).tsR(k).User)
                     '//시간값
                     Dim strTime As String = Replace(clR(i).tsR(k).tTime, ":", "")
-                    strTime = Left(strTime, 2) & ":" & Mid(strTime, 3, 2)
+                    strTime = Strings.Left(strTime, 2) & ":" & Mid(strTime, 3, 2)
                     If IsDate(strTime) = True Then .Cells(iRow, .Columns(sTTime).Index).Value = strTime
                     ' The colour spans every column from the check column to the time column, so
                     ' these must stay adjacent in that order.

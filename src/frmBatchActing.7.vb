@@ -196,7 +196,7 @@ Partial Public Class frmBatchActing
             ' Colons are stripped and the first four characters are read as HHMM, so "0930" and
             ' "09:30" both become "09:30". "930" becomes "93:0", fails IsDate, and nothing is
             ' written.
-            mTime = Left(mTime, 2) & ":" & Mid(mTime, 3, 2)
+            mTime = Strings.Left(mTime, 2) & ":" & Mid(mTime, 3, 2)
 
             With spr_ActingList.Sheets("조회")
                 If IsDate(mTime) = True Then

@@ -386,7 +386,7 @@ WHERE vs_auto = {auto}"
                     Dim col As Integer = 7
                     For Each vsRow As VsModel In mVsList
                         strTime = vsRow.time
-                        strTime = Left$(strTime, 2) + ":" + Mid$(strTime, 3, 2)
+                        strTime = Strings.Left(strTime, 2) + ":" + Mid$(strTime, 3, 2)
                         If IsDate(strTime) Then
                             Sv.Cells(Num, col).Value = strTime
                         End If

@@ -449,7 +449,7 @@ Partial Public Class frmBatchPickup
         ' row of every selected range.
         Dim ItemName As Integer = Microsoft.VisualBasic.Right(CType(sender, ButtonItem).Name, 1)
         Dim i As Integer
-        Dim sRange As Model.CellRange
+        Dim sRange As FarPoint.Win.Spread.Model.CellRange
         Try
             With spr_Pickup.Sheets(0)
                 sRange = .GetSelection(i)

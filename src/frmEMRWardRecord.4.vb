@@ -131,7 +131,7 @@ Partial Public Class frmEMRWardRecord
         frmNurseRecord.CodeRecord(chk, nurseString)
     End Sub
 
-    Public Sub Read_Nurse(chk As String, nurseString1 As String, nurseString2 As String)
+    Public Sub Read_Nurse(chk As String, nurseString1 As String, nurseString2 As String) Implements IPublicMainBy.Read_Nurse
 
         frmNurseRecord.CodeRecord2(chk, nurseString1, nurseString2)
     End Sub
@@ -193,7 +193,7 @@ Partial Public Class frmEMRWardRecord
     ''' <summary>
     ''' Always returns False without reading ddR.
     ''' </summary>
-    Public Function Read_HistoryToNurse(ddR As ddRecord) As Boolean
+    Public Function Read_HistoryToNurse(ddR As ddRecord) As Boolean Implements IPublicMainBy.Read_HistoryToNurse
         Return False
     End Function
 

@@ -19,7 +19,7 @@ Partial Public Class frmEMRWardRecord
     Public Gan As GanhoRec
     Public EMRSIGN As Integer
     Public EMRSignFile As String
-    Private frmNsDRG As frmNsDRG
+    Private frmNsDRG As ComPublic.frmNsDRG
     Public frmNurseRecord As frmNurseRecords  '2022
     Public frmInsulinData As frmInsulinData '2022
     Public frmNuresCode As frmNurseCode

@@ -1,6 +1,7 @@
 Imports cspModCommon
 Imports cspModComSpread
 Imports FarPoint.Win.Spread
+Imports MySql.Data.MySqlClient
 
 Partial Public Class frmKardex
     Inherits DevComponents.DotNetBar.OfficeForm
@@ -44,14 +45,333 @@ Partial Public Class frmKardex
         txtBigo.Text = ""
         txtBigo2.Text = ""
 
-        tab간호기록.SelectedTabIndex = 0
-        tabData2.SelectedTabIndex = 0
-
         If RecordNothing = True Then
             _kardexRecord = New KardexRec()
         End If
 
+        tab간호기록.SelectedTabIndex = 0
+        tabData2.SelectedTabIndex = 0
 
+    End Sub
+
+    Public Sub New(calYmd As String)
+        InitializeComponent()
+        CalendarDate = calYmd
+    End Sub
+
+    Private Sub frmKardex_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        FormLoadChk = False
+        loadingEnd = False
+
+        PGNAME = "Kardex"
+        Me.Text = "Kardex[" & mUsrR.ID & "-" & mUsrR.Name & "]"
+
+        If CalendarDate <> "" Then
+            dtiYmd.Value = getDate(CalendarDate, Date.Today)
+        Else
+            dtiYmd.Value = Date.Today
+        End If
+        ShiftComboSet()
+        txtOutNurse.Text = mUsrR.Name
+
+        MCombox_Bsbase(com_bydong)
+        If Trim(mUsrR.Bu) = "11" Then
+            com_bydong.SelectedValue = mUsrR.Jinchal
+            If Trim(mUsrR.Jinchal) <> "00" Then com_bydong.Enabled = False
+        ElseIf com_bydong.Items.Count > 0 Then
+            com_bydong.SelectedIndex = 0
+        End If
+        MCombox_Bsbase_sub(com_bydong2, com_bydong.SelectedValue)
+
+        LoadSettings()
+        SearchPeriodSet()
+
+        Dim mIBgubun As String = Microsoft.VisualBasic.Left(WSREC.GanhoGubun, 1)
+        frmNurseRecords = New ComPublic.frmNurseRecords(Val(mIBgubun)) With {.Dock = DockStyle.Fill, .Public_Main = Me}
+        pnl간호기록.Controls.Add(frmNurseRecords)
+        frmVital = New ComPublic.frmVital With {.Dock = DockStyle.Fill, .Public_Main = Me}
+        pnl바이탈사인.Controls.Add(frmVital)
+        frmIOSheet = New ComPublic.frmIOSheet With {.Dock = DockStyle.Fill, .Public_Main = Me}
+        pnlIOSheet.Controls.Add(frmIOSheet)
+        SetNurseCode()
+
+        KardexSettingControl1.Form = Me
+        KardexSettingControl1.Spread = sprData2
+        KardexSettingControl1.sizeLoad()
+
+        ibwonList()
+
+        FormLoadChk = True
+        loadingEnd = True
+    End Sub
+
+    Private Sub ShiftComboSet()
+        cmbShift.Items.Clear()
+        cmbShift.Items.Add("D Day")
+        cmbShift.Items.Add("E Evening")
+        cmbShift.Items.Add("N Night")
+        Select Case Now.Hour
+            Case 7 To 14
+                cmbShift.SelectedIndex = 0
+            Case 15 To 22
+                cmbShift.SelectedIndex = 1
+            Case Else
+                cmbShift.SelectedIndex = 2
+        End Select
+    End Sub
+
+    Private Sub SearchPeriodSet()
+        Dim days As Integer = Val(seSearchDays.EditValue & "")
+        If days <= 0 Then days = 1
+        EndDateEdit.DateTime = dtiYmd.Value.Date
+        dteSymd.DateTime = dtiYmd.Value.Date.AddDays(-days)
+    End Sub
+
+    Private Function ShiftName(nShift As String) As String
+        Select Case UCase(Trim(nShift))
+            Case "D" : Return "Day"
+            Case "E" : Return "Evening"
+            Case "N" : Return "Night"
+            Case Else : Return ""
+        End Select
+    End Function
+
+    Private Sub ibwonList()
+        Dim Ymd As String = Format(dtiYmd.Value, "yyyyMMdd")
+        Dim bse As String = ""
+        If com_bydong2.SelectedValue IsNot Nothing AndAlso com_bydong2.SelectedValue <> "00" Then
+            bse = "'" & MySqlHelper.EscapeString(com_bydong2.SelectedValue) & "'"
+        ElseIf com_bydong.SelectedValue IsNot Nothing AndAlso com_bydong.SelectedValue <> "00" Then
+            bse = stationSeek(com_bydong.SelectedValue)
+        End If
+
+        Dim Sql As String = String.Format("
+SELECT * FROM (
+SELECT it_chart, it_ibymd, it_teymd, it_suname, it_sex, it_birthday, ch_saup, ch_yuhyung,
+       IFNULL((SELECT bsh_bscode FROM bsh WHERE bsh_chart = it_chart AND bsh_ibymd = it_ibymd AND bsh_ymd <= '{0}' AND bsh_dc <> '1'
+               ORDER BY bsh_ymd DESC LIMIT 1), it_bscode) bscode,
+       IFNULL((SELECT bsh_jinchal FROM bsh WHERE bsh_chart = it_chart AND bsh_ibymd = it_ibymd AND bsh_ymd <= '{0}' AND bsh_dc <> '1'
+               ORDER BY bsh_ymd DESC LIMIT 1), it_jinchal) jinchal
+FROM it, ich
+WHERE it_chart = ch_chart
+AND it_ibymd = ch_ibymd
+AND it_dc <> '1'
+AND ch_dc <> '1'
+AND it_ibymd <= '{0}'
+AND ch_startymd <= '{0}'
+AND ( ch_endymd = '' OR ch_endymd >= '{0}' )
+GROUP BY it_chart, it_ibymd ) x ", Ymd)
+        If bse <> "" Then Sql &= " WHERE LEFT(bscode, 3) IN ( " & bse & " ) "
+        Sql &= " ORDER BY bscode ASC, it_chart ASC "
+
+        Dim dt As DataTable = My_SELECT(myCon, Sql, WSREC.DBDir)
+
+        With sprIb.Sheets(0)
+            .RowCount = 0
+            .RowCount = dt.Rows.Count
+            Dim row As Integer = 0
+            For Each dRow As DataRow In dt.Rows
+                Dim kR As New KardexRec
+                kR.Saup = Trim(dRow("ch_saup") & "")
+                kR.Chart = Trim(dRow("it_chart") & "")
+                kR.Yuhyung = Trim(dRow("ch_yuhyung") & "")
+                kR.Jinchal = Trim(dRow("jinchal") & "")
+                kR.Ibymd = Trim(dRow("it_ibymd") & "")
+                kR.Teymd = Trim(dRow("it_teymd") & "")
+                kR.Suname = Trim(dRow("it_suname") & "")
+                kR.Sex = Trim(dRow("it_sex") & "")
+                kR.birthDay = Trim(dRow("it_birthday") & "")
+                kR.Nai = If(kR.birthDay = "", "", CStr(AgeCalculate2(Ymd, kR.birthDay)))
+                kR.bsCode = Trim(dRow("bscode") & "")
+                kR.Ymd = Ymd
+
+                .Cells(row, 0).Tag = kR
+                .Cells(row, .Columns("Chk").Index).Value = KardexExist(kR.Saup, kR.Chart, kR.Ibymd, Ymd)
+                .Cells(row, .Columns("병실").Index).Value = Bstrim(kR.bsCode, 2)
+                .Cells(row, .Columns("차트번호").Index).Value = kR.Chart
+                .Cells(row, .Columns("수진자명").Index).Value = kR.Suname
+                .Cells(row, .Columns("성나이").Index).Value = kR.Sex & "/" & kR.Nai
+                .Cells(row, .Columns("입원일자").Index).Value = Format(Val(kR.Ibymd), "0000-00-00")
+                row += 1
+            Next
+        End With
+        dt = Nothing
+
+        If _kardexRecord.Chart <> "" Then
+            Dim current = GetRowByChart(_kardexRecord.Chart)
+            If current <> -1 Then sprIb.Sheets(0).SetActiveCell(current, 0)
+        End If
+    End Sub
+
+    Private Function GetRowByChart(chart As String) As Integer
+        With sprIb.Sheets(0)
+            For i As Integer = 0 To .RowCount - 1
+                If Trim(.Cells(i, .Columns("차트번호").Index).Value & "") = Trim(chart) Then Return i
+            Next
+        End With
+        Return -1
+    End Function
+
+    Private Sub kardexClick(row As Integer)
+        If row < 0 OrElse row >= sprIb.Sheets(0).RowCount Then Exit Sub
+        If sprIb.Sheets(0).Cells(row, 0).Tag Is Nothing Then Exit Sub
+
+        Dim kR As KardexRec = sprIb.Sheets(0).Cells(row, 0).Tag
+        sprIb.Sheets(0).SetActiveCell(row, 0)
+
+        Clear(True)
+
+        kR.Ymd = Format(dtiYmd.Value, "yyyyMMdd")
+        kR.nShift = Trim(Microsoft.VisualBasic.Left(cmbShift.Text, 1))
+        kR.Username = mUsrR.ID
+        kR.Jumin = wjJuminSeek(kR.Chart, "")
+        _kardexRecord = kR
+
+        SearchPeriodSet()
+        KardexLoad(_kardexRecord)
+    End Sub
+
+    Private Property InfoSet(name As String) As String
+        Get
+            With sprInfo.Sheets(0)
+                Return Trim(.Cells(0, .Columns(name).Index).Value & "")
+            End With
+        End Get
+        Set(value As String)
+            With sprInfo.Sheets(0)
+                .Cells(0, .Columns(name).Index).Value = value
+            End With
+        End Set
+    End Property
+
+    Private Sub KardexLoad(kR As KardexRec)
+        If Trim(kR.Chart) = "" Then Exit Sub
+
+        Me.Cursor = Cursors.WaitCursor
+        InfoLoad(kR)
+        jsLoad(kR)
+        KardexNoteLoad(kR)
+        RecordLoad()
+        LoadRecordTab()
+        DataLoad2()
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub InfoLoad(kR As KardexRec)
+        InfoSet("차트번호") = kR.Chart
+        InfoSet("유형") = kR.Yuhyung
+        InfoSet("수진자명") = kR.Suname
+        InfoSet("성나이") = kR.Sex & "/" & kR.Nai
+        InfoSet("진료실") = Doctor_Name(kR.Jinchal, kR.Ymd)
+        InfoSet("병동") = Bstrim(kR.bsCode, 2)
+        InfoSet("입원일자") = Format(Val(kR.Ibymd), "0000-00-00")
+        InfoSet("HD") = CStr(DateDiff(DateInterval.Day, getDate(kR.Ibymd, Date.Today), getDate(kR.Ymd, Date.Today)) + 1)
+
+        Dim Sql As String = " SELECT wj_tel, wj_juso FROM wj WHERE wj_chart = '" & MySqlHelper.EscapeString(kR.Chart) & "' "
+        Dim dt As DataTable = My_SELECT(myCon, Sql, WSREC.DBDir)
+        If dt.Rows.Count > 0 Then
+            InfoSet("전화번호") = Trim(dt.Rows(0)("wj_tel") & "")
+            InfoSet("주소") = Trim(dt.Rows(0)("wj_juso") & "")
+        End If
+
+        Sql = " SELECT po_ymd, po_memo FROM po "
+        Sql += " WHERE po_chart = '" & MySqlHelper.EscapeString(kR.Chart) & "' "
+        Sql += " AND po_ibymd = '" & MySqlHelper.EscapeString(kR.Ibymd) & "' "
+        Sql += " AND po_ymd <= '" & MySqlHelper.EscapeString(kR.Ymd) & "' "
+        Sql += " AND po_dc <> '1' "
+        Sql += " ORDER BY po_ymd DESC, po_auto DESC LIMIT 1 "
+        dt = My_SELECT(myCon, Sql, WSREC.DBDir)
+        If dt.Rows.Count > 0 Then
+            Dim poYmd As String = Trim(dt.Rows(0)("po_ymd") & "")
+            InfoSet("수술일자") = Format(Val(poYmd), "0000-00-00")
+            InfoSet("POD") = CStr(DateDiff(DateInterval.Day, getDate(poYmd, Date.Today), getDate(kR.Ymd, Date.Today)))
+            InfoSet("수술명") = Trim(dt.Rows(0)("po_memo") & "")
+        End If
+        dt = Nothing
+
+        poLoaded = InfoSet("수술일자") & "|" & InfoSet("수술명")
+    End Sub
+
+    Private Sub KardexNoteLoad(kR As KardexRec)
+        Dim Sql As String = " SELECT kar_ymd, kar_ibymd, kar_shift, kar_bigo, kar_bigo2, kar_rtf, kar_rtf2, kar_history, "
+        Sql += " IFNULL(user_name, kar_username) username "
+        Sql += " FROM kardex LEFT OUTER JOIN member ON user_id = kar_username "
+        Sql += " WHERE kar_chart = '" & MySqlHelper.EscapeString(kR.Chart) & "' "
+        Sql += " AND kar_ibymd = '" & MySqlHelper.EscapeString(kR.Ibymd) & "' "
+        Sql += " AND kar_ymd <= '" & MySqlHelper.EscapeString(kR.Ymd) & "' "
+        Sql += " ORDER BY kar_ymd DESC, kar_shift DESC "
+        Dim dt As DataTable = My_SELECT(myCon, Sql, WSREC.DBDir)
+
+        Dim list As New List(Of KardexModel)
+        For Each dRow As DataRow In dt.Rows
+            list.Add(New KardexModel With {
+                .ymd = Trim(dRow("kar_ymd") & ""), .ibymd = Trim(dRow("kar_ibymd") & ""), .shift = Trim(dRow("kar_shift") & ""),
+                .bigo = RTrim(dRow("kar_bigo") & ""), .bigo2 = RTrim(dRow("kar_bigo2") & ""),
+                .rtf = dRow("kar_rtf") & "", .rtf2 = dRow("kar_rtf2") & "", .history = dRow("kar_history") & "",
+                .username = Trim(dRow("username") & "")})
+        Next
+        dt = Nothing
+
+        txtBigo.Text = "" : txtBigo2.Text = "" : txtHistory.Text = "" : txtInNurse.Text = ""
+        Dim current = list.FirstOrDefault(Function(x) x.ymd = kR.Ymd AndAlso x.shift = kR.nShift)
+        If current IsNot Nothing Then
+            SetNote(txtBigo, current.bigo, current.rtf)
+            SetNote(txtBigo2, current.bigo2, current.rtf2)
+            txtInNurse.Text = current.username
+        End If
+        Dim history = list.FirstOrDefault(Function(x) x.history <> "")
+        If history IsNot Nothing Then txtHistory.Text = history.history
+
+        Dim past = list.Where(Function(x) x IsNot current).ToList
+        FillNoteGrid(sprKardex.Sheets(0), past.Where(Function(x) x.bigo <> "").ToList, False)
+        FillNoteGrid(sprKardex2.Sheets(0), past.Where(Function(x) x.bigo2 <> "").ToList, True)
+    End Sub
+
+    Private Sub SetNote(richTextBox As DevComponents.DotNetBar.Controls.RichTextBoxEx, text As String, rtf As String)
+        richTextBox.Text = text
+        If rtf.StartsWith("{\rtf") Then
+            richTextBox.Rtf = rtf
+            If RTrim(richTextBox.Text) <> RTrim(text) Then richTextBox.Text = text
+        End If
+    End Sub
+
+    Private Sub FillNoteGrid(sheet As FarPoint.Win.Spread.SheetView, list As List(Of KardexModel), bigo2 As Boolean)
+        sheet.Tag = list
+        sheet.RowCount = 0
+        sheet.RowCount = list.Count
+        For row As Integer = 0 To list.Count - 1
+            Dim mdl = list(row)
+            sheet.Cells(row, 0).Tag = mdl
+            sheet.Cells(row, sheet.Columns("일자").Index).Value = Format(Val(mdl.ymd), "0000-00-00")
+            sheet.Cells(row, sheet.Columns("근무").Index).Value = ShiftName(mdl.shift)
+            sheet.Cells(row, sheet.Columns("비고").Index).Value = If(bigo2, mdl.bigo2, mdl.bigo)
+            sheet.Rows(row).Height = sheet.GetPreferredRowHeight(row)
+        Next
+    End Sub
+
+    Private Sub RecordLoad()
+        If Trim(_kardexRecord.Chart) = "" Then Exit Sub
+        ProgressLoad(_kardexRecord, CStr(sprRecord.ActiveSheetIndex + 1), sprRecord.ActiveSheet.SheetName)
+    End Sub
+
+    Private Sub LoadRecordTab()
+        If Trim(_kardexRecord.Chart) = "" Then Exit Sub
+        Dim tab = tab간호기록.SelectedTab
+        If tab Is tabi간호기록 Then
+            Read_NurseRecord(_kardexRecord)
+        ElseIf tab Is tabi바이탈사인 Then
+            Read_Vital(_kardexRecord)
+        ElseIf tab Is tabi식이 Then
+            foodLoad(_kardexRecord)
+        ElseIf tab Is tabi식이임상관찰 Then
+            ntprLoad(_kardexRecord)
+        ElseIf tab Is tabiIOSheet Then
+            Read_IOSheet(_kardexRecord)
+        End If
+    End Sub
+
+    Public Sub Read_IB(jdR As ComPublic.JdIbRecord) Implements ComPublic.IPublicMainBy.Read_IB
+        If jdR IsNot Nothing Then LoadChartFromList(jdR.Chart)
     End Sub
 
     Private Sub jsLoad(cf As KardexRec)

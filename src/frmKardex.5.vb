@@ -314,4 +314,231 @@ Partial Public Class frmKardex
             Next
         End With
     End Sub
+    Private Function KardexExist(Saup As String, Chart As String, Ibymd As String, Ymd As String) As Boolean
+        Dim Sql As String = " SELECT kar_auto FROM kardex "
+        Sql += " WHERE kar_saup = '" & MySqlHelper.EscapeString(Saup & "") & "' "
+        Sql += " AND kar_chart = '" & MySqlHelper.EscapeString(Chart & "") & "' "
+        Sql += " AND kar_ibymd = '" & MySqlHelper.EscapeString(Ibymd & "") & "' "
+        Sql += " AND kar_ymd = '" & MySqlHelper.EscapeString(Ymd & "") & "' "
+        Sql += " LIMIT 1 "
+        Return My_SELECT(myCon, Sql, WSREC.DBDir).Rows.Count > 0
+    End Function
+
+    Private Function KardexSave() As Boolean
+        Dim kR As KardexRec = _kardexRecord
+        Dim Ymd As String = Format(dtiYmd.Value, "yyyyMMdd")
+        Dim nShift As String = Trim(Microsoft.VisualBasic.Left(cmbShift.Text, 1))
+        If nShift = "" Then
+            Msg("근무를 선택해주세요!!", MessageBoxButtons.OK, 1, "")
+            Return False
+        End If
+
+        Dim bigo As String = RTrim(txtBigo.Text)
+        Dim bigo2 As String = RTrim(txtBigo2.Text)
+        Dim rtf As String = RtfOf(txtBigo, bigo)
+        Dim rtf2 As String = RtfOf(txtBigo2, bigo2)
+        Dim history As String = RTrim(txtHistory.Text)
+        Dim inDate As String = Format(Now, "yyyyMMddHHmmss")
+
+        Dim where As String = " WHERE kar_saup = '" & MySqlHelper.EscapeString(kR.Saup & "") & "' "
+        where += " AND kar_chart = '" & MySqlHelper.EscapeString(kR.Chart) & "' "
+        where += " AND kar_ibymd = '" & MySqlHelper.EscapeString(kR.Ibymd) & "' "
+        where += " AND kar_ymd = '" & Ymd & "' "
+        where += " AND kar_shift = '" & MySqlHelper.EscapeString(nShift) & "' "
+        Dim dt As DataTable = My_SELECT(myCon, " SELECT kar_auto FROM kardex " & where, WSREC.DBDir)
+
+        If dt.Rows.Count = 0 AndAlso bigo = "" AndAlso bigo2 = "" AndAlso history = "" AndAlso
+           InfoSet("수술일자") & "|" & InfoSet("수술명") = poLoaded Then
+            Msg("저장할 내용이 없습니다.", MessageBoxButtons.OK, 1, "")
+            Return False
+        End If
+
+        Return Transaction(myCon, Function()
+                                      Dim Sql As String
+                                      If dt.Rows.Count > 0 Then
+                                          Dim karAuto As Long = dt.Rows(0)("kar_auto")
+                                          KardexLogInsert(karAuto)
+                                          Sql = " UPDATE kardex SET "
+                                          Sql += " kar_bigo = '" & MySqlHelper.EscapeString(bigo) & "', "
+                                          Sql += " kar_bigo2 = '" & MySqlHelper.EscapeString(bigo2) & "', "
+                                          Sql += " kar_rtf = '" & MySqlHelper.EscapeString(rtf) & "', "
+                                          Sql += " kar_rtf2 = '" & MySqlHelper.EscapeString(rtf2) & "', "
+                                          Sql += " kar_history = '" & MySqlHelper.EscapeString(history) & "', "
+                                          Sql += " kar_username = '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "', "
+                                          Sql += " kar_indate = '" & inDate & "' "
+                                          Sql += " WHERE kar_auto = " & karAuto
+                                      Else
+                                          Sql = " INSERT INTO kardex (kar_saup, kar_chart, kar_ibymd, kar_ymd, kar_shift, kar_bigo, kar_bigo2, "
+                                          Sql += " kar_rtf, kar_rtf2, kar_history, kar_username, kar_dc, kar_indate) VALUES ( "
+                                          Sql += " '" & MySqlHelper.EscapeString(kR.Saup & "") & "', "
+                                          Sql += " '" & MySqlHelper.EscapeString(kR.Chart) & "', "
+                                          Sql += " '" & MySqlHelper.EscapeString(kR.Ibymd) & "', "
+                                          Sql += " '" & Ymd & "', "
+                                          Sql += " '" & MySqlHelper.EscapeString(nShift) & "', "
+                                          Sql += " '" & MySqlHelper.EscapeString(bigo) & "', "
+                                          Sql += " '" & MySqlHelper.EscapeString(bigo2) & "', "
+                                          Sql += " '" & MySqlHelper.EscapeString(rtf) & "', "
+                                          Sql += " '" & MySqlHelper.EscapeString(rtf2) & "', "
+                                          Sql += " '" & MySqlHelper.EscapeString(history) & "', "
+                                          Sql += " '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "', '', "
+                                          Sql += " '" & inDate & "' ) "
+                                      End If
+                                      If bigo <> "" OrElse bigo2 <> "" OrElse history <> "" OrElse dt.Rows.Count > 0 Then
+                                          My_EXECUTE(myCon, Sql, WSREC.DBDir)
+                                      End If
+                                      PoSave(kR)
+                                      Return True
+                                  End Function)
+    End Function
+
+    ''' <summary>
+    ''' The box's RTF, kept only when it reads back to the same text (RTF of Korean text does not
+    ''' under Mono); otherwise the plain note alone is saved.
+    ''' </summary>
+    Private Function RtfOf(richTextBox As DevComponents.DotNetBar.Controls.RichTextBoxEx, text As String) As String
+        If text = "" Then Return ""
+        Using rtb As New RichTextBox
+            rtb.Rtf = richTextBox.Rtf
+            If RTrim(rtb.Text) = text Then Return richTextBox.Rtf
+        End Using
+        Return ""
+    End Function
+
+    ''' <summary>
+    ''' Copies a kardex row into kardexlog before it is changed or deleted; dc "1" marks a deletion.
+    ''' </summary>
+    Private Sub KardexLogInsert(karAuto As Long, Optional dc As String = "")
+        Dim logIndex As Long = Val(My_SELECT(myCon, " SELECT COUNT(*) FROM kardexlog WHERE kar_auto = " & karAuto, WSREC.DBDir).Rows(0)(0) & "") + 1
+        Dim Sql As String = " INSERT INTO kardexlog (kar_saup, kar_chart, kar_ibymd, kar_ymd, kar_auto, kar_bigo, kar_bigo2, kar_rtf, kar_rtf2, kar_history, "
+        Sql += " kar_shift, kar_username, kar_dc, kar_indate, kar_logdate, kar_logindex) "
+        Sql += " SELECT kar_saup, kar_chart, kar_ibymd, kar_ymd, kar_auto, kar_bigo, kar_bigo2, kar_rtf, kar_rtf2, kar_history, "
+        Sql += " kar_shift, '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "', '" & dc & "', kar_indate, '" & Format(Now, "yyyyMMddHHmmss") & "', " & logIndex
+        Sql += " FROM kardex WHERE kar_auto = " & karAuto
+        My_EXECUTE(myCon, Sql, WSREC.DBDir)
+    End Sub
+
+    ''' <summary>
+    ''' The operation date and name typed into the info grid are kept in po, one live row per admission.
+    ''' </summary>
+    Private Sub PoSave(kR As KardexRec)
+        Dim poMemo As String = InfoSet("수술명")
+        If InfoSet("수술일자") & "|" & poMemo = poLoaded Then Exit Sub
+        Dim poYmd As String = Replace(Replace(InfoSet("수술일자"), "-", ""), ".", "")
+
+        Dim where As String = " WHERE po_chart = '" & MySqlHelper.EscapeString(kR.Chart) & "' "
+        where += " AND po_ibymd = '" & MySqlHelper.EscapeString(kR.Ibymd) & "' AND po_dc <> '1' "
+        My_EXECUTE(myCon, " UPDATE po SET po_dc = '1' " & where, WSREC.DBDir)
+        If poYmd = "" AndAlso poMemo = "" Then Exit Sub
+
+        Dim Sql As String = " INSERT INTO po (po_saup, po_chart, po_ibymd, po_ymd, po_memo, po_username, po_dc, po_indate) VALUES ( "
+        Sql += " '" & MySqlHelper.EscapeString(kR.Saup & "") & "', '" & MySqlHelper.EscapeString(kR.Chart) & "', "
+        Sql += " '" & MySqlHelper.EscapeString(kR.Ibymd) & "', '" & MySqlHelper.EscapeString(poYmd) & "', "
+        Sql += " '" & MySqlHelper.EscapeString(poMemo) & "', '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "', '', "
+        Sql += " '" & Format(Now, "yyyyMMddHHmmss") & "' ) "
+        My_EXECUTE(myCon, Sql, WSREC.DBDir)
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the open patient's note of one day (of one shift when given), logging it first.
+    ''' </summary>
+    Private Sub KardexDelete(Ymd As String, Ibymd As String, Optional nShift As String = "")
+        If Trim(_kardexRecord.Chart) = "" OrElse Trim(Ymd) = "" Then Exit Sub
+
+        Dim where As String = " WHERE kar_chart = '" & MySqlHelper.EscapeString(_kardexRecord.Chart) & "' "
+        where += " AND kar_ibymd = '" & MySqlHelper.EscapeString(Ibymd & "") & "' "
+        where += " AND kar_ymd = '" & MySqlHelper.EscapeString(Ymd) & "' "
+        If Trim(nShift) <> "" Then where += " AND kar_shift = '" & MySqlHelper.EscapeString(nShift) & "' "
+        Dim dt As DataTable = My_SELECT(myCon, " SELECT kar_auto FROM kardex " & where, WSREC.DBDir)
+        If dt.Rows.Count = 0 Then
+            Msg("삭제할 비고가 없습니다.", MessageBoxButtons.OK, 1, "")
+            Exit Sub
+        End If
+
+        If Msg(Format(Val(Ymd), "0000-00-00") & " " & ShiftName(nShift) & " 비고를 삭제하시겠습니까?", MessageBoxButtons.YesNo, 2, "") <> DialogResult.Yes Then Exit Sub
+
+        Transaction(myCon, Sub()
+                               For Each dRow As DataRow In dt.Rows
+                                   KardexLogInsert(dRow("kar_auto"), "1")
+                                   My_EXECUTE(myCon, " DELETE FROM kardex WHERE kar_auto = " & dRow("kar_auto"), WSREC.DBDir)
+                               Next
+                           End Sub)
+
+        txtBigo.Text = "" : txtBigo2.Text = "" : txtHistory.Text = "" : txtInNurse.Text = ""
+        KardexNoteLoad(_kardexRecord)
+        KardexChk()
+    End Sub
+
+    Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
+        Clear(True)
+    End Sub
+
+    Private Sub btnDelete_Click(sender As Object, e As EventArgs) Handles btnDelete.Click
+        If Trim(_kardexRecord.Chart) = "" Then Exit Sub
+        KardexDelete(Format(dtiYmd.Value, "yyyyMMdd"), _kardexRecord.Ibymd, Trim(Microsoft.VisualBasic.Left(cmbShift.Text, 1)))
+    End Sub
+
+    Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
+        Me.Close()
+    End Sub
+
+    Private Sub dtiYmd_ValueChanged(sender As Object, e As EventArgs) Handles dtiYmd.ValueChanged
+        If FormLoadChk = False Then Exit Sub
+
+        SearchPeriodSet()
+        Dim chart As String = _kardexRecord.Chart
+        ibwonList()
+        If Trim(chart) = "" Then Exit Sub
+
+        ' The open patient is reopened on the new date, or closed when not in that day's list.
+        Dim row = GetRowByChart(chart)
+        If row <> -1 Then
+            kardexClick(row)
+        Else
+            Clear(True)
+        End If
+    End Sub
+
+    Private Sub sprIb_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprIb.CellClick
+        If e.ColumnHeader = True OrElse e.Button <> MouseButtons.Left Then Exit Sub
+        If e.Row < 0 OrElse e.Row >= sprIb.Sheets(0).RowCount Then Exit Sub
+        ' Clicking the patient already open keeps what is being typed.
+        If Trim(sprIb.Sheets(0).Cells(e.Row, sprIb.Sheets(0).Columns("차트번호").Index).Value & "") = _kardexRecord.Chart Then Exit Sub
+        kardexClick(e.Row)
+    End Sub
+
+    Private Sub sprIb_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprIb.CellDoubleClick
+        If e.ColumnHeader = True Then Exit Sub
+        If e.Row < 0 OrElse e.Row >= sprIb.Sheets(0).RowCount Then Exit Sub
+        If sprIb.Sheets(0).Cells(e.Row, 0).Tag Is Nothing Then Exit Sub
+
+        Dim kR As KardexRec = sprIb.Sheets(0).Cells(e.Row, 0).Tag
+        Dim form As New frmKardexHistory
+        If form.firstSetting(kR.Chart, kR.Ibymd, Format(dtiYmd.Value, "yyyyMMdd")) Then
+            form.Show(Me)
+        Else
+            form.Dispose()
+            Msg("비고 과거력이 없습니다.", MessageBoxButtons.OK, 1, "")
+        End If
+    End Sub
+
+    Private Sub sprIb_KeyDown(sender As Object, e As KeyEventArgs) Handles sprIb.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            kardexClick(sprIb.Sheets(0).ActiveRowIndex)
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub tab간호기록_SelectedTabChanged(sender As Object, e As DevComponents.DotNetBar.TabStripTabChangedEventArgs) Handles tab간호기록.SelectedTabChanged
+        If FormLoadChk = False Then Exit Sub
+        LoadRecordTab()
+    End Sub
+
+    Private Sub txtHistory_KeyDown(sender As Object, e As KeyEventArgs) Handles txtHistory.KeyDown
+        ' Ctrl+S saves the note and stays on the patient, as 재저장 does.
+        If e.Control AndAlso e.KeyCode = Keys.S Then
+            e.SuppressKeyPress = True
+            btnReSave.PerformClick()
+        End If
+    End Sub
+
 End Class

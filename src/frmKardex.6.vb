@@ -137,6 +137,21 @@ Partial Public Class frmKardex
         Dim birthDay As String
     End Structure
 
+    ''' <summary>
+    ''' One saved kardex note (a row of kardex), kept in the Tag of the remark history grids.
+    ''' </summary>
+    Public Class KardexModel
+        Public Property ymd As String = ""
+        Public Property ibymd As String = ""
+        Public Property shift As String = ""
+        Public Property bigo As String = ""
+        Public Property bigo2 As String = ""
+        Public Property rtf As String = ""
+        Public Property rtf2 As String = ""
+        Public Property history As String = ""
+        Public Property username As String = ""
+    End Class
+
     Private Structure blRecord
         Dim prevChk As String
         Dim Chk As String
@@ -184,7 +199,7 @@ Partial Public Class frmKardex
 
         RecordLoad()
     End Sub
-    Private Sub sprKardex2_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs)
+    Private Sub sprKardex2_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprKardex2.CellClick
         If e.ColumnHeader = True Then Exit Sub
 
         If e.Button = MouseButtons.Right Then
@@ -202,7 +217,7 @@ Partial Public Class frmKardex
             End With
         End If
     End Sub
-    Private Sub sprKardex2_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs)
+    Private Sub sprKardex2_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprKardex2.CellDoubleClick
         If e.ColumnHeader = True Then Exit Sub
 
         With sprKardex2.ActiveSheet
@@ -217,7 +232,7 @@ Partial Public Class frmKardex
         End With
 
     End Sub
-    Private Sub sprKardex_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs)
+    Private Sub sprKardex_CellClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprKardex.CellClick
         If e.ColumnHeader = True Then Exit Sub
 
         If e.Button = MouseButtons.Right Then
@@ -232,7 +247,7 @@ Partial Public Class frmKardex
             End With
         End If
     End Sub
-    Private Sub sprKardex_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs)
+    Private Sub sprKardex_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles sprKardex.CellDoubleClick
         If e.ColumnHeader = True Then Exit Sub
 
         With sprKardex.ActiveSheet
@@ -247,13 +262,13 @@ Partial Public Class frmKardex
     End Sub
     Private Sub 비고삭제2ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 비고삭제2ToolStripMenuItem.Click
         Dim mdl = DirectCast(ctmsBigo2.Tag, KardexModel)
-        ' A note is identified for deletion by its date together with the admission date.
-        KardexDelete(mdl.ymd, mdl.ibymd)
+        ' A note is identified for deletion by its date, admission date and shift.
+        KardexDelete(mdl.ymd, mdl.ibymd, mdl.shift)
     End Sub
     Private Sub tsmiCopy비고2_Click(sender As Object, e As EventArgs) Handles tsmiCopy비고2.Click
         CopyBigo(txtBigo2, True)
     End Sub
-    Private Sub tsmiCopy과거력2_Click(sender As Object, e As EventArgs)
+    Private Sub tsmiCopy과거력2_Click(sender As Object, e As EventArgs) Handles tsmiCopy과거력2.Click
         CopyBigo(txtHistory, True)
     End Sub
     Private Sub CopyBigo2(richTextBox As DevComponents.DotNetBar.Controls.RichTextBoxEx)
@@ -282,7 +297,7 @@ Partial Public Class frmKardex
     End Sub
     Private Sub 비고삭제ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 비고삭제ToolStripMenuItem.Click
         Dim mdl = DirectCast(ctmsBigo.Tag, KardexModel)
-        KardexDelete(mdl.ymd, mdl.ibymd)
+        KardexDelete(mdl.ymd, mdl.ibymd, mdl.shift)
     End Sub
     Private Sub tsmiCopy비고_Click(sender As Object, e As EventArgs) Handles tsmiCopy비고.Click
         CopyBigo(txtBigo)
@@ -313,11 +328,12 @@ Partial Public Class frmKardex
         End If
     End Sub
     ''' <summary>
-    ''' Plain text is turned into RTF first, so plain and rich notes are appended by the same code.
+    ''' Plain text is appended as text on a new line, not through RTF, which does not carry Korean
+    ''' text under Mono.
     ''' </summary>
     Private Sub CopyText(richTextBox As DevComponents.DotNetBar.Controls.RichTextBoxEx, text As String)
-        Dim rtf = CsString.GetRtf(text)
-        CopyRtf(richTextBox, rtf)
+        If richTextBox.Text?.Trim() <> "" Then richTextBox.AppendText(vbLf)
+        richTextBox.AppendText(text)
     End Sub
     ''' <summary>
     ''' Edits run on an off-screen RichTextBox so the visible box's Rtf is assigned once, after the
@@ -457,7 +473,7 @@ Partial Public Class frmKardex
         End If
     End Sub
 
-    Private Sub btnNRdel_Click(sender As Object, e As EventArgs)
+    Private Sub btnNRdel_Click(sender As Object, e As EventArgs) Handles btnNRdel.Click
         frmNurseRecord.mDelete()
     End Sub
 
@@ -556,7 +572,7 @@ Partial Public Class frmKardex
         e.ShowTip = True
     End Sub
 
-    Private Sub com_bydong_SelectedValueChanged(sender As Object, e As EventArgs)
+    Private Sub com_bydong_SelectedValueChanged(sender As Object, e As EventArgs) Handles com_bydong.SelectedValueChanged
         ' Changes made while the combos are first filled are ignored.
         If Not loadingEnd Then Exit Sub ' 폼로드가 완료 안된경우 종료
         ' The sub-combo is refilled from the new main selection before the list reloads, so the
@@ -564,7 +580,7 @@ Partial Public Class frmKardex
         MCombox_Bsbase_sub(com_bydong2, com_bydong.SelectedValue)
         ibwonList()
     End Sub
-    Private Sub com_bydong2_SelectedValueChanged(sender As Object, e As EventArgs)
+    Private Sub com_bydong2_SelectedValueChanged(sender As Object, e As EventArgs) Handles com_bydong2.SelectedValueChanged
         If Not loadingEnd Then Exit Sub ' 폼로드가 완료 안된경우 종료
         ibwonList()
     End Sub

@@ -326,4 +326,47 @@ Partial Public Class frmKardex
         End If
     End Sub
 
+    Private Sub DataLoad2()
+        If Trim(_kardexRecord.Chart) = "" Then Exit Sub
+        If dteSymd.DateTime.Date > EndDateEdit.DateTime.Date Then
+            Msg("조회 시작일자가 종료일자보다 늦습니다.", MessageBoxButtons.OK, 1, "")
+            Exit Sub
+        End If
+
+        Me.Cursor = Cursors.WaitCursor
+        Dim tab = tabData2.SelectedTab
+        If tab Is tabi투약주사기록 Then
+            ToyakLoad(_kardexRecord)
+        ElseIf tab Is tabi검사기록 Then
+            LabLoad(_kardexRecord)
+        ElseIf tab Is tabiXray Then
+            XrayLoad(_kardexRecord)
+        ElseIf tab Is tabi처치기록 Then
+            TreatmentLoad(_kardexRecord)
+        ElseIf tab Is tabiPRN처방 Then
+            PRNLoad(_kardexRecord)
+        ElseIf tab Is tabi처방지시오더 Then
+            JisiOrderLoad(_kardexRecord)
+        ElseIf tab Is tabi판독결과 Then
+            PandokLoad(_kardexRecord)
+        End If
+        Me.Cursor = Cursors.Default
+    End Sub
+
+    Private Sub PandokLoad(kR As KardexRec)
+        Dim sv = sprData2.Sheets("판독결과")
+        sv.RowCount = 0
+
+        Dim results = BreportRepositoryP.GetPandokResults(kR, dteSymd.DateTime, EndDateEdit.DateTime)
+        sv.RowCount = results.Count
+        Dim svYmd As String = Nothing
+        For row As Integer = 0 To results.Count - 1
+            WriteYmdToCell(sv, row, results(row).Ymd, svYmd)
+            CellX(sv, row, "코드").Value = results(row).Code
+            CellX(sv, row, "명칭").Value = results(row).Myung
+            CellX(sv, row, "판독결과").Value = results(row).Result
+            sv.Rows(row).Height = sv.GetPreferredRowHeight(row)
+        Next
+    End Sub
+
 End Class

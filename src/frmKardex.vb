@@ -119,10 +119,8 @@ Partial Public Class frmKardex
 	''' Public, so code outside the assembly can replace this value at any time.
 	''' </summary>
 	Public mUsrR As cspVarSetup.clsVarSetup.userRecord
-	''' <summary>
-	''' As a Friend field, this can be set by any code in the assembly, not only by this form.
-	''' </summary>
-	Friend Hanbang As Boolean
+	Public Property Hanbang As Boolean Implements ComPublic.IPublicMainBy.Hanbang
+	Public Property Weibgu As String = "1" Implements ComPublic.IPublicMainBy.Weibgu
 	'-- 속도 향상에 도움이 되라고 이와 같이 중첩 TYPE 선언 함 --
 	Private _kardexRecord As KardexRec
 
@@ -156,6 +154,9 @@ Partial Public Class frmKardex
     ''' until code sets it.
     ''' </summary>
     Dim loadingEnd As Boolean
+
+    Private poLoaded As String = ""
+    Private WithEvents btnNRdel As DevExpress.XtraEditors.SimpleButton
 
 
 End Class

@@ -117,8 +117,8 @@ Partial Public Class frmPickup
 
     Private Function jyUnionStringMaking(Saup As String, Symd As String, Eymd As String, hStr As String, dbName As String) As String
         Dim ret As String
-        Dim iYM As String = Left(Symd, 6)
-        Dim iYY As Integer = Val(Left(iYM, 4))
+        Dim iYM As String = Strings.Left(Symd, 6)
+        Dim iYY As Integer = Val(Strings.Left(iYM, 4))
         Dim iMM As Integer = Val(Mid(iYM, 5, 2))
 
         Dim monthSymd As String = ""
@@ -131,7 +131,7 @@ Partial Public Class frmPickup
         ' compare correctly as text only because both sides are zero-padded to six digits. For
         ' example, a range from November to the following February queries four tables, and the
         ' year rolls over after December.
-        Do Until Trim(iYM) > Left(Eymd, 6)
+        Do Until Trim(iYM) > Strings.Left(Eymd, 6)
             monthTermSeek(iYM, Symd, Eymd, monthSymd, monthEymd)
             jyTbl = dbName & ".jy" & iYM
             jyStr = " (

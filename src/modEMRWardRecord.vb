@@ -1010,7 +1010,7 @@ Module modEMRWardRecord
         dr = dTMd.Select(WSQL)
         Dim ConvertTimeFull = Function(tTime As String) As String
                                   Dim rtnTime As String
-                                  Dim fmtTime As String = Left(tTime, 2) & ":" & Mid(tTime, 3, 2)
+                                  Dim fmtTime As String = Strings.Left(tTime, 2) & ":" & Mid(tTime, 3, 2)
                                   If IsDate(fmtTime) Then
                                       rtnTime = fmtTime
                                   Else
@@ -1099,7 +1099,7 @@ Module modEMRWardRecord
 
         Dim ConvertTimeFull = Function(tTime As String) As String
                                   Dim rtnTime As String
-                                  Dim fmtTime As String = Left(tTime, 2) & ":" & Mid(tTime, 3, 2)
+                                  Dim fmtTime As String = Strings.Left(tTime, 2) & ":" & Mid(tTime, 3, 2)
                                   If IsDate(fmtTime) Then
                                       rtnTime = fmtTime
                                   Else
@@ -1274,7 +1274,7 @@ Module modEMRWardRecord
                 If Trim(hCode) = "04" And Haesu = 2 Then
                     Dim tmp As String
                     tmp = Trim(dT.Rows(0).Item("kt_myung") & "")
-                    Myung = Left(tmp, 4) + "0000" + Mid(tmp, 5, 4) + "0000"
+                    Myung = Strings.Left(tmp, 4) + "0000" + Mid(tmp, 5, 4) + "0000"
                 Else
                     Myung = Trim(dT.Rows(0).Item("kt_myung") & "")
                 End If
@@ -1670,9 +1670,9 @@ Module modEMRWardRecord
         Dim tJyTbl As String
 
         If Hanbang = True Then
-            tJyTbl = WSREC.MisDir & Saup & ".jy" & Left(Ymd, 6)
+            tJyTbl = WSREC.MisDir & Saup & ".jy" & Strings.Left(Ymd, 6)
         Else
-            tJyTbl = WSREC.JinryoDir & Saup & ".jy" & Left(Ymd, 6)
+            tJyTbl = WSREC.JinryoDir & Saup & ".jy" & Strings.Left(Ymd, 6)
         End If
         On Error GoTo L0
         SQL = ""
@@ -1780,8 +1780,8 @@ L0:
             psEtcName = Trim(dT.Rows(0).Item("ps_etcname") & "")
             psStime = Trim(dT.Rows(0).Item("ps_stime") & "")
             psEtime = Trim(dT.Rows(0).Item("ps_etime") & "")
-            disMessage = Left(psStime, 2) & "시 " & Mid(psStime, 3) & "분 부터 "
-            disMessage += Left(psEtime, 2) & "시 " & Mid(psEtime, 3) & "분 까지 " & psEtcName & " 스케줄이 잡혀있습니다.!!"
+            disMessage = Strings.Left(psStime, 2) & "시 " & Mid(psStime, 3) & "분 부터 "
+            disMessage += Strings.Left(psEtime, 2) & "시 " & Mid(psEtime, 3) & "분 까지 " & psEtcName & " 스케줄이 잡혀있습니다.!!"
         End If
         dT = Nothing
     End Function
@@ -1904,12 +1904,12 @@ L0:
             Dim soIndex As String
             soIndex = Trim(dT.Rows(0).Item("sol_index") & "")
             soYmd = Trim(dT.Rows(0).Item("sol_symd") & "")
-            soTime = Left(Trim(dT.Rows(0).Item("sol_stime") & ""), 4)
+            soTime = Strings.Left(Trim(dT.Rows(0).Item("sol_stime") & ""), 4)
             seYmd = Trim(dT.Rows(0).Item("sol_eymd") & "")
-            seTime = Left(Trim(dT.Rows(0).Item("sol_etime") & ""), 4)
+            seTime = Strings.Left(Trim(dT.Rows(0).Item("sol_etime") & ""), 4)
             If Trim(dT.Rows(0).Item("sol_check") & "") = "1" Then
                 seYmd = Trim(dT.Rows(0).Item("sol_rymd") & "")
-                seTime = Left(Trim(dT.Rows(0).Item("sol_rtime") & ""), 4)
+                seTime = Strings.Left(Trim(dT.Rows(0).Item("sol_rtime") & ""), 4)
             End If
             If Trim(soIndex) = "1" Then
                 If Trim(soYmd) = Trim(Ymd) Then
@@ -1975,7 +1975,7 @@ L0:
         SQL += ControlChars.Lf + "WHERE nsd_nsauto = " & nsAuto & " "
         SQL += ControlChars.Lf + "  AND nsd_chart = '" & Chart & "' "
         SQL += ControlChars.Lf + "  AND nsd_ymd = '" & Ymd & "' "
-        If DSection = True Then SQL += ControlChars.Lf + "  AND LEFT(nsd_code, 4) = '" & Left(ndCode, 4) & "' "
+        If DSection = True Then SQL += ControlChars.Lf + "  AND LEFT(nsd_code, 4) = '" & Strings.Left(ndCode, 4) & "' "
         If DSection = False Then SQL += ControlChars.Lf + "  AND nsd_code = '" & ndCode & "' "
         dT = My_SELECT(myCon, SQL, WSREC.DBDir)
         If dT.Rows.Count = 0 Then

@@ -1,0 +1,22 @@
+CREATE TABLE IF NOT EXISTS `%TABLE%` (
+  `gd_auto` BIGINT NOT NULL AUTO_INCREMENT,
+  `gd_saup` VARCHAR(64) NOT NULL DEFAULT '',
+  `gd_weibgu` VARCHAR(64) NOT NULL DEFAULT '',
+  `gd_gubun` VARCHAR(64) NOT NULL DEFAULT '',
+  `gd_chart` VARCHAR(64) NOT NULL DEFAULT '',
+  `gd_ymd` VARCHAR(8) NOT NULL DEFAULT '',
+  `gd_yuhyung` VARCHAR(64) NOT NULL DEFAULT '',
+  `gd_jinchal` VARCHAR(64) NOT NULL DEFAULT '',
+  `gd_bscode` VARCHAR(64) NOT NULL DEFAULT '',
+  `gd_suname` VARCHAR(200) NOT NULL DEFAULT '',
+  `gd_sex` VARCHAR(64) NOT NULL DEFAULT '',
+  `gd_nai` VARCHAR(64) NOT NULL DEFAULT '',
+  `gd_dc` VARCHAR(64) NOT NULL DEFAULT '',
+  `gd_etc1` VARCHAR(64) NOT NULL DEFAULT '',
+  `gd_etc2` VARCHAR(64) NOT NULL DEFAULT '',
+  `gd_etc3` VARCHAR(64) NOT NULL DEFAULT '',
+  `gd_etc4` VARCHAR(64) NOT NULL DEFAULT '',
+  `gd_etc5` VARCHAR(64) NOT NULL DEFAULT '',
+  PRIMARY KEY (`gd_auto`),
+  KEY (`gd_chart`, `gd_ymd`)
+);

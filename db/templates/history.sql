@@ -1,0 +1,23 @@
+CREATE TABLE IF NOT EXISTS `%TABLE%` (
+  `dd_auto` BIGINT NOT NULL AUTO_INCREMENT,
+  `dd_saup` VARCHAR(64) NOT NULL DEFAULT '',
+  `dd_weibgu` VARCHAR(64) NOT NULL DEFAULT '',
+  `dd_gubun` VARCHAR(64) NOT NULL DEFAULT '',
+  `dd_code` VARCHAR(64) NOT NULL DEFAULT '',
+  `dd_chart` VARCHAR(64) NOT NULL DEFAULT '',
+  `dd_ymd` VARCHAR(8) NOT NULL DEFAULT '',
+  `dd_dup` INT NOT NULL DEFAULT 0,
+  `dd_yuhyung` VARCHAR(64) NOT NULL DEFAULT '',
+  `dd_jinchal` VARCHAR(64) NOT NULL DEFAULT '',
+  `dd_chongto` DOUBLE NOT NULL DEFAULT 0,
+  `dd_gupyeo` VARCHAR(64) NOT NULL DEFAULT '',
+  `dd_gyobu` VARCHAR(64) NOT NULL DEFAULT '',
+  `dd_haesu` DOUBLE NOT NULL DEFAULT 0,
+  `dd_ilto` DOUBLE NOT NULL DEFAULT 0,
+  `dd_myung` VARCHAR(200) NOT NULL DEFAULT '',
+  `dd_yewe` VARCHAR(64) NOT NULL DEFAULT '',
+  `dd_yongbup` VARCHAR(64) NOT NULL DEFAULT '',
+  `dd_dc` VARCHAR(64) NOT NULL DEFAULT '',
+  PRIMARY KEY (`dd_auto`),
+  KEY (`dd_chart`, `dd_ymd`)
+);

@@ -1,0 +1,22 @@
+CREATE TABLE IF NOT EXISTS `%TABLE%` (
+  `la_auto` BIGINT NOT NULL AUTO_INCREMENT,
+  `la_jyauto` BIGINT NOT NULL DEFAULT 0,
+  `la_chart` VARCHAR(64) NOT NULL DEFAULT '',
+  `la_ymd` VARCHAR(8) NOT NULL DEFAULT '',
+  `la_dup` INT NOT NULL DEFAULT 0,
+  `la_abnormal` VARCHAR(64) NOT NULL DEFAULT '',
+  `la_chauto` BIGINT NOT NULL DEFAULT 0,
+  `la_gdauto` BIGINT NOT NULL DEFAULT 0,
+  `la_jungsang` VARCHAR(200) NOT NULL DEFAULT '',
+  `la_subcode` VARCHAR(64) NOT NULL DEFAULT '',
+  `la_submyung` VARCHAR(200) NOT NULL DEFAULT '',
+  `la_values` VARCHAR(200) NOT NULL DEFAULT '',
+  `la_dc` VARCHAR(64) NOT NULL DEFAULT '',
+  `la_etc1` VARCHAR(64) NOT NULL DEFAULT '',
+  `la_etc2` VARCHAR(64) NOT NULL DEFAULT '',
+  `la_etc3` VARCHAR(64) NOT NULL DEFAULT '',
+  `la_etc4` VARCHAR(64) NOT NULL DEFAULT '',
+  `la_etc5` VARCHAR(64) NOT NULL DEFAULT '',
+  PRIMARY KEY (`la_auto`),
+  KEY (`la_chauto`)
+);

@@ -1,0 +1,79 @@
+' Replacement for the maker's library cspModComRecord (modDataSeek), written from its callers in lannoLia:
+' the acting code-list record and the md/ji key look-ups, run through cspModCommon's query helpers.
+Imports cspModCommon
+Imports cspModCommon.modCommon
+
+Namespace cspModComRecord
+    Public Module modDataSeek
+        ''' <summary>One order line of an acting list, with its six dose slots (tsR(1..6)).</summary>
+        Public Structure CodeListRecord
+            Public tsR() As TimeStampRecord
+            Public jyAuto As Long
+            Public Ymd As String
+            Public Nurse As String
+            Public ysCode As String
+            Public ysMyung As String
+            Public Gu As String
+            Public Ilto As Double
+            Public Haesu As Integer
+            Public brCode As String
+            Public Yongbup As String
+            Public Chamgo As String
+            Public hCode As String
+            Public mCode As String
+            Public User As String
+            Public oActing As String
+            Public actUser As String
+            Public actDate As String
+            Public Dup As Long
+            Public mdAuto As Double
+            Public oHaesu As Integer
+            Public oYongbup As String
+            Public mdDup As Long
+            Public mdUser As String
+            Public oChange As Boolean
+        End Structure
+
+        Private Function MdTable(hanbang As Boolean) As String
+            Return If(hanbang, "hmd", "md")
+        End Function
+
+        Private Function Scalar(sql As String, db As String) As Object
+            Dim dt As DataTable = My_SELECT(myCon, sql, db)
+            If dt Is Nothing OrElse dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)(0)) Then Return Nothing
+            Return dt.Rows(0)(0)
+        End Function
+
+        Private Function Q(s As String) As String
+            Return "'" & Replace(Replace(If(s, ""), "\", "\\"), "'", "''") & "'"
+        End Function
+
+        ''' <summary>Next md_dup (case number) for this business, chart and day.</summary>
+        Public Function mdMaxDupSeek(Saup As String, Chart As String, Ymd As String, Optional Hanbang As Boolean = False) As Long
+            Dim v = Scalar("SELECT IFNULL(MAX(md_dup), 0) FROM " & MdTable(Hanbang) &
+                           " WHERE md_saup = " & Q(Saup) & " AND md_chart = " & Q(Chart) & " AND md_ymd = " & Q(Ymd), WSREC.DBDir)
+            Return If(v Is Nothing, 0, CLng(v)) + 1
+        End Function
+
+        ''' <summary>md_auto of the acting row of this order (md_jyauto) on this day; 0 when there is none.</summary>
+        Public Function mdAutoSeek(Saup As String, Chart As String, Ymd As String, jyAuto As Object, Optional Hanbang As Boolean = False) As Long
+            Dim v = Scalar("SELECT md_auto FROM " & MdTable(Hanbang) &
+                           " WHERE md_saup = " & Q(Saup) & " AND md_chart = " & Q(Chart) & " AND md_ymd = " & Q(Ymd) &
+                           " AND md_jyauto = " & Val(jyAuto) & " ORDER BY md_auto DESC LIMIT 1", WSREC.DBDir)
+            Return If(v Is Nothing, 0, CLng(v))
+        End Function
+
+        ''' <summary>jy_auto of the inpatient copy (ji table in DBNAME &amp; Saup) of an order: same prescription
+        ''' (jy_jrauto) and day, linked by jy_jyauto or else by code; 0 when there is none.</summary>
+        Public Function jiAutoSeek(DBNAME As String, jiTbl As String, jrAuto As Object, Saup As String, Ymd As String,
+                                   ysCode As String, jyAuto As Object, Optional etc As String = "") As Long
+            Dim db = DBNAME & Saup
+            If Not TableExists(db, jiTbl) Then Return 0
+            Dim v = Scalar("SELECT jy_auto FROM " & jiTbl & " WHERE jy_jrauto = " & Val(jrAuto) & " AND jy_ymd = " & Q(Ymd) &
+                           " AND (jy_jyauto = " & Val(jyAuto) & " OR jy_yscode = " & Q(ysCode) & ") AND jy_dc <> '1'" &
+                           " ORDER BY jy_jyauto = " & Val(jyAuto) & " DESC, jy_auto LIMIT 1", db)
+            Return If(v Is Nothing, 0, CLng(v))
+        End Function
+
+    End Module
+End Namespace

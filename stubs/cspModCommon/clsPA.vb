@@ -1,0 +1,224 @@
+' Replacement for the maker's library cspModCommon (clsPA), written from its callers in lannoLia:
+' acting (md/hmd dose slots, jy/ji acting counts, jr acting state) and pickup (jy/ch/ji pickup state, jr pickup state) writes.
+Imports MySql.Data.MySqlClient
+
+Namespace cspModCommon
+    ' One dose slot: check ("0" none, "1" given, "2" refused), nurse, time.
+    Public Structure TimeStampRecord
+        Public Chk As Integer
+        Public User As String
+        Public uName As String
+        Public tTime As String
+        Public timeCheck As String
+    End Structure
+
+    Public Class clsPA
+        ' One md row (a day's acting of one order): slots 1..6.
+        Public Class mdRecord
+            Public Auto As Long
+            Public Saup, Chart, IbYmd, Ymd, Teymd, Yuhyung, bsCode, Jinchal, Suname As String
+            Public Dup As Integer
+            Public ilto, Haesu As Double
+            Public hCode, mCode, Yongbup, YongbupName, Chamgo, ysCode, Username, Etc1 As String
+            Public jyAuto As Long
+            Public Chk(6), User(6), Time(6) As String
+            Public actingHaesu As Integer
+            Public tActing As Integer
+            Public Sub New(Optional clear As Boolean = True)
+                For i = 0 To 6
+                    Chk(i) = "0" : User(i) = "" : Time(i) = ""
+                Next
+            End Sub
+        End Class
+
+        Private Shared Function MdTable(hanbang As Boolean) As String
+            Return If(hanbang, "hmd", "md")
+        End Function
+
+        ' The 한방 order databases are MisDir + business.
+        Private Shared Function IsHanDb(db As String) As Boolean
+            Return Not String.IsNullOrEmpty(WSREC.MisDir) AndAlso WSREC.MisDir <> WSREC.JinryoDir AndAlso If(db, "").StartsWith(WSREC.MisDir, StringComparison.OrdinalIgnoreCase)
+        End Function
+
+        Private Shared Function S(v As Object) As String
+            Return SqlStr(v)
+        End Function
+
+        ' ---- code tables read once per search ----
+        Public Shared Function GetDicBr(hanbang As Boolean) As Dictionary(Of String, DataRow)
+            Return ToDic(My_SELECT(myCon, $"SELECT * FROM {If(hanbang, "hbr", "br")} WHERE br_code LIKE '13%'", WSREC.DBDir), "br_code")
+        End Function
+
+        Public Shared Function GetDicKt(hanbang As Boolean) As Dictionary(Of String, DataRow)
+            Return ToDic(My_SELECT(myCon, $"SELECT * FROM {If(hanbang, "hkt", "kt")} WHERE kt_code LIKE '25%'", WSREC.DBDir), "kt_code")
+        End Function
+
+        Public Shared Function GetDicYs(hanbang As Boolean) As Dictionary(Of String, DataRow)
+            Return ToDic(My_SELECT(myCon, $"SELECT * FROM {If(hanbang, "hys", "ys")}", WSREC.DBDir), "ys_code")
+        End Function
+
+        Private Shared Function ToDic(dt As DataTable, key As String) As Dictionary(Of String, DataRow)
+            Dim d As New Dictionary(Of String, DataRow)(StringComparer.OrdinalIgnoreCase)
+            For Each r As DataRow In dt.Rows
+                Dim k = r(key).ToString().Trim()
+                If Not d.ContainsKey(k) Then d.Add(k, r)
+            Next
+            Return d
+        End Function
+
+        Private Shared Function Col(r As DataRow, name As String) As String
+            If r Is Nothing OrElse Not r.Table.Columns.Contains(name) OrElse IsDBNull(r(name)) Then Return ""
+            Return r(name).ToString().Trim()
+        End Function
+
+        Public Shared Function GetYongbupNameDicBr(dbr As Dictionary(Of String, DataRow), hCode As String, yongbup As String, wecode As String, hanbang As Boolean) As String
+            Dim r As DataRow = Nothing
+            If dbr IsNot Nothing AndAlso dbr.TryGetValue("13" & Trim(yongbup), r) Then Return Col(r, "br_myung")
+            Return Trim(yongbup)
+        End Function
+
+        ' The dose times of an order into slots 1..Haesu ("HH:mm"): the order's own acting times (jy_etc24, e.g. "0800,1300"),
+        ' else the usage's dose pattern (br_toyak "110100") with the time table of kt 25xx (4 digits per dose).
+        Public Shared Sub TimeStamp(ByRef ts() As TimeStampRecord, hCode As String, haesu As Double, yongbup As String, hanbang As Boolean, actingTime As String,
+                                    ysCode As String, dYs As Dictionary(Of String, DataRow), dKt As Dictionary(Of String, DataRow), dBr As Dictionary(Of String, DataRow))
+            If ts Is Nothing OrElse ts.Length < 7 Then ReDim Preserve ts(6)
+            For i = 0 To 6
+                ts(i) = New TimeStampRecord With {.Chk = 0, .User = "", .uName = "", .tTime = "", .timeCheck = "0"}
+            Next
+            Dim n = CInt(Math.Min(Math.Max(haesu, 0), 6))
+            Dim own = Split(Trim(actingTime), ",").Select(Function(x) Mtrim(x)).Where(Function(x) x.Length >= 4).ToList()
+            If own.Count > 0 Then
+                For i = 1 To Math.Min(own.Count, 6)
+                    ts(i).tTime = Ttrim(own(i - 1)) : ts(i).timeCheck = "1"
+                Next
+                Return
+            End If
+            Dim pattern = ""
+            Dim br As DataRow = Nothing
+            If Trim(hCode) = "03" AndAlso dBr IsNot Nothing AndAlso dBr.TryGetValue("13" & Trim(yongbup), br) Then pattern = Col(br, "br_toyak")
+            If pattern.Replace("0", "") = "" Then
+                pattern = New String("1"c, n).PadRight(6, "0"c)
+                If n = 2 Then pattern = "101000"
+            End If
+            Dim uj As String
+            If Trim(hCode) = "03" Then
+                Dim u = Col(br, "br_username")
+                uj = "3" & If(u = "1" OrElse (u = "3" AndAlso Not hanbang), u, "2")
+            Else
+                uj = If(Trim(hCode).Length >= 2, Trim(hCode).Substring(1, 1), "0") & n
+            End If
+            Dim kt As DataRow = Nothing
+            Dim times = If(dKt IsNot Nothing AndAlso dKt.TryGetValue("25" & uj, kt), Col(kt, "kt_myung"), "0800130018002200")
+            Dim k = 0
+            For i = 1 To 6
+                If Mid(pattern, i, 1) = "1" Then
+                    Dim t = Mid(times, k * 4 + 1, 4)
+                    k += 1
+                    If t.Length = 4 AndAlso t <> "0000" Then ts(i).tTime = Ttrim(t) : ts(i).timeCheck = "1"
+                End If
+            Next
+        End Sub
+
+        ' Reads the md columns of a search row (md_chk1.., md_user1.., md_time1..) into the slots.
+        Public Shared Sub mdRead2(row As DataRow, haesu As Double, yongbup As String, ByRef ts() As TimeStampRecord, ByRef mdDup As Integer, ByRef mdUser As String, ByRef mdAuto As Integer, hanbang As Boolean)
+            mdAuto = CInt(Val(Col(row, "md_auto")))
+            mdDup = CInt(Val(Col(row, "md_dup")))
+            mdUser = Col(row, "md_username")
+            If mdAuto = 0 Then Return
+            For i = 1 To 6
+                Dim t = Col(row, "md_time" & i)
+                ts(i).Chk = CInt(Val(Col(row, "md_chk" & i)))
+                ts(i).User = Col(row, "md_user" & i)
+                If Mtrim(t).Length >= 4 Then ts(i).tTime = Ttrim(t) : ts(i).timeCheck = "1"
+            Next
+        End Sub
+
+        Public Shared Function mdAutoSeek(saup As String, chart As String, ymd As String, jyAuto As Long, hanbang As Boolean) As Long
+            Dim dt = My_SELECT(myCon, $"SELECT md_auto FROM {MdTable(hanbang)} WHERE md_saup = '{S(saup)}' AND md_chart = '{S(chart)}' AND md_ymd = '{S(ymd)}' AND md_jyauto = {jyAuto} AND md_dc <> '1' ORDER BY md_auto LIMIT 1", WSREC.DBDir)
+            Return If(dt.Rows.Count = 0, 0, CLng(dt.Rows(0)(0)))
+        End Function
+
+        Private Shared Function SlotSql(md As mdRecord) As String
+            Dim sb As New Text.StringBuilder
+            For i = 1 To 6
+                sb.Append($", md_chk{i} = '{S(md.Chk(i))}', md_user{i} = '{S(md.User(i))}', md_time{i} = '{S(md.Time(i))}'")
+            Next
+            Return sb.ToString()
+        End Function
+
+        Public Shared Function InsertMd(db As String, md As mdRecord, hanbang As Boolean, userId As String, userName As String, Optional x As Boolean = False) As Long
+            Dim t = MdTable(hanbang)
+            If md.Dup = 0 Then
+                Dim dt = My_SELECT(myCon, $"SELECT IFNULL(MAX(md_dup), 0) + 1 FROM {t} WHERE md_saup = '{S(md.Saup)}' AND md_chart = '{S(md.Chart)}' AND md_ymd = '{S(md.Ymd)}'", WSREC.DBDir)
+                md.Dup = CInt(dt.Rows(0)(0))
+            End If
+            Dim id As Long
+            My_EXECUTE(myCon, $"INSERT INTO {t} SET md_saup = '{S(md.Saup)}', md_chart = '{S(md.Chart)}', md_ibymd = '{S(md.IbYmd)}', md_ymd = '{S(md.Ymd)}', md_dup = {md.Dup},
+                md_teymd = '{S(md.Teymd)}', md_yuhyung = '{S(md.Yuhyung)}', md_bscode = '{S(md.bsCode)}', md_jinchal = '{S(md.Jinchal)}', md_suname = '{S(md.Suname)}',
+                md_nurse = '{S(userName)}', md_ilto = {md.ilto}, md_haesu = {md.Haesu}, md_hcode = '{S(md.hCode)}', md_mcode = '{S(md.mCode)}', md_yongbup = '{S(md.Yongbup)}',
+                md_chamgo = '{S(md.Chamgo)}', md_yscode = '{S(md.ysCode)}', md_username = '{S(If(md.Username, userId))}', md_jyauto = {md.jyAuto},
+                md_etc1 = '{S(md.Etc1)}', md_etc2 = '{S(md.YongbupName)}', md_dc = '0'{SlotSql(md)}", WSREC.DBDir, id)
+            md.Auto = id
+            Return id
+        End Function
+
+        Public Shared Sub UpdateMd(db As String, md As mdRecord, userId As String, Optional x As Boolean = False)
+            My_EXECUTE(myCon, $"UPDATE {MdTable(IsHanDb(db))} SET md_username = '{S(If(md.Username, userId))}'{SlotSql(md)} WHERE md_auto = {md.Auto}", WSREC.DBDir)
+        End Sub
+
+        ' Acting count (rilto), state (bilto: 1 done, 2 partly) and who/when (etc1 "user<TAB>time") of one order.
+        Public Shared Sub UpdateJy(table As String, db As String, actingHaesu As Integer, tActing As Integer, actUser As String, actTime As String, jyAuto As Long, ymd As String)
+            My_EXECUTE(myCon, $"UPDATE {table} SET jy_rilto = {actingHaesu}, jy_bilto = {tActing}, jy_etc1 = '{S(actUser & vbTab & actTime)}' WHERE jy_auto = {jyAuto}", db)
+        End Sub
+
+        ' The ji row that mirrors a jy row.
+        Public Shared Function JiAutoSeek(db As String, jiTable As String, jrAuto As Long, saup As String, ymd As String, ysCode As String, jyAuto As Long, ByRef errText As String) As Long
+            Dim dt = My_SELECT(myCon, $"SELECT jy_auto FROM {jiTable} WHERE jy_jrauto = {jrAuto} AND jy_saup = '{S(saup)}' AND jy_ymd = '{S(ymd)}' AND jy_yscode = '{S(ysCode)}' AND jy_dc <> '1' ORDER BY jy_auto LIMIT 1", db)
+            If dt.Rows.Count = 0 Then errText = $"{jiTable}: {ysCode} 없음" : Return 0
+            Return CLng(dt.Rows(0)(0))
+        End Function
+
+        ' jr_etc4: 2 when every order of the visit is acted, 1 when some are, 0 when none.
+        Public Shared Sub JrActingSave(hanbang As Boolean, db As String, jrAuto As Long, chart As String, ymd As String)
+            Dim jy = "jy" & Left(ymd, 6), jr = "jr" & Left(ymd, 6)
+            Dim baseW = $"FROM {jy} WHERE jy_jrauto = {jrAuto} AND jy_chart = '{S(chart)}' AND jy_ymd = '{S(ymd)}' AND jy_gu <> 'M' AND jy_yscode <> '' AND jy_bs <> '2' AND jy_dc <> '1'"
+            Dim st = 2
+            If My_SELECT(myCon, $"SELECT jy_auto {baseW} AND jy_bilto <> '1' LIMIT 1", db).Rows.Count > 0 Then
+                st = If(My_SELECT(myCon, $"SELECT jy_auto {baseW} AND jy_bilto >= 1 LIMIT 1", db).Rows.Count > 0, 1, 0)
+            End If
+            My_EXECUTE(myCon, $"UPDATE {jr} SET jr_etc4 = '{st}' WHERE jr_auto = {jrAuto} AND jr_chart = '{S(chart)}'", db)
+        End Sub
+
+        ' Pickup state of orders: jy_bs (1 picked up, 0 cancelled, 2 hold), jy_etc5 "user<TAB>time"; also ch (and ji when Setup204).
+        Public Shared Sub JyPickupSave(hanbang As Boolean, db As String, chart As String, jyCode As String, dicJy As Dictionary(Of String, List(Of String)), churi As Integer,
+                                       userId As String, curTime As String, dcPickup As Boolean, dcIndex As Integer)
+            For Each kv In dicJy
+                If kv.Value.Count = 0 Then Continue For
+                Dim autos = String.Join(",", kv.Value.Select(Function(a) CLng(Val(a)).ToString()))
+                Dim ym = Right(kv.Key, 6)
+                Dim setSql = $"jy_bs = '{churi}', jy_dilto = 1, jy_etc5 = '{S(userId & vbTab & curTime)}'" &
+                             If(dcPickup, $", jy_etc11 = '{dcIndex}'", "") & If(churi > 0, ", jy_changeorder = '0', jy_etc15 = '0'", "")
+                My_EXECUTE(myCon, $"UPDATE jy{ym} SET {setSql} WHERE jy_auto IN ({autos})", db)
+                If UCase(WSREC.Setup204) = "Y" AndAlso TableManagement.Instance.Exists(db, "ji" & ym) Then
+                    My_EXECUTE(myCon, $"UPDATE ji{ym} SET {setSql} WHERE jy_auto IN ({autos})", db)
+                End If
+                Dim ch = If(hanbang, "hch", "ch") & ym
+                If TableManagement.Instance.Exists(WSREC.DBDir, ch) Then
+                    My_EXECUTE(myCon, $"UPDATE {ch} SET ch_etc3 = '{churi}'{If(dcPickup, $", ch_etc7 = '{dcIndex}'", "")} WHERE ch_jyauto IN ({autos})", WSREC.DBDir)
+                End If
+            Next
+        End Sub
+
+        ' jr_etc3: 1 when every live order of the visit is picked up (or on hold), else 0; jr_etc5 "user<TAB>time".
+        Public Shared Sub JrPickupSave(hanbang As Boolean, db As String, dicJr As Dictionary(Of String, List(Of String)), chart As String, userId As String, curTime As String)
+            For Each kv In dicJr
+                Dim ym = Right(kv.Key, 6)
+                For Each a In kv.Value
+                    Dim jrAuto = CLng(Val(a))
+                    Dim open = My_SELECT(myCon, $"SELECT jy_auto FROM jy{ym} WHERE jy_jrauto = {jrAuto} AND jy_dc <> '1' AND jy_bs NOT IN ('1', '2') LIMIT 1", db).Rows.Count > 0
+                    My_EXECUTE(myCon, $"UPDATE jr{ym} SET jr_etc3 = '{If(open, 0, 1)}', jr_etc5 = '{S(userId & vbTab & curTime)}' WHERE jr_auto = {jrAuto} AND jr_chart = '{S(chart)}'", db)
+                Next
+            Next
+        End Sub
+    End Class
+End Namespace

@@ -1,0 +1,153 @@
+' Test harness: the host's part (example/Launcher's Host) run once, the screens opened and driven on one UI
+' thread of their own, the message boxes they raise answered and kept, and SQL for the rows a test inserts.
+Imports System.Threading
+Imports MySql.Data.MySqlClient
+Imports cspModCommon
+
+Public Module TestHost
+    Private ReadOnly started As New ManualResetEventSlim()
+    Private uiThread As Thread
+    Private invoker As Control
+    Private watcher As Windows.Forms.Timer
+    Private user As cspVarSetup.clsVarSetup.userRecord
+
+    ''' <summary>Texts of the message boxes shown since the last Reset, answered with Answer.</summary>
+    Public ReadOnly Messages As New List(Of String)
+    Public Answer As DialogResult = DialogResult.Yes
+
+    Public ReadOnly Property CurrentUser As cspVarSetup.clsVarSetup.userRecord
+        Get
+            Return user
+        End Get
+    End Property
+
+    Private Sub EnsureStarted()
+        SyncLock started
+            If uiThread IsNot Nothing Then started.Wait() : Return
+            uiThread = New Thread(AddressOf UiMain) With {.IsBackground = True}
+            uiThread.SetApartmentState(ApartmentState.STA)
+            uiThread.Start()
+        End SyncLock
+        started.Wait()
+    End Sub
+
+    Private Sub UiMain()
+        invoker = New Control()
+        invoker.CreateControl()
+        Dim h = invoker.Handle
+        watcher = New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler watcher.Tick, AddressOf AnswerDialogs
+        watcher.Start()
+        user = Launcher.Host.Start()
+        started.Set()
+        Application.Run()
+    End Sub
+
+    ' A modal box blocks the UI thread in its own loop, which still runs this timer: read it and answer it.
+    Private Sub AnswerDialogs(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not f.Modal OrElse Not f.GetType().FullName.Contains("MessageBox") Then Continue For
+            Dim text = String.Join(" ", AllControls(f).Select(Function(c) c.Text).Concat({GetType(Form).GetField("text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)?.GetValue(f)?.ToString()}))
+            Dim msgField = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Messages.Add(If(msgField?.GetValue(f)?.ToString(), text))
+            f.DialogResult = If(f.CancelButton Is Nothing AndAlso Answer <> DialogResult.OK, DialogResult.OK, Answer)
+        Next
+    End Sub
+
+    Private Iterator Function AllControls(c As Control) As IEnumerable(Of Control)
+        For Each ch As Control In c.Controls
+            Yield ch
+            For Each g In AllControls(ch)
+                Yield g
+            Next
+        Next
+    End Function
+
+    ''' <summary>Runs the action on the UI thread and waits for it; its exception is thrown here.</summary>
+    Public Sub Ui(action As Action)
+        EnsureStarted()
+        Dim err As Exception = Nothing
+        invoker.Invoke(Sub()
+                           Try
+                               action()
+                           Catch ex As Exception
+                               err = ex
+                           End Try
+                       End Sub)
+        If err IsNot Nothing Then Throw New Exception("On the UI thread: " & err.Message, err)
+    End Sub
+
+    Public Function Ui(Of T)(f As Func(Of T)) As T
+        Dim r As T
+        Ui(Sub() r = f())
+        Return r
+    End Function
+
+    ''' <summary>Lets the UI thread handle what is queued (Shown, paints, timers) for a while.</summary>
+    Public Sub Pump(Optional ms As Integer = 300)
+        Dim until = Now.AddMilliseconds(ms)
+        Do
+            Ui(Sub() Application.DoEvents())
+            Thread.Sleep(20)
+        Loop While Now < until
+    End Sub
+
+    ''' <summary>Opens an entry point as the launcher does and returns the window it opened.</summary>
+    Public Function Open(Of TForm As Form)(entryPoint As String, Optional chart As String = "") As TForm
+        EnsureStarted()
+        CloseAll()
+        Messages.Clear()
+        Ui(Sub() Launcher.Host.Open(entryPoint, user, chart))
+        Pump()
+        Return Ui(Function() Application.OpenForms.OfType(Of TForm)().LastOrDefault())
+    End Function
+
+    Public Sub CloseAll()
+        Ui(Sub()
+               For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                   f.Close()
+                   f.Dispose()
+               Next
+           End Sub)
+    End Sub
+
+    ''' <summary>Runs SQL on a connection of its own; @p0, @p1 … take the values.</summary>
+    Public Function Sql(text As String, ParamArray values As Object()) As DataTable
+        EnsureStarted()
+        Using con As New MySqlConnection(modCommon.myCon.ConnectionString)
+            con.Open()
+            Using cmd As New MySqlCommand(text, con)
+                For i = 0 To values.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, values(i))
+                Next
+                Dim dt As New DataTable
+                Using r = cmd.ExecuteReader()
+                    dt.Load(r)
+                End Using
+                Return dt
+            End Using
+        End Using
+    End Function
+
+    Public Function Scalar(text As String, ParamArray values As Object()) As Object
+        Dim dt = Sql(text, values)
+        Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
+    End Function
+
+    ''' <summary>A chart number no other test uses.</summary>
+    Public Function NewChart() As String
+        Return "T" & (DateTime.Now.Ticks Mod 100000000).ToString("00000000")
+    End Function
+
+    ''' <summary>Clicks a control as a user does (raises its Click through PerformClick where it has one).</summary>
+    Public Sub Click(c As Control)
+        Ui(Sub()
+               If TypeOf c Is IButtonControl Then
+                   DirectCast(c, IButtonControl).PerformClick()
+               Else
+                   c.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+               End If
+           End Sub)
+        Pump(100)
+    End Sub
+End Module
