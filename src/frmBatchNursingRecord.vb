@@ -13,7 +13,8 @@ Public Class frmBatchNursingRecord
     Private Property frmBatchNursingAdd As New frmBatchNursingAdd
 
     Dim FormLoadChk As Boolean = False
-    Friend Hanbang As Boolean = False
+    Friend Property Hanbang As Boolean = False Implements IPublicMainBy.Hanbang
+    Public Property Weibgu As String = "1" Implements IPublicMainBy.Weibgu
     Public mUsrR As cspVarSetup.clsVarSetup.userRecord = New cspVarSetup.clsVarSetup.userRecord
     Public Temp As String = ""
     Private frmNurseCode As New frmNurseCode(0, False)
@@ -1058,6 +1059,19 @@ AND ( ch_endymd = '' OR ( ch_endymd <> '' AND ch_endymd >= '{3}' )) ",
             com_hTime.SelectedIndex = -1
             Call mSearch()
         End If
+    End Sub
+
+    Public Sub Read_IB(jdR As JdIbRecord) Implements IPublicMainBy.Read_IB
+        With spr_RecordList.Sheets(0)
+            For i As Integer = 0 To .RowCount - 1
+                If TypeOf .Cells(i, 0).Tag Is NursingRecord AndAlso CType(.Cells(i, 0).Tag, NursingRecord).Chart = jdR.Chart Then
+                    .SetActiveCell(i, 1)
+                    .AddSelection(i, -1, 1, -1)
+                    spr_RecordList.ShowCell(0, 0, i, 1, FarPoint.Win.Spread.VerticalPosition.Center, FarPoint.Win.Spread.HorizontalPosition.Nearest)
+                    Exit For
+                End If
+            Next
+        End With
     End Sub
 
     Public Function Read_HistoryToNurse(ddR As cspCalculateStructure.clsCalculateStructure.ddRecord) As Boolean Implements IPublicMainBy.Read_HistoryToNurse
