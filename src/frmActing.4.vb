@@ -395,7 +395,7 @@ Partial Public Class frmActing
         ComPublic.frmPrescriptions.SelectedCellChecking(sprActing.Sheets("Acting"), Chk, ComPublic.frmPrescriptions.SelectGubun.No)
     End Sub
 
-    Private Sub chk기간_CheckedChanged(sender As Object, e As EventArgs) Handles chk기간.CheckedChanged
+    Private Sub chk기간_CheckedChanged(sender As Object, e As EventArgs) Handles chk기간.Click
 
         If FormLoadChk = False Then Exit Sub
 

@@ -455,7 +455,7 @@ Partial Public Class frmBatchDementiaResult
 
         RS = My_SELECT(myCon, Sql, WSREC.DBDir)
         If RS.Rows.Count > 0 Then
-            Dim MyAddr As New RecordAction(Of dementiaResultListRecord, DataRow)(AddressOf CopyRecordFromRow)
+            Dim MyAddr As New ComPublic.clsRecord.RecordAction(Of dementiaResultListRecord, DataRow)(AddressOf CopyRecordFromRow)
             ' The exact match needs both jrAuto and Symd to agree. drlR is left as passed in when
             ' no such row exists.
             Dim RRow() As DataRow = RS.Select("drl_jrauto = " & drlR.jrAuto & " AND drl_symd = '" & Replace(drlR.Symd, "'", "''") & "' ")

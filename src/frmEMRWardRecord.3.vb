@@ -1,4 +1,5 @@
 Imports System.ComponentModel.DataAnnotations
+Imports ComPublic
 Imports cspModCommon
 Imports lannoLia.clsEMRWardRecode
 
@@ -98,7 +99,7 @@ Partial Public Class frmEMRWardRecord
 			tab_Treatment.Visible = True
 			tab_HMedication.Visible = True
 			tab_HTreatment.Visible = True
-			stabi_insulin.Visible = True
+			stabi_insulin.Visible = frmInsulinData IsNot Nothing
 
 		End If
 	End Sub
@@ -131,7 +132,7 @@ Partial Public Class frmEMRWardRecord
 
 		' The first character of the result is a status code. The text from the third character on
 		' is shown to the user.
-		sPatientCheck = PStatusData.GetCheckMsg(mUsrR, SAUP, Gan.Chart, Weibgu, Gan.Ymd, Gan.Ibymd)
+		sPatientCheck = PStatusData.GetCheckMsg(mUsrR, Gan.Saup, Gan.Chart, Weibgu, Gan.Ymd, Gan.Ibymd)
 
 		' Left of Nothing or "" gives "", so an empty result falls to Case Else and editing stays
 		' enabled.
@@ -268,6 +269,7 @@ Partial Public Class frmEMRWardRecord
 
 	'환자정보 Load
 	Public Sub IB_Information()
+		If Not FormLoad Then Exit Sub
 		' A blank chart skips the header fields, but wardRecordLoad still runs.
 		If Trim(Gan.Chart) <> "" Then
 			txt_chart.Text = Gan.Chart
@@ -341,7 +343,7 @@ Partial Public Class frmEMRWardRecord
 
 	Private Sub btn_mDelete_Click(sender As Object, e As EventArgs) Handles btn_mDelete.Click
 		If sTab_main.SelectedTab.Text = "간호기록지" Then
-			frmNurseRecord.mDelete()
+			If stab_Ns.SelectedTab.Text = "간호기록" Then frmNurseRecord.mDelete()
 		ElseIf sTab_main.SelectedTab.Text = "투약주사기록지" Then
 			frmMedication.mDelete()
 			frmMedication.mSearch()
@@ -368,7 +370,7 @@ Partial Public Class frmEMRWardRecord
 	Private Sub btn_mCancel_Click(sender As Object, e As EventArgs) Handles btn_mCancel.Click
 		mCancel()
 		If sTab_main.SelectedTab.Text = "간호기록지" Then
-			frmNurseRecord.mCancel(True)
+			If stab_Ns.SelectedTab.Text = "점검기록" Then frmNsDRG.mCancel() Else frmNurseRecord.mCancel(True)
 		ElseIf sTab_main.SelectedTab.Text = "투약주사기록지" Then
 			frmMedication.mCancel()
 		ElseIf sTab_main.SelectedTab.Text = "Vital Sign" Then
@@ -396,7 +398,7 @@ Partial Public Class frmEMRWardRecord
 
 		Select Case sTab_main.SelectedTab.Text '보류
 			Case "간호기록지"
-				frmNurseRecord.mPrint()
+				If stab_Ns.SelectedTab.Text = "점검기록" Then frmNsDRG.mPrint() Else frmNurseRecord.mPrint()
 			Case "투약주사기록지"
 				frmMedication.mPrint()
 			Case "Vital Sign"
@@ -430,6 +432,11 @@ Partial Public Class frmEMRWardRecord
 			.ShowDialog()
 		End With
 		Exit Sub
+	End Sub
+
+	Private Sub btnNsDRG_Click(sender As Object, e As EventArgs) Handles btnNsDRG.Click
+		Dim cls As New lannoLia.clsEMRWardRecode
+		cls.NsDRGShow(Gan.Chart, mUsrR, EMRSIGN, EMRSignAuto, EMRSignFile)
 	End Sub
 
 	Private Sub btn_mBatch_Click(sender As Object, e As EventArgs) Handles btn_mBatch.Click
@@ -477,7 +484,7 @@ Partial Public Class frmEMRWardRecord
 	Private Sub btn_mBatch_Injuk_Click(sender As Object, e As EventArgs) Handles btn_mBatch_Injuk.Click
 
 		Dim mcls_Med As lannoLia.clsEMRWardRecode = New lannoLia.clsEMRWardRecode
-		mcls_Med.Acting(mUsrR, Hanbang, Gan.Saup, "", True, EMRSIGN, EMRSignFile, EMRSignAuto, "")
+		mcls_Med.Acting(mUsrR, Hanbang, Gan.Saup, "", True, EMRSIGN, EMRSignAuto, EMRSignFile, "")
 	End Sub
 
 	''' Vital SIGN

@@ -63,7 +63,7 @@ Partial Public Class frmEMRWardRecord
             Case "한방간호및처치"
 
             Case "I/O Sheet"
-                frmIOSheet.Environment_Setting(mUsrR, Gan.Saup, Gan.Ymd, Gan.Chart, Gan.Yuhyung, Gan.Yuhyung,
+                frmIOSheet.Environment_Setting(mUsrR, Gan.Saup, Gan.Ymd, Gan.Chart, Gan.Suname, Gan.Yuhyung,
                                                Gan.Jinchal, Gan.Ibymd, Gan.bsCode, Gan.Nai, Gan.Sex, PGNAME)
                 frmIOSheet.mSearch()
             Case "인슐린"

@@ -661,13 +661,17 @@ Namespace FarPoint.Win.Spread
                 Case HitArea.Tab
                     ActiveSheetIndex = r
                 Case HitArea.Cells
-                    If Not MoveActive(r, c) Then Return
                     Dim shift = (ModifierKeys And Keys.Shift) <> 0, ctrl = (ModifierKeys And Keys.Control) <> 0
-                    If sv.RowSelect Then
+                    If e.Button = MouseButtons.Right Then
+                        ' A right click keeps the selection as it is (the forms open their menu on it).
+                    ElseIf Not MoveActive(r, c) Then
+                        Return
+                    ElseIf sv.RowSelect Then
                         If Not ctrl OrElse sv.OperationMode = OperationMode.SingleSelect OrElse sv.OperationMode = OperationMode.RowMode Then sv.SelectionList.Clear()
                         sv.SelectionList.Add(New CellRange(r, -1, 1, -1))
                     ElseIf Not ctrl AndAlso Not shift Then
                         sv.SelectionList.Clear()
+                        sv.SelectionList.Add(New CellRange(r, c, 1, 1))
                     End If
                     If e.Button = MouseButtons.Left Then dragAnchor = New Point(c, r)
                     Invalidate()
