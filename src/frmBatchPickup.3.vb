@@ -11,7 +11,7 @@ Partial Public Class frmBatchPickup
 
 
     Private Function pickupList(ByVal Saup As String, ByVal Symd As String, ByVal Eymd As String, ByVal bDong As String, ByVal sortType As String,
-                                ByVal inPickuped As String, ByVal hStr As String, ByVal jrTbl As String, ByVal JyTbl As String, ByVal pulAuto As Double,
+                                ByVal inPickuped As String, ByVal hStr As String, ByVal jrTbl As String, ByVal JyTbl As String, ByRef pulAuto As Double,
                                 Optional ByVal sJinchal As String = "00", Optional ByVal nOrderDay As String = "", Optional ByVal inOrderDay As Boolean = False,
                                 Optional ByVal dcPickup As Boolean = False,
                                 Optional ByVal stationSql As String = "", Optional ByVal sChart As String = "", Optional ByVal sGroup As String = "00",
@@ -116,6 +116,7 @@ Partial Public Class frmBatchPickup
             End If
             dcGu = Trim(Myrs.Rows(i).Item("jr_etc5") & "")
             tGyobu = Trim(Myrs.Rows(i).Item("jr_gyobu"))
+            SocName = "" : SocNum = ""
             If Trim(Myrs.Rows(i).Item("jr_etc5")) <> "" Then
                 Dim tmp() As String = Split(Myrs.Rows(i).Item("jr_etc5"), vbTab)
                 If UBound(tmp) > 0 Then
@@ -254,6 +255,7 @@ Partial Public Class frmBatchPickup
                     pulIdx = 1
                 End If
 
+                SocName = "" : SocNum = ""
                 If Trim(insayuk) <> "" Then
                     Dim tmp() As String = Split(insayuk, vbTab)
                     If UBound(tmp) > 0 Then

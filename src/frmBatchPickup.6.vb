@@ -140,7 +140,7 @@ Partial Public Class frmBatchPickup
             End If
             EndDate = Format(Ymd.AddDays(u - 1), "yyyyMMdd")
         Else
-            EndDate = Ymd
+            EndDate = Format(Ymd, "yyyyMMdd")
         End If
         endDateSeek = EndDate
     End Function
@@ -520,7 +520,8 @@ Partial Public Class frmBatchPickup
                       ORDER by jy_yscode ASC
                     ) "
 
-            If Trim(UnionStr) = "" Then
+            If Not TableManagement.Instance.Exists(DBNAME & Saup, "jy" & bYmd) Then
+            ElseIf Trim(UnionStr) = "" Then
                 UnionStr = Bqry
             Else
                 ' UNION ALL keeps every month's rows. Each subquery groups by jy_yscode, giving
@@ -612,6 +613,7 @@ Partial Public Class frmBatchPickup
         Dim code As String = ""
         Dim comment As String = ""
         Dim hStr As String = ""
+        com_Code.DataSource = Nothing
         com_Code.Items.Clear()
 
         ''-[사업자]-''
@@ -652,7 +654,7 @@ Partial Public Class frmBatchPickup
 
                 ' Only consecutive repeats of a code are skipped, which relies on the rows
                 ' arriving sorted by code.
-                If Trim(oldCode) <> Trim(code) Then
+                If Trim(oldCode) <> Trim(code) AndAlso Not uItemlist2.ContainsKey(code) Then
 
                     sTemp = code
                     ' LSet pads the code to 8 characters so the names line up in the list.

@@ -139,7 +139,7 @@ Partial Public Class frmBatchVitalSign
         aSql = aSql & vbLf & "												  WHERE bsh_ymd <= '" & sYmd & "'"
         aSql = aSql & vbLf & "												  AND bsh_itauto = cc.bsh_itauto "
         aSql = aSql & vbLf & "												  AND bsh_chart = cc.bsh_chart"
-        aSql = aSql & vbLf & "												  AND bsh_dc <> '1' ) LIMIT 1) c ON it_chart = c.bsh_chart AND it_ibymd = c.bsh_ibymd and c.bsh_itauto = it_auto "
+        aSql = aSql & vbLf & "												  AND bsh_dc <> '1' )) c ON it_chart = c.bsh_chart AND it_ibymd = c.bsh_ibymd and c.bsh_itauto = it_auto "
         aSql = aSql & vbLf & "WHERE it_chart = ch_chart"
         aSql = aSql & vbLf & "  AND it_ibymd = ch_ibymd "
 
@@ -198,7 +198,7 @@ Partial Public Class frmBatchVitalSign
                 ' is "8".
                 If BaseListR.수납마감.사용 = True Then
                     If mUsrR.Part = "8" Then
-                        If cspModCommon.PStatusData.GetCheckMsg(mUsrR, iVsR.Saup, iVsR.Chart, "1", sYmd, NursingState.Ibymd) <> "" Then
+                        If cspModCommon.PStatusData.GetCheckMsg(mUsrR, iVsR.Saup, iVsR.Chart, "1", sYmd, iVsR.ibYmd) <> "" Then
                             ' Jumping to nextRow skips the nRow increment, so the next patient is
                             ' written into the row this one would have used.
                             GoTo nextRow
@@ -310,6 +310,7 @@ Partial Public Class frmBatchVitalSign
 
 nextRow:
             Next
+            sh.RowCount = nRow
 
             sh = Nothing
             dt = Nothing

@@ -242,8 +242,7 @@ Partial Public Class frmEMRWardRecord
 		sSql = sSql & " AND it_ibymd = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(If(Ibymd, "")) & "' "
 		sSql = sSql & " AND it_dc <> '1' "
 		tbl = My_SELECT(myCon, sSql, WSREC.DBDir)
-		If tbl.Rows.Count > 0 Then
-			' A NULL it_fymd becomes "", not the original admission date.
+		If tbl.Rows.Count > 0 AndAlso Trim(tbl.Rows(0)!it_fymd & "") <> "" Then
 			Res = Trim(tbl.Rows(0)!it_fymd & "")
 		End If
 		tbl.Dispose()

@@ -133,7 +133,8 @@ Partial Public Class frmPickup
 
         Dim Sil_s As String = csCombo.SelectedValue(cmbSil_s, 0)
         Dim Sil_e As String = csCombo.SelectedValue(cmbSil_e, 0)
-        Dim Chart As String = txtChart.Tag
+        Dim Chart As String = Trim(CStr(txtChart.Tag))
+        If Chart = "" AndAlso txtChart.Text.Contains("(") Then Chart = Trim(Split(txtChart.Text, "(")(0))
         ' The code is the text before the first double space in the combo.
         Dim Ysname As String = Trim(Split(cmbYsCode.Text, "  ")(0))
 

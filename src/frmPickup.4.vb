@@ -146,6 +146,38 @@ Partial Public Class frmPickup
 
     End Sub
 
+    ''' <summary>
+    ''' Sets the pickup column (DCP in DC mode, else P) of every order row to value. With allRows
+    ''' False, only rows still unprocessed as loaded (P tag 0) change; locked cells and dialysis
+    ''' orders never do.
+    ''' </summary>
+    Private Sub FillColumns(ByVal value As Integer, ByVal allRows As Boolean)
+        Dim sv As SheetView = spr_Pickup.Sheets(0)
+        Dim col As Integer = sv.Columns(If(_searchRecord.DcPickup, "DCP", "P")).Index
+        For i As Integer = 0 To sv.RowCount - 1
+            Dim jyItem = TryCast(sv.Cells(i, sv.Columns("구분").Index).Tag, Jy)
+            If jyItem Is Nothing OrElse sv.Cells(i, col).Locked Then Continue For
+            If BaseListR.투석실.투석오더사용여부 AndAlso jyItem.Jgubun = "di" Then Continue For
+            If Not allRows AndAlso Not _searchRecord.DcPickup AndAlso Val(sv.Cells(i, sv.Columns("P").Index).Tag) <> 0 Then Continue For
+            sv.Cells(i, col).Value = value
+        Next
+    End Sub
+
+    ''' <summary>Writes a one-line group header spanning the sheet below its last row with data.</summary>
+    Private Sub WriteGroupHeader(ByVal text As String, ByVal foreColor As Color, ByVal backColor As Color)
+        Dim sv As SheetView = spr_Pickup.Sheets(0)
+        Dim row As Integer = sv.GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1
+        If sv.RowCount <= row Then sv.RowCount = row + 1
+        sv.AddSpanCell(row, 0, 1, sv.ColumnCount)
+        With sv.Cells(row, 0, row, sv.ColumnCount - 1)
+            .BackColor = backColor
+            .ForeColor = foreColor
+            .Locked = True
+        End With
+        sv.Cells(row, 0).Value = text
+        sv.Cells(row, 0).Font = New Font("돋움", 10, FontStyle.Bold)
+    End Sub
+
     Private Sub ButtonEnabled(ByVal [bool] As Boolean)
         btnSearch.Enabled = [bool]                      ''조회
         btnSave.Enabled = [bool]                        ''저장
@@ -192,7 +224,7 @@ Partial Public Class frmPickup
             Else
                 Dim pTag = sv.Cells(i, sv.Columns(If(chkDC.Checked, "DCP", "P")).Index).Value
                 If pTag Is Nothing OrElse String.IsNullOrEmpty(pTag.ToString()) Then Continue For
-                Churi = If(Trim(sv.Cells(i, sv.Columns(If(chkDC.Checked, "DCP", "P")).Index).Value) = True, 1, 0)
+                Churi = If(CStr(pTag) = "True", 1, CInt(Val(pTag)))
             End If
 
             ' dicJy is rebuilt for each row, so jy saves are per row. dicJr accumulates across

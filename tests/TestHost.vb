@@ -114,7 +114,8 @@ Public Module TestHost
     ''' <summary>Runs SQL on a connection of its own; @p0, @p1 … take the values.</summary>
     Public Function Sql(text As String, ParamArray values As Object()) As DataTable
         EnsureStarted()
-        Using con As New MySqlConnection(modCommon.myCon.ConnectionString)
+        Dim h = Function(k As String) Launcher.Host.Setting(k)
+        Using con As New MySqlConnection($"Server={h("Server")};Port={h("Port")};Uid={h("User")};Pwd={h("Password")};SslMode=None;CharSet=utf8mb4")
             con.Open()
             Using cmd As New MySqlCommand(text, con)
                 For i = 0 To values.Length - 1
@@ -138,6 +139,33 @@ Public Module TestHost
     Public Function NewChart() As String
         Return "T" & (DateTime.Now.Ticks Mod 100000000).ToString("00000000")
     End Function
+
+    Private ReadOnly Inst As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+
+    ''' <summary>The point of a spread's cell (area "Cells") or column-header cell (area "ColumnHeader") on screen.</summary>
+    Private Function CellPoint(spr As FarPoint.Win.Spread.FpSpread, row As Integer, col As Integer, area As String) As Point
+        Dim hit = spr.GetType().GetMethod("HitTest", Inst)
+        For y = 1 To spr.ClientSize.Height - 1 Step 3
+            For px = 1 To spr.ClientSize.Width - 1 Step 5
+                Dim args As Object() = {New Point(px, y), 0, 0}
+                If hit.Invoke(spr, args).ToString() = area AndAlso CInt(args(1)) = row AndAlso CInt(args(2)) = col Then Return New Point(px + 2, y + 1)
+            Next
+        Next
+        Throw New InvalidOperationException($"{area} {row},{col} is not on screen")
+    End Function
+
+    ''' <summary>Presses a mouse button on a spread's cell (or column header) as a user does; twice for a double click.</summary>
+    Public Sub ClickCell(spr As FarPoint.Win.Spread.FpSpread, row As Integer, col As Integer, Optional button As MouseButtons = MouseButtons.Left,
+                         Optional header As Boolean = False, Optional twice As Boolean = False)
+        Ui(Sub()
+               Dim pt = CellPoint(spr, row, col, If(header, "ColumnHeader", "Cells"))
+               Dim ev As New MouseEventArgs(button, 1, pt.X, pt.Y, 0)
+               spr.GetType().GetMethod("OnMouseDown", Inst).Invoke(spr, {ev})
+               spr.GetType().GetMethod("OnMouseUp", Inst).Invoke(spr, {ev})
+               If twice Then spr.GetType().GetMethod("OnMouseDoubleClick", Inst).Invoke(spr, {New MouseEventArgs(button, 2, pt.X, pt.Y, 0)})
+           End Sub)
+        Pump(100)
+    End Sub
 
     ''' <summary>Clicks a control as a user does (raises its Click through PerformClick where it has one).</summary>
     Public Sub Click(c As Control)

@@ -6,7 +6,8 @@ Imports System.Drawing.Printing
 Imports cspCalculateStructure.clsCalculateStructure
 Imports cspModCommon.clsJiwon
 
-Namespace ComPublic
+Namespace cspModCommon
+    ' In the cspModCommon namespace: frmEMRWardRecord.3.vb reaches it through that import.
     Public NotInheritable Class NurseRecordLink
         Public Shared ReadOnly Property Instance As New NurseRecordLink
         Public Property Current As PatientDataForGan
@@ -20,7 +21,9 @@ Namespace ComPublic
             RaiseEvent PatientLoaded(p)
         End Sub
     End Class
+End Namespace
 
+Namespace ComPublic
     ' Prints the insulin record (glucose and insulin slots of nstpr) of one patient's day.
     Public Class clsSprDisp
         Private ReadOnly chart As String, ymd As String, ibymd As String

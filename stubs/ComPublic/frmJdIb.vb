@@ -1,6 +1,6 @@
 ' Replacement for the maker's library ComPublic, written from its callers in lannoLia:
 ' the ward's inpatient list hosted beside the record tabs. It lists the patients admitted on
-' the host's date (IPublicMainSchedule.Schedule) for a station and ward (it, ich, bsh), and
+' the host's date (IPublicMainSchedule.Schedule) for a station and ward (it, ich, bsh, bsbase), and
 ' picking one hands its JdIbRecord to the host's IPublicMainBy.Read_IB.
 Namespace ComPublic
     Public Class frmJdIb
@@ -40,8 +40,9 @@ Namespace ComPublic
                 "FROM it INNER JOIN ich ON ch_itauto = it_auto " &
                 $"WHERE it_dc <> '1' AND it_ibymd <= '{ymd}' AND (it_teymd = '' OR it_teymd >= '{ymd}') " &
                 $"AND ch_startymd <= '{ymd}' AND (ch_endymd = '' OR ch_endymd >= '{ymd}') HAVING 1 = 1"
-            If Station <> "" AndAlso Station <> "00" Then sql &= $" AND LEFT(bscode, 3) = '{Q(Station)}'"
-            If Ward <> "" AndAlso Ward <> "00" Then sql &= $" AND SUBSTRING(bscode, 4, {Len(Ward)}) = '{Q(Ward)}'"
+            ' bscode = ward (3) + room; a station owns wards (bsbase index 2).
+            If Station <> "" AndAlso Station <> "00" Then sql &= $" AND LEFT(bscode, 3) IN (SELECT bsb_ward FROM bsbase WHERE bsb_index = '2' AND bsb_station = '{Q(Station)}')"
+            If Ward <> "" AndAlso Ward <> "00" Then sql &= $" AND LEFT(bscode, 3) = '{Q(Ward)}'"
             sql &= " ORDER BY bscode, it_chart"
             Dim dt = Sel(sql)
             Grid.Rows.Clear()
@@ -49,7 +50,7 @@ Namespace ComPublic
                 Dim jd As New JdIbRecord With {.Chart = r("it_chart") & "", .Ibymd = r("it_ibymd") & "", .suName = r("it_suname") & "",
                     .Jinchal = r("it_jinchal") & "", .Teymd = r("it_teymd") & "", .sex = r("it_sex") & "", .Yuhyung = r("ch_yuhyung") & "",
                     .Saup = r("ch_saup") & "", .bsCode = r("bscode") & "", .nai = Age(r("it_birthday") & "", ymd)}
-                Dim i = Grid.Rows.Add(Mid(jd.bsCode, 4), jd.Chart, jd.suName, jd.sex & "/" & jd.nai, jd.Yuhyung, Dtxt(jd.Ibymd))
+                Dim i = Grid.Rows.Add(Strings.Left(jd.bsCode, 3) & "-" & Mid(jd.bsCode, 4), jd.Chart, jd.suName, jd.sex & "/" & jd.nai, jd.Yuhyung, Dtxt(jd.Ibymd))
                 Grid.Rows(i).Tag = jd
             Next
             Grid.ClearSelection()

@@ -167,7 +167,10 @@ Namespace DevComponents.Editors.DateTimeAdv
                 If String.IsNullOrWhiteSpace(v) Then
                     SetEmpty(True)
                 Else
-                    Value = CDate(v)
+                    ' A time alone ("09:30", "09 : 30") keeps the box's date.
+                    Dim d = CDate(If(IsDate(v), v, v.Replace(" ", "")))
+                    If d.Date = Date.MinValue Then d = If(_empty, Date.Today, MyBase.Value.Date).Add(d.TimeOfDay)
+                    Value = d
                 End If
             End Set
         End Property
@@ -225,6 +228,8 @@ Namespace DevComponents.Editors.DateTimeAdv
         Protected Overrides Sub OnValueChanged(eventargs As EventArgs)
             If _empty AndAlso _open Then SetEmpty(False)
             MyBase.OnValueChanged(eventargs)
+            ' The text follows the value, as in .NET (Mono's picker raises no TextChanged here).
+            OnTextChanged(EventArgs.Empty)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
