@@ -633,6 +633,7 @@ Partial Public Class frmBatchPickup
         End If
 
         sQry = jyUnionStringMaking(sSaup, sYmd, eYmd, hStr)
+        If sQry = "" Then Exit Sub
 
         dt = My_SELECT(myCon, sQry, WSREC.DBDir)
         If dt.Rows.Count < 1 Then

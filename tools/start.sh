@@ -5,5 +5,5 @@ set -e
 here=$(cd "$(dirname "$0")/.." && pwd)
 bash "$here/tools/setup.sh"
 dotnet build "$here/example/Launcher/Launcher.vbproj" -c Release -v:q -clp:NoSummary -nologo
-export MONO_IOMAP=all
+export MONO_IOMAP=all LANG=ko_KR.UTF-8
 exec mono "$here/example/Launcher/bin/Release/net48/Launcher.exe" "$@"
