@@ -290,7 +290,7 @@ Partial Public Class frmBatchActing
 
                         ''입원기록
                         If UCase(WSREC.Setup204) = "Y" Then
-                            Dim iAuto As Integer = jiAutoSeek(DBNAME, jiTable, Tg.JrAuto, saup, ymd, Tg.Chart, Tg.JyAuto, "")
+                            Dim iAuto As Integer = jiAutoSeek(DBNAME, jiTable, Tg.JrAuto, saup, ymd, Tg.Yscode, Tg.JyAuto, "")
                             If iAuto > 0 Then
                                 sTxt = ""
                                 sTxt = sTxt + vbLf + "UPDATE " + jiTable + " SET "

@@ -351,19 +351,13 @@ Partial Public Class frmBatchPickup
 
     End Sub
 
-    Private Sub chk_Type0_Click(sender As Object, e As EventArgs) Handles chk_Type0.Click
-        Dim i As Integer
-        If chk_Type0.Checked = True Then
-            For i = 1 To 6
-                CType(FindControlByName("chk_Type" & i, Me), CheckBoxX).Checked = False
-                CType(FindControlByName("chk_Type" & i, Me), CheckBoxX).Enabled = True
-            Next
-        Else
-            For i = 1 To 6
-                CType(FindControlByName("chk_Type" & i, Me), CheckBoxX).Enabled = False
-            Next
-
-        End If
+    Private Sub chk_Type0_Click(sender As Object, e As EventArgs) Handles chk_Type0.CheckedChanged
+        For i As Integer = 1 To 6
+            Dim chk = CType(FindControlByName("chk_Type" & i, Me), CheckBoxX)
+            If chk Is Nothing Then Continue For
+            If Not chk_Type0.Checked Then chk.Checked = False
+            chk.Enabled = Not chk_Type0.Checked
+        Next
     End Sub
 
     Private Sub chk_OrderDay_CheckedChanged(sender As Object, e As EventArgs) Handles chk_OrderDay.CheckedChanged
@@ -521,6 +515,7 @@ Partial Public Class frmBatchPickup
                     ) "
 
             If Not TableManagement.Instance.Exists(DBNAME & Saup, "jy" & bYmd) Then
+                ' A month without its table adds nothing.
             ElseIf Trim(UnionStr) = "" Then
                 UnionStr = Bqry
             Else

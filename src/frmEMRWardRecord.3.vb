@@ -1,5 +1,4 @@
 Imports System.ComponentModel.DataAnnotations
-Imports ComPublic
 Imports cspModCommon
 Imports lannoLia.clsEMRWardRecode
 
@@ -229,8 +228,8 @@ Partial Public Class frmEMRWardRecord
 	End Sub
 
 	''' <summary>
-	''' Returns it_fymd from the first matching row with it_dc other than '1'. With no row, the
-	''' given Ibymd comes back unchanged.
+	''' Returns it_fymd from the first matching row with it_dc other than '1'. With no row or an
+	''' empty it_fymd, the given Ibymd comes back unchanged.
 	''' </summary>
 	Friend Shared Function FymdSeek(Chart As String, Ibymd As String) As String
 		Dim sSql As String

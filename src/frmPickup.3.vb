@@ -373,7 +373,7 @@ Partial Public Class frmPickup
                         If CurrentUser.Part = "8" Then
                             ' When 수납마감 is in use, part-8 users do not see patients for which
                             ' GetCheckMsg returns a message.
-                            If Not PStatusData.GetCheckMsg(CurrentUser, jr.Saup, jr.Chart, "1", jr.Ymd, NursingState.Ibymd) = "" Then Continue For
+                            If Not PStatusData.GetCheckMsg(CurrentUser, jr.Saup, jr.Chart, "1", jr.Ymd, jr.Ibymd) = "" Then Continue For
                         End If
                     End If
 

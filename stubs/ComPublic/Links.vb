@@ -72,7 +72,7 @@ Namespace ComPublic
                 End Using
                 Return True
             Catch ex As Exception
-                MessageBox.Show("약카드 출력 오류: " & ex.Message)
+                cspModCommon.modCommon.Msg("약카드 출력 오류: " & ex.Message, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return False
             End Try
         End Function

@@ -91,7 +91,7 @@ Namespace ComPublic
 
         Public Overridable Function mSave() As Boolean
             If CurrentPatient().Chart = "" Then
-                MessageBox.Show("환자를 선택하세요.") : Return False
+                cspModCommon.modCommon.Msg("환자를 선택하세요.") : Return False
             End If
             Dim ok = DoSave()
             _edit = False
@@ -107,7 +107,7 @@ Namespace ComPublic
 
         Public Overridable Sub mDelete()
             If CurrentPatient().Chart = "" Then Return
-            If MessageBox.Show("선택한 자료를 삭제하시겠습니까?", ScreenTitle, MessageBoxButtons.YesNo) <> DialogResult.Yes Then Return
+            If cspModCommon.modCommon.Msg("선택한 자료를 삭제하시겠습니까?", MessageBoxButtons.YesNo, MessageBoxIcon.Question, ScreenTitle) <> DialogResult.Yes Then Return
             DoDelete()
             mSearch()
         End Sub

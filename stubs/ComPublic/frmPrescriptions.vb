@@ -1,7 +1,8 @@
 ' Replacement for the maker's library ComPublic, written from its callers in lannoLia:
 ' the acting-sheet helpers of the prescription screen. An acting sheet has, per dose slot n
 ' (1..6), the columns "Tn" (given: 1/2, else 0), "Timen" (HH:mm) and "Nursen"; each cell's
-' Tag holds the value loaded from the database.
+' Tag holds the value loaded from the database. Also the empty frmPTresult and frmInsulin that
+' frmEMRWardRecord creates but never shows.
 Imports FarPoint.Win.Spread
 
 Namespace ComPublic

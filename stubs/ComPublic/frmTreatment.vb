@@ -44,7 +44,7 @@ Namespace ComPublic
             Try
                 dt = Sel($"SELECT jy_yscode, jy_myung FROM jy{Strings.Left(p.Ymd, 6)} WHERE jy_chart = '{Q(p.Chart)}' AND jy_ymd = '{Q(p.Ymd)}' AND jy_dc <> '1' ORDER BY jy_auto", db)
             Catch ex As Exception
-                MessageBox.Show("처방을 읽지 못했습니다: " & ex.Message) : Return
+                Msg("처방을 읽지 못했습니다: " & ex.Message) : Return
             End Try
             For Each r As DataRow In dt.Rows
                 Rec.Grid.Rows.Add(Now.ToString("HHmm"), r(0) & "", r(1) & "", "", p.UserName)

@@ -198,6 +198,7 @@ Namespace cspModels.Jinryo
             Public Property OIlto As Double
             Public Property OHaesu As Double
             Public Property Yongbup As String = ""
+            Public Property OYongbup As String = ""
             Public Property Ymd As String = ""
     End Class
 End Namespace

@@ -36,9 +36,10 @@ Namespace cspModCommon
             Return True
         End Function
 
-        ' The ward's stations as a quoted IN list ('101','102'); the code itself when it has none.
+        ' The ward's stations as a quoted IN list ('101','102'); the code itself when it has none; "" for all ("" or "00").
         Public Function stationSeek(ward As Object) As String
             Dim w = If(ward Is Nothing, "", ward.ToString().Trim())
+            If w = "" OrElse w = "00" Then Return ""
             Dim dt = My_SELECT(myCon, $"SELECT bsb_ward FROM bsbase WHERE bsb_index = '2' AND bsb_station = '{SqlStr(w)}' ORDER BY bsb_ward", WSREC.DBDir)
             If dt.Rows.Count = 0 Then Return $"'{SqlStr(w)}'"
             Return String.Join(",", dt.Rows.Cast(Of DataRow).Select(Function(r) $"'{SqlStr(r(0))}'"))

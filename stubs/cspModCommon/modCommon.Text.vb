@@ -124,10 +124,15 @@ Namespace cspModCommon
             Return Math.Max(a, 0)
         End Function
 
-        ' Age text ("45세"); callers take Val(Left(…, 3)).
+        ' Age as "yyymmm" (years and months, "004009" = 4 years 9 months); callers take Val(Left(…, 3)) for years.
         Public Function AgeCalculate(ymd As Object, birthday As Object) As String
-            If Mtrim(birthday) = "" Then Return ""
-            Return AgeCalculate2(ymd, birthday) & "세"
+            Dim b = getDate(birthday, Date.MinValue)
+            If b = Date.MinValue Then Return ""
+            Dim d = getDate(ymd, Date.Today)
+            Dim m = (d.Year - b.Year) * 12 + d.Month - b.Month
+            If d.Day < b.Day Then m -= 1
+            m = Math.Max(m, 0)
+            Return Format(m \ 12, "000") & Format(m Mod 12, "000")
         End Function
 
         Public Function NaiGaesan(ymd As Object, jumin As Object) As String
