@@ -262,8 +262,8 @@ Partial Public Class frmBatchActing
                     End If
 
                     If UCase(WSREC.Setup206) = "Y" Then
-                        Dim oActUser As String = ""
-                        Dim oActDate As String = ""
+                        Dim oActUser As String = Tg.ActUser
+                        Dim oActDate As String = Tg.ActDate
 
                         If Trim(Tg.oActing) <> Trim(bilto) Then
                             If Trim(Tg.ActUser) = "" Then

@@ -289,9 +289,6 @@ Partial Public Class frmBatchActing
 
         Dim mWeibgu As String = "1"
 
-        '-- 해당버튼 Disable
-        Call ButtonEnabled(False)
-
         '------------------------------------------------------------------------------------
         '-- 변수정의
         '------------------------------------------------------------------------------------
@@ -424,6 +421,9 @@ Partial Public Class frmBatchActing
             End If
         End If
 
+        '-- 해당버튼 Disable
+        Call ButtonEnabled(False)
+
         '-- 조회 한다.
         Call toyakList(mSaup, mDate, mByDong, sortType, inActing, handling, JrTbl, JyTbl, mYscode, mYongbup, mChojae, stationSql, chart, mGroup)
 
@@ -459,8 +459,8 @@ Partial Public Class frmBatchActing
         Dim jyR() As Object = Nothing
         Dim mdR() As Object = Nothing
 
-        ' Clears the output sheet first, so a search with no matching patients leaves it empty
-        ' instead of showing the previous results.
+        ' Clears both sheets first, so a search with no matching patients leaves them empty
+        ' instead of showing (and saving to the new day) the previous results.
         spr_ActingList.Sheets("출력").RowCount = 0
         spr_ActingList.Sheets("조회").RowCount = 0
 

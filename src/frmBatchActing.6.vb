@@ -335,10 +335,6 @@ Partial Public Class frmBatchActing
     End Sub
 
     ''' <summary>
-    ''' The lookup fills sChart with fixed-width text. Characters 1-8 are the chart number and 11-18
-    ''' the name. A blank result leaves both boxes unchanged.
-    ''' </summary>
-    ''' <summary>
     ''' Copies the list as it stands on screen to the print sheet: patient, order, the six doses (tick, nurse,
     ''' time) and the order's codes in the columns 항/목/횟수/User.
     ''' </summary>
@@ -373,6 +369,10 @@ Partial Public Class frmBatchActing
         Next
     End Sub
 
+    ''' <summary>
+    ''' The lookup fills sChart with fixed-width text. Characters 1-8 are the chart number and 11-18
+    ''' the name. A blank result leaves both boxes unchanged.
+    ''' </summary>
     Private Sub txt_chart_ButtonCustomClick(sender As Object, e As EventArgs) Handles txt_chart.ButtonCustomClick
         Dim cha As New Object
         Dim sChart As String = txt_chart.Text

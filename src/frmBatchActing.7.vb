@@ -124,8 +124,8 @@ Partial Public Class frmBatchActing
         Dim mRow As Integer = spr_ActingList.Sheets("조회").ActiveRowIndex
         If e.KeyCode = Keys.Enter Then
             With spr_ActingList.Sheets("조회")
-                ' Enter in a time column ticks that slot and records the current user's ID as the
-                ' nurse.
+                ' Enter in a time column ticks that slot and records the current user's name as the
+                ' nurse, as a click on the tick does.
                 If .ActiveColumnIndex = .Columns("시간1").Index Then
                     .Cells(mRow, .Columns("C1").Index).Value = 1
                     .Cells(mRow, .Columns("간호사1").Index).Value = CurrentUser.Name
@@ -251,6 +251,7 @@ Partial Public Class frmBatchActing
 
             Else
                 ' This branch runs for any mouse button other than the left one.
+                sRow = -1
                 If e.ColumnHeader Then
                     With spr_ActingList.Sheets("조회")
                         Select Case e.Column

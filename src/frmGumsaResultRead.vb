@@ -115,7 +115,7 @@ Public Class frmGumsaResultRead
             ' UNION ALL goes only between month blocks, never before the first.
             If myWH.ToString <> "" Then myWH.AppendLine("UNION ALL")
             myWH.AppendLine(" SELECT * ")
-            myWH.AppendLine(" ,(SELECT jk_ycode FROM jk WHERE jk_code = ch_yscode AND jk_ymd <= ch_ymd ORDER BY ch_ymd DESC LIMIT 1) ycode ")
+            myWH.AppendLine(" ,(SELECT jk_ycode FROM jk WHERE jk_code = ch_yscode AND jk_ymd <= ch_ymd ORDER BY jk_ymd DESC LIMIT 1) ycode ")
             myWH.AppendLine(" ,CASE WHEN ")
             myWH.AppendLine("    ch_weibgu = '1' THEN ")
             ' A room code is looked up only for inpatient rows (weibgu '1'). Other rows get an
@@ -146,12 +146,12 @@ Public Class frmGumsaResultRead
             If sJinchal <> "" Then
                 myWH.AppendLine(" AND ch_jinchal = '" & sJinchal & "' ")
             End If
+            ' ycode and bsCode are select aliases, and MySQL's WHERE cannot use an alias, so HAVING
+            ' filters on them. The IN list above only narrows rows beforehand.
+            myWH.AppendLine(" HAVING ycode IN ('" & Join(ListyCode.ToArray, "','") & "') ")
             If swBsCode <> "" Then
                 myWH.AppendLine(" AND LEFT(bsCode, 3) IN ( " & swBsCode & " ) ")
             End If
-            ' ycode is a select alias, and MySQL's WHERE cannot use an alias, so HAVING filters on
-            ' it. The IN list at 798 only narrows rows beforehand.
-            myWH.AppendLine(" HAVING ycode IN ('" & Join(ListyCode.ToArray, "','") & "') ")
 
 ' Execution jumps here whenever a month's ch or la table is missing, so that month is skipped.
 ' ProcDate must still advance here, or the loop would never end.

@@ -43,7 +43,7 @@ Partial Public Class frmIbteyNsRecord
             ' Column 0's Tag holds the row's model (set in ViewList), so this late-bound lookup
             ' fails on any row whose Tag was not filled there. Only the first row with the
             ' matching chart is opened and made active; with no match nothing is opened.
-            If o.Cells(i, 0).Tag.wj.chart = Chart Then
+            If o.Cells(i, 0).Tag.it.chart = Chart Then
                 Dim b = cont.GetModelFromSheetView(o, i)
                 cont.ViewData(b)
                 o.SetActiveCell(i, 0)

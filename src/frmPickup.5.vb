@@ -78,6 +78,11 @@ Partial Public Class frmPickup
 #End Region
 
 
+    Private Sub txtChart_ButtonCustomClick(sender As Object, e As EventArgs) Handles txtChart.ButtonCustomClick
+        txtChart.Text = ""
+        txtChart.Tag = ""
+    End Sub
+
     Private Sub btn화면저장_Click(sender As Object, e As EventArgs) Handles btn화면저장.Click
         sizeCtr.Save()
     End Sub

@@ -8,17 +8,17 @@ Public Class BatchActingTests
     Private ReadOnly ym As String = Format(Now, "yyyyMM")
     Private jrAuto As Long
 
-    Private Sub Patient(Optional suname As String = "투약환자")
+    Private Sub Patient(Optional suname As String = "투약환자", Optional bscode As String = "1010101")
         For Each t In {"jr", "jy", "ji"}
             If ym <> "202612" Then Sql($"CREATE TABLE IF NOT EXISTS jinryo01.{t}{ym} LIKE jinryo01.{t}202612")
         Next
-        Sql("INSERT INTO cs2002.it (it_saup, it_chart, it_suname, it_ibymd, it_fymd, it_bscode, it_gubun) VALUES ('01', @p0, @p1, '20260101', '20260101', '1010101', '1')", chart, suname)
+        Sql("INSERT INTO cs2002.it (it_saup, it_chart, it_suname, it_ibymd, it_fymd, it_bscode, it_gubun) VALUES ('01', @p0, @p1, '20260101', '20260101', @p2, '1')", chart, suname, bscode)
         Sql("INSERT INTO cs2002.ich (ch_saup, ch_chart, ch_ibymd, ch_kwamok, ch_gubun, ch_jabo) VALUES ('01', @p0, '20260101', '01', '0', '1')", chart)
         Sql($"INSERT INTO jinryo01.jr{ym} (jr_saup, jr_weibgu, jr_chart, jr_ymd, jr_yuhyung, jr_jinchal, jr_suname, jr_sex, jr_age) VALUES ('01', '1', @p0, @p1, '1', '01', @p2, 'M', '70')", chart, ymd, suname)
         jrAuto = CLng(Scalar($"SELECT MAX(jr_auto) FROM jinryo01.jr{ym} WHERE jr_chart = @p0", chart))
     End Sub
 
-    ' An order of the day; internal medicine (03) takes its dose times from the usage, an injection (04) from kt.
+    ' An order of the day; a drug (03) takes its dose times from the usage, an injection (04) from kt.
     Private Function Order(code As String, hcode As String, yongbup As String, haesu As Integer) As Long
         Sql($"INSERT INTO jinryo01.jy{ym} (jy_jrauto, jy_saup, jy_weibgu, jy_chart, jy_ymd, jy_yuhyung, jy_jinchal, jy_dup, jy_yscode, jy_myung, jy_hcode, jy_wecode, jy_yongbup, jy_ilto, jy_haesu, jy_bs) VALUES (@p0, '01', '1', @p1, @p2, '1', '01', 1, @p3, @p4, @p5, 'W', @p6, 1, @p7, '1')", jrAuto, chart, ymd, code, code & " 약", hcode, yongbup, haesu)
         Return CLng(Scalar($"SELECT MAX(jy_auto) FROM jinryo01.jy{ym} WHERE jy_chart = @p0", chart))
@@ -84,15 +84,58 @@ Public Class BatchActingTests
     End Sub
 
     <Fact>
-    Public Sub UsageListKeepsTheChosenOrderTypes()
-        Sql("INSERT IGNORE INTO cs2002.br (br_code, br_myung) VALUES ('1401', '정맥주사'), ('1801', '처치 1회')")
+    Public Sub WardChoiceKeepsThePatientsOfItsRooms()
+        Patient(chart & "병동", "2020201")
+        Order("A001", "03", "01", 3)
         Dim f = OpenActing()
-        Ui(Sub() f.Mcombo_Yongbup())
-        Dim keys = Ui(Function() CType(CType(f.Com_Yongbup.DataSource, BindingSource).DataSource, Dictionary(Of String, String)).Keys.ToList())
-        Assert.Contains("1301", keys)
-        Assert.Contains("1401", keys)
-        Assert.DoesNotContain("1801", keys)
-        Assert.DoesNotContain(Messages, Function(m) m.Contains("자료구분"))
+        Dim names = Function() Ui(Function()
+                                      Dim sv = f.spr_ActingList.Sheets("조회")
+                                      Return Enumerable.Range(0, sv.RowCount).Select(Function(r) sv.Cells(r, 1).Text).ToList()
+                                  End Function)
+        Ui(Sub() f.chk_ChartAll.Checked = True)
+        Click(f.btn_mSearch)
+        Assert.Contains(chart & "병동", names())
+        Ui(Sub() f.com_bydong.SelectedValue = "01")
+        Click(f.btn_mSearch)
+        Assert.DoesNotContain(chart & "병동", names())
+    End Sub
+
+    <Fact>
+    Public Sub ProcessingStateChoosesGivenOrPendingOrders()
+        Patient()
+        Order("A001", "03", "01", 3)
+        Order("A002", "03", "03", 1)
+        Sql($"UPDATE jinryo01.jy{ym} SET jy_bilto = 1 WHERE jy_chart = @p0 AND jy_yscode = 'A001'", chart)
+        Sql($"UPDATE jinryo01.jr{ym} SET jr_etc4 = '1' WHERE jr_auto = @p0", jrAuto)
+        Dim old = modCommon.WSREC
+        modCommon.WSREC.Setup206 = "Y"
+        Try
+            Dim f = OpenActing()
+            Ui(Sub() f.rb_handling2.Checked = True)
+            Click(f.btn_mSearch)
+            Assert.Equal({"A001"}, Rows(f).Select(Function(r) r.Substring(0, 4)))
+            Ui(Sub() f.rb_handling4.Checked = True)
+            Click(f.btn_mSearch)
+            Assert.Equal({"A002"}, Rows(f).Select(Function(r) r.Substring(0, 4)))
+        Finally
+            modCommon.WSREC = old
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UsageListKeepsTheChosenOrderTypes()
+        Sql("INSERT INTO cs2002.br (br_code, br_myung) VALUES ('14T9', '정맥주사'), ('18T9', '처치 1회')")
+        Try
+            Dim f = OpenActing()
+            Ui(Sub() f.Mcombo_Yongbup())
+            Dim keys = Ui(Function() CType(CType(f.Com_Yongbup.DataSource, BindingSource).DataSource, Dictionary(Of String, String)).Keys.ToList())
+            Assert.Contains("1301", keys)
+            Assert.Contains("14T9", keys)
+            Assert.DoesNotContain("18T9", keys)
+            Assert.DoesNotContain(Messages, Function(m) m.Contains("자료구분"))
+        Finally
+            Sql("DELETE FROM cs2002.br WHERE br_code IN ('14T9', '18T9')")
+        End Try
     End Sub
 
     <Fact>
@@ -115,6 +158,18 @@ Public Class BatchActingTests
         Ui(Sub() f.ActingDate.Value = Now.AddDays(-1))
         Click(f.btn_mSearch)
         Assert.Empty(Rows(f))
+    End Sub
+
+    <Fact>
+    Public Sub SearchWithoutAChartAsksForOneAndKeepsTheButtons()
+        Dim f = OpenActing()
+        Ui(Sub()
+               f.chk_ChartAll.Checked = False
+               f.txt_chart.Text = ""
+           End Sub)
+        Click(f.btn_mSearch)
+        Assert.Contains(Messages, Function(m) m.Contains("차트번호를 입력하세요"))
+        Assert.True(Ui(Function() f.btn_mSearch.Enabled AndAlso f.btn_mSave.Enabled))
     End Sub
 
     <Fact>
@@ -194,6 +249,25 @@ Public Class BatchActingTests
             Assert.Equal("1|1|1", Md("CONCAT_WS('|', md_chk1, md_chk2, md_chk3)", jy, "mdlog"))
             Assert.Equal("3|1", Scalar($"SELECT CONCAT_WS('|', jy_rilto, jy_bilto) FROM jinryo01.jy{ym} WHERE jy_auto = @p0", jy))
             Assert.Equal("2", Scalar($"SELECT jr_etc4 FROM jinryo01.jr{ym} WHERE jr_auto = @p0", jrAuto))
+        Finally
+            modCommon.WSREC = old
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SavingAgainWithoutAChangeKeepsTheActingHistory()
+        Patient()
+        Dim jy = Order("A001", "03", "01", 3)
+        Dim old = modCommon.WSREC
+        modCommon.WSREC.Setup206 = "Y"
+        Try
+            Dim f = OpenActing()
+            ClickCell(f.spr_ActingList, 0, Col(f, "C1"))
+            Click(f.btn_mSave)
+            Dim history = CStr(Scalar($"SELECT jy_etc1 FROM jinryo01.jy{ym} WHERE jy_auto = @p0", jy))
+            Click(f.btn_mSave)
+            Assert.StartsWith("nurse" & vbTab, history)
+            Assert.Equal(history, Scalar($"SELECT jy_etc1 FROM jinryo01.jy{ym} WHERE jy_auto = @p0", jy))
         Finally
             modCommon.WSREC = old
         End Try

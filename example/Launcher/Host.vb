@@ -15,7 +15,7 @@ Public Module Host
     Private ReadOnly Defaults As New Dictionary(Of String, String) From {
         {"Server", "127.0.0.1"}, {"Port", "3306"}, {"User", "lannolia"}, {"Password", "lannolia"},
         {"DBDir", "cs2002"}, {"JinryoDir", "jinryo"}, {"MisDir", "mis"}, {"Saup", "01"}, {"HanbangSaup", ""},
-        {"UserId", "nurse"}, {"WSREC.GanhoGubun", "0"}, {"WSREC.NewByEntry", "Y"}}
+        {"UserId", "NURSE"}, {"WSREC.GanhoGubun", "0"}, {"WSREC.NewByEntry", "Y"}}
 
     ' The business code the entry points are opened for.
     Public Saup As String

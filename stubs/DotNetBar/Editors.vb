@@ -228,13 +228,16 @@ Namespace DevComponents.Editors.DateTimeAdv
         Protected Overrides Sub OnValueChanged(eventargs As EventArgs)
             If _empty AndAlso _open Then SetEmpty(False)
             MyBase.OnValueChanged(eventargs)
-            ' The text follows the value, as in .NET (Mono's picker raises no TextChanged here).
-            OnTextChanged(EventArgs.Empty)
+            ' The text follows the value, as in .NET (Mono's picker raises no TextChanged here); not while the designer initialises.
+            If Not _init Then OnTextChanged(EventArgs.Empty)
         End Sub
 
+        Private _init As Boolean
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            _init = True
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            _init = False
         End Sub
     End Class
 End Namespace

@@ -784,8 +784,12 @@ Namespace FarPoint.Win.Spread
                 Case Keys.Enter, Keys.Tab, Keys.Escape, Keys.Up, Keys.Down, Keys.Left, Keys.Right
                 Case Keys.F2
                     StartEdit(Nothing) : e.Handled = True : Return
-                Case Keys.Delete
-                    If Not IsLocked(sv, sv.ActiveRowIndex, sv.ActiveColumnIndex) Then sv.Cells(sv.ActiveRowIndex, sv.ActiveColumnIndex).Value = Nothing
+                Case Keys.Delete, Keys.Insert
+                    ' DialogKey sees them first; Delete clears the cell unless the handler took it or removed rows.
+                    Dim n = sv.RowCount, dk0 As New DialogKeyEventArgs(keyData)
+                    RaiseEvent DialogKey(Me, dk0)
+                    If code = Keys.Delete AndAlso Not dk0.Handled AndAlso sv.RowCount = n AndAlso Not IsLocked(sv, sv.ActiveRowIndex, sv.ActiveColumnIndex) Then sv.Cells(sv.ActiveRowIndex, sv.ActiveColumnIndex).Value = Nothing
+                    Invalidate()
                     Return
                 Case Keys.Space
                     Dim ct = TryCast(sv.EffCellType(sv.ActiveRowIndex, sv.ActiveColumnIndex), BaseCellType)

@@ -46,6 +46,8 @@ Namespace FarPoint.Win.Spread
         Public Property Header As String = ""
         Public Property Footer As String = ""
         Public Property JobName As String = ""
+        ' Printer name; empty prints on the default printer.
+        Public Property Printer As String = ""
         Public Property Orientation As PrintOrientation = PrintOrientation.Auto
         Public Property PrintType As PrintType = PrintType.All
         Public Property Margin As New PrintMargin
@@ -88,6 +90,7 @@ Namespace FarPoint.Win.Spread
             Using doc As New PrintDocument()
                 doc.DocumentName = If(p.info.JobName <> "", p.info.JobName, If(sheet.SheetName, "Spread"))
                 doc.PrintController = New StandardPrintController()
+                If p.info.Printer <> "" Then doc.PrinterSettings.PrinterName = p.info.Printer
                 If p.info.Orientation = PrintOrientation.Landscape Then doc.DefaultPageSettings.Landscape = True
                 If p.info.Orientation = PrintOrientation.Portrait Then doc.DefaultPageSettings.Landscape = False
                 Dim m = p.info.Margin

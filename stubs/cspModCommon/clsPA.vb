@@ -209,14 +209,17 @@ Namespace cspModCommon
             Next
         End Sub
 
-        ' jr_etc3: 1 when every live order of the visit is picked up (or on hold), else 0; jr_etc5 "user<TAB>time".
+        ' jr_etc3 (pickup) and jr_etc4 (acting) of each visit: 2 when every counted order is done, 1 when some are, 0 when none; jr_etc5 "user<TAB>time".
         Public Shared Sub JrPickupSave(hanbang As Boolean, db As String, dicJr As Dictionary(Of String, List(Of String)), chart As String, userId As String, curTime As String)
             For Each kv In dicJr
                 Dim ym = Right(kv.Key, 6)
                 For Each a In kv.Value
                     Dim jrAuto = CLng(Val(a))
-                    Dim open = My_SELECT(myCon, $"SELECT jy_auto FROM jy{ym} WHERE jy_jrauto = {jrAuto} AND jy_dc <> '1' AND jy_bs NOT IN ('1', '2') LIMIT 1", db).Rows.Count > 0
-                    My_EXECUTE(myCon, $"UPDATE jr{ym} SET jr_etc3 = '{If(open, 0, 1)}', jr_etc5 = '{S(userId & vbTab & curTime)}' WHERE jr_auto = {jrAuto} AND jr_chart = '{S(chart)}'", db)
+                    Dim dt = My_SELECT(myCon, $"SELECT COUNT(*), SUM(jy_bs >= '1'), SUM(jy_bilto >= 1) FROM jy{ym} WHERE jy_jrauto = {jrAuto} AND jy_gu <> 'M' AND jy_yscode <> '' AND jy_dc <> '1'", db)
+                    If dt.Rows.Count = 0 Then Continue For
+                    Dim n = Val(dt.Rows(0)(0) & ""), picked = Val(dt.Rows(0)(1) & ""), acted = Val(dt.Rows(0)(2) & "")
+                    Dim st = Function(k As Double) If(n > 0 AndAlso k >= n, "2", If(k > 0, "1", "0"))
+                    My_EXECUTE(myCon, $"UPDATE jr{ym} SET jr_etc3 = '{st(picked)}', jr_etc4 = '{st(acted)}', jr_etc5 = '{S(userId & vbTab & curTime)}' WHERE jr_auto = {jrAuto} AND jr_chart = '{S(chart)}'", db)
                 Next
             Next
         End Sub

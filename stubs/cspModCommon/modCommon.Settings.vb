@@ -24,14 +24,15 @@ Namespace cspModCommon
         Public 수납마감 As New CloseFlags
         Public 투석실 As New DialysisFlags
         Public 지원실 As New SupportFlags
-        ' Patient-state names; index 0 is unused, index i is flag i of patientstate.ps_value.
-        Public PStateArr As New List(Of String) From {""}
+        ' Patient-state names: 7 entries, index 0 unused, index i = flag i of patientstate.ps_value ("" where unnamed).
+        Public PStateArr As New List(Of String)(New String(6) {"", "", "", "", "", "", ""})
 
         Public Sub Load(con As MySqlConnection)
             Dim dt = My_SELECT(con, "SELECT bd_code, bd_myung FROM basedata WHERE bd_gubun = 'PSTATE' ORDER BY bd_code", WSREC.DBDir)
-            PStateArr = New List(Of String) From {""}
+            PStateArr = New List(Of String)(New String(6) {"", "", "", "", "", "", ""})
             For Each r As DataRow In dt.Rows
-                PStateArr.Add(r("bd_myung").ToString())
+                Dim i = CInt(Val(r("bd_code")))
+                If i >= 1 AndAlso i <= 6 Then PStateArr(i) = r("bd_myung").ToString()
             Next
         End Sub
     End Class
