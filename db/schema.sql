@@ -156,11 +156,7 @@ CREATE TABLE IF NOT EXISTS `kt` (
   PRIMARY KEY (`kt_code`)
 );
 
-CREATE TABLE IF NOT EXISTS `hkt` (
-  `kt_code` VARCHAR(64) NOT NULL DEFAULT '',
-  `kt_myung` VARCHAR(200) NOT NULL DEFAULT '',
-  PRIMARY KEY (`kt_code`)
-);
+CREATE TABLE IF NOT EXISTS `hkt` LIKE `kt`;
 
 CREATE TABLE IF NOT EXISTS `br` (
   `br_code` VARCHAR(64) NOT NULL DEFAULT '',
@@ -173,16 +169,7 @@ CREATE TABLE IF NOT EXISTS `br` (
   PRIMARY KEY (`br_code`)
 );
 
-CREATE TABLE IF NOT EXISTS `hbr` (
-  `br_code` VARCHAR(64) NOT NULL DEFAULT '',
-  `br_myung` VARCHAR(200) NOT NULL DEFAULT '',
-  `br_toyak` VARCHAR(64) NOT NULL DEFAULT '',
-  `br_username` VARCHAR(200) NOT NULL DEFAULT '',
-  `br_etc1` VARCHAR(64) NOT NULL DEFAULT '',
-  `br_etc2` VARCHAR(64) NOT NULL DEFAULT '',
-  `br_etc3` VARCHAR(64) NOT NULL DEFAULT '',
-  PRIMARY KEY (`br_code`)
-);
+CREATE TABLE IF NOT EXISTS `hbr` LIKE `br`;
 
 CREATE TABLE IF NOT EXISTS `yj` (
   `ys_code` VARCHAR(64) NOT NULL DEFAULT '',
@@ -208,19 +195,7 @@ CREATE TABLE IF NOT EXISTS `ys` (
   PRIMARY KEY (`ys_code`)
 );
 
-CREATE TABLE IF NOT EXISTS `hys` (
-  `ys_code` VARCHAR(64) NOT NULL DEFAULT '',
-  `ys_danga` DOUBLE NOT NULL DEFAULT 0,
-  `ys_formula` TEXT NOT NULL DEFAULT '',
-  `ys_gu` VARCHAR(64) NOT NULL DEFAULT '',
-  `ys_hcode` VARCHAR(64) NOT NULL DEFAULT '',
-  `ys_mcode` VARCHAR(64) NOT NULL DEFAULT '',
-  `ys_myung` VARCHAR(200) NOT NULL DEFAULT '',
-  `ys_notacting` VARCHAR(64) NOT NULL DEFAULT '',
-  `ys_yakgu` VARCHAR(64) NOT NULL DEFAULT '',
-  `ys_yongbup` VARCHAR(64) NOT NULL DEFAULT '',
-  PRIMARY KEY (`ys_code`)
-);
+CREATE TABLE IF NOT EXISTS `hys` LIKE `ys`;
 
 CREATE TABLE IF NOT EXISTS `jk` (
   `jk_code` VARCHAR(64) NOT NULL DEFAULT '',
@@ -371,7 +346,7 @@ CREATE TABLE IF NOT EXISTS `md` (
   `md_username` VARCHAR(200) NOT NULL DEFAULT '',
   `md_nurse` VARCHAR(64) NOT NULL DEFAULT '',
   `md_dc` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc1` VARCHAR(64) NOT NULL DEFAULT '',
+  `md_etc1` VARCHAR(200) NOT NULL DEFAULT '',
   `md_etc2` VARCHAR(64) NOT NULL DEFAULT '',
   `md_etc3` VARCHAR(64) NOT NULL DEFAULT '',
   `md_etc4` VARCHAR(64) NOT NULL DEFAULT '',
@@ -386,75 +361,7 @@ CREATE TABLE IF NOT EXISTS `md` (
   KEY (`md_jyauto`)
 );
 
-CREATE TABLE IF NOT EXISTS `hmd` (
-  `md_auto` BIGINT NOT NULL AUTO_INCREMENT,
-  `md_jyauto` BIGINT NOT NULL DEFAULT 0,
-  `md_saup` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_chart` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_ibymd` VARCHAR(8) NOT NULL DEFAULT '',
-  `md_ymd` VARCHAR(8) NOT NULL DEFAULT '',
-  `md_dup` INT NOT NULL DEFAULT 0,
-  `md_yuhyung` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_jinchal` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_bscode` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_suname` VARCHAR(200) NOT NULL DEFAULT '',
-  `md_cert1` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_cert2` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_cert3` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_cert4` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_cert5` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_cert6` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_chamgo` VARCHAR(200) NOT NULL DEFAULT '',
-  `md_chk1` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_chk2` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_chk3` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_chk4` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_chk5` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_chk6` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_haesu` DOUBLE NOT NULL DEFAULT 0,
-  `md_hcode` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_ilto` DOUBLE NOT NULL DEFAULT 0,
-  `md_jumin` VARCHAR(200) NOT NULL DEFAULT '',
-  `md_mcode` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_sign1` TEXT NULL DEFAULT NULL,
-  `md_sign2` TEXT NULL DEFAULT NULL,
-  `md_sign3` TEXT NULL DEFAULT NULL,
-  `md_sign4` TEXT NULL DEFAULT NULL,
-  `md_sign5` TEXT NULL DEFAULT NULL,
-  `md_sign6` TEXT NULL DEFAULT NULL,
-  `md_teymd` VARCHAR(8) NOT NULL DEFAULT '',
-  `md_time1` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_time2` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_time3` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_time4` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_time5` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_time6` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_user1` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_user2` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_user3` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_user4` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_user5` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_user6` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_weymd` VARCHAR(8) NOT NULL DEFAULT '',
-  `md_yongbup` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_yscode` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_username` VARCHAR(200) NOT NULL DEFAULT '',
-  `md_nurse` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_dc` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc1` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc2` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc3` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc4` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc5` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc6` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc7` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc8` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc9` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc10` VARCHAR(64) NOT NULL DEFAULT '',
-  PRIMARY KEY (`md_auto`),
-  KEY (`md_chart`, `md_ymd`),
-  KEY (`md_jyauto`)
-);
+CREATE TABLE IF NOT EXISTS `hmd` LIKE `md`;
 
 CREATE TABLE IF NOT EXISTS `mdlog` (
   `md_logauto` BIGINT NOT NULL AUTO_INCREMENT,
@@ -513,7 +420,7 @@ CREATE TABLE IF NOT EXISTS `mdlog` (
   `md_username` VARCHAR(200) NOT NULL DEFAULT '',
   `md_nurse` VARCHAR(64) NOT NULL DEFAULT '',
   `md_dc` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc1` VARCHAR(64) NOT NULL DEFAULT '',
+  `md_etc1` VARCHAR(200) NOT NULL DEFAULT '',
   `md_etc2` VARCHAR(64) NOT NULL DEFAULT '',
   `md_etc3` VARCHAR(64) NOT NULL DEFAULT '',
   `md_etc4` VARCHAR(64) NOT NULL DEFAULT '',
@@ -527,76 +434,7 @@ CREATE TABLE IF NOT EXISTS `mdlog` (
   KEY (`md_auto`)
 );
 
-CREATE TABLE IF NOT EXISTS `hmdlog` (
-  `md_logauto` BIGINT NOT NULL AUTO_INCREMENT,
-  `md_jyauto` BIGINT NOT NULL DEFAULT 0,
-  `md_saup` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_chart` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_ibymd` VARCHAR(8) NOT NULL DEFAULT '',
-  `md_ymd` VARCHAR(8) NOT NULL DEFAULT '',
-  `md_dup` INT NOT NULL DEFAULT 0,
-  `md_yuhyung` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_jinchal` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_bscode` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_suname` VARCHAR(200) NOT NULL DEFAULT '',
-  `md_auto` BIGINT NOT NULL DEFAULT 0,
-  `md_cert1` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_cert2` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_cert3` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_cert4` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_cert5` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_cert6` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_chamgo` VARCHAR(200) NOT NULL DEFAULT '',
-  `md_chk1` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_chk2` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_chk3` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_chk4` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_chk5` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_chk6` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_haesu` DOUBLE NOT NULL DEFAULT 0,
-  `md_hcode` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_ilto` DOUBLE NOT NULL DEFAULT 0,
-  `md_jumin` VARCHAR(200) NOT NULL DEFAULT '',
-  `md_logdate` VARCHAR(14) NOT NULL DEFAULT '',
-  `md_mcode` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_sign1` TEXT NULL DEFAULT NULL,
-  `md_sign2` TEXT NULL DEFAULT NULL,
-  `md_sign3` TEXT NULL DEFAULT NULL,
-  `md_sign4` TEXT NULL DEFAULT NULL,
-  `md_sign5` TEXT NULL DEFAULT NULL,
-  `md_sign6` TEXT NULL DEFAULT NULL,
-  `md_teymd` VARCHAR(8) NOT NULL DEFAULT '',
-  `md_time1` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_time2` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_time3` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_time4` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_time5` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_time6` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_user1` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_user2` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_user3` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_user4` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_user5` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_user6` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_weymd` VARCHAR(8) NOT NULL DEFAULT '',
-  `md_yongbup` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_yscode` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_username` VARCHAR(200) NOT NULL DEFAULT '',
-  `md_nurse` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_dc` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc1` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc2` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc3` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc4` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc5` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc6` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc7` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc8` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc9` VARCHAR(64) NOT NULL DEFAULT '',
-  `md_etc10` VARCHAR(64) NOT NULL DEFAULT '',
-  PRIMARY KEY (`md_logauto`),
-  KEY (`md_auto`)
-);
+CREATE TABLE IF NOT EXISTS `hmdlog` LIKE `mdlog`;
 
 CREATE TABLE IF NOT EXISTS `vs` (
   `vs_auto` BIGINT NOT NULL AUTO_INCREMENT,
@@ -1547,23 +1385,4 @@ CREATE TABLE IF NOT EXISTS `jyreduce` (
 
 USE mis01;
 
-CREATE TABLE IF NOT EXISTS `jyreduce` (
-  `jyr_auto` BIGINT NOT NULL AUTO_INCREMENT,
-  `jyr_jrauto` BIGINT NOT NULL DEFAULT 0,
-  `jyr_jyauto` BIGINT NOT NULL DEFAULT 0,
-  `jyr_chart` VARCHAR(64) NOT NULL DEFAULT '',
-  `jyr_ymd` VARCHAR(8) NOT NULL DEFAULT '',
-  `jyr_haesu` DOUBLE NOT NULL DEFAULT 0,
-  `jyr_ilto` DOUBLE NOT NULL DEFAULT 0,
-  `jyr_ohaesu` DOUBLE NOT NULL DEFAULT 0,
-  `jyr_oilto` DOUBLE NOT NULL DEFAULT 0,
-  `jyr_orderday` VARCHAR(8) NOT NULL DEFAULT '',
-  `jyr_oyongbup` VARCHAR(64) NOT NULL DEFAULT '',
-  `jyr_yongbup` VARCHAR(64) NOT NULL DEFAULT '',
-  `jyr_yscode` VARCHAR(64) NOT NULL DEFAULT '',
-  `jyr_username` VARCHAR(200) NOT NULL DEFAULT '',
-  `jyr_dc` VARCHAR(64) NOT NULL DEFAULT '',
-  `jyr_indate` VARCHAR(14) NOT NULL DEFAULT '',
-  PRIMARY KEY (`jyr_auto`),
-  KEY (`jyr_jyauto`, `jyr_jrauto`)
-);
+CREATE TABLE IF NOT EXISTS `jyreduce` LIKE jinryo01.`jyreduce`;

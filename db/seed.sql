@@ -18,16 +18,16 @@ INSERT IGNORE INTO groupbase (gb_section, gb_group, gb_gubun, gb_groupname, gb_i
 
 -- nurse: Bu 11 (ward nursing), Jinchal 00 (every station); user_jungji is the last active day
 INSERT IGNORE INTO member (user_id, user_pass, user_name, user_bu, user_sebu, user_part, user_jinchal, user_saup, user_jungji, user_sign)
-VALUES ('nurse', '1234', '간호사', '11', '00', '1', '00', '01', '99991231', '');
+VALUES ('NURSE', '1234', '간호사', '11', '00', '1', '00', '01', '99991231', '');
 INSERT IGNORE INTO userauth (ua_id, ua_pgname, ua_select, ua_insert, ua_delete, ua_print) VALUES
-('nurse', '병동기록지', '1', '1', '1', '1'),
-('nurse', 'Work List', '1', '1', '1', '1'),
-('nurse', '병동별BST결과등록', '1', '1', '1', '1'),
-('nurse', '치매검사결과등록', '1', '1', '1', '1'),
-('nurse', '간호력(정신과)', '1', '1', '1', '1'),
-('nurse', '입퇴원간호기록지', '1', '1', '1', '1'),
-('nurse', '통증', '1', '1', '1', '1'),
-('nurse', '수액바코드출력', '1', '1', '1', '1');
+('NURSE', '병동기록지', '1', '1', '1', '1'),
+('NURSE', 'Work List', '1', '1', '1', '1'),
+('NURSE', '병동별BST결과등록', '1', '1', '1', '1'),
+('NURSE', '치매검사결과등록', '1', '1', '1', '1'),
+('NURSE', '간호력(정신과)', '1', '1', '1', '1'),
+('NURSE', '입퇴원간호기록지', '1', '1', '1', '1'),
+('NURSE', '통증', '1', '1', '1', '1'),
+('NURSE', '수액바코드출력', '1', '1', '1', '1');
 
 -- kt: 16xx departments, 25xx dose times (4-digit times per slot), 27xx meal times
 INSERT IGNORE INTO kt (kt_code, kt_myung) VALUES

@@ -50,8 +50,10 @@ GRANT ALL PRIVILEGES ON *.* TO 'lannolia'@'localhost' WITH GRANT OPTION;
 EOF
   $ROOT <"$HERE/schema.sql"
   $ROOT <"$HERE/seed.sql"
-  # gdNN (NN = ch_gubun) are read directly (GdChRepository, frmKardex), so the kinds 01-09 exist from the start
-  for n in 01 02 03 04 05 06 07 08 09; do sed "s/%TABLE%/gd$n/" "$HERE/templates/gd.sql" | $ROOT cs2002; done
+  # tables read without being made first: gdNN (NN = ch_gubun; GdChRepository, frmKardex); history is also the model of hhistory.sql
+  for t in gd01 gd02 gd03 gd04 gd05 gd06 gd07 gd08 gd09 history; do
+    sed "s/%TABLE%/$t/" "$HERE/templates/$(echo $t | sed 's/[0-9]*$//').sql" | $ROOT cs2002
+  done
   touch "$DATA/lannolia-loaded"
 fi
 echo "MariaDB ready on 127.0.0.1:$PORT (user lannolia/lannolia, data $DATA)"

@@ -406,8 +406,8 @@ Partial Public Class frmBatchActing
         With spr_ActingList.Sheets("조회")
             If .SelectionCount > 0 Then
                 ' Row numbers are collected only for several ranges or for one range over more
-                ' than one row. A single-row selection leaves a with its one default entry 0, and
-                ' overlapping ranges add the same row more than once.
+                ' than one row. Otherwise a holds just the right-clicked row, and overlapping
+                ' ranges add the same row more than once.
                 If .SelectionCount > 1 Or .GetSelection(0).RowCount > 1 Then
                     Dim r As CellRange
                     For j = 0 To .SelectionCount - 1

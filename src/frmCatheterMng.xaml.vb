@@ -403,7 +403,7 @@ Partial Public Class frmCatheterMng
         ' header labels.
         WardCode = CellX(AllListSheet, e.Row, "병실").Value
         AdmissionYmd = Replace(CellX(AllListSheet, e.Row, "입원일자").Value, "-", "")
-        Dim Jinchal As String = CellX(AllListSheet, e.Row, "진료실").Value
+        Jinchal = CellX(AllListSheet, e.Row, "진료실").Value
         Dim gijunYmd As String = dtp_ymd.Value.ToString("yyyyMMdd")
         Saup = DoctorSaupSeek3(Jinchal, gijunYmd)
 
@@ -504,7 +504,7 @@ Partial Public Class frmCatheterMng
                 If searchVal = "" Then Continue For
                 For r As Integer = 0 To .RowCount - 1
                     If .Rows(r).Visible = False Then Continue For
-                    Dim cellVal As String = Trim(.Cells(r, selectedColumn).Value)
+                    Dim cellVal As String = Trim(.Cells(r, c).Value)
                     ' The match is a case-insensitive substring test. Trim turns a Nothing
                     ' cell into "", which never matches a non-empty filter.
                     If cellVal.IndexOf(searchVal, 0, cellVal.Length, StringComparison.InvariantCultureIgnoreCase) = -1 Then .Rows(r).Visible = False
@@ -530,7 +530,7 @@ Partial Public Class frmCatheterMng
         End If
     End Sub
 
-    Private Sub dti_Symd_TextChanged(sender As Object, e As EventArgs) Handles dti_Symd.TextChanged
+    Private Sub dti_Symd_TextChanged(sender As Object, e As EventArgs) Handles dti_Symd.TextChanged, dti_Eymd.TextChanged
         If chk01.Checked Then
             ListAllLoad("1")
         ElseIf chk02.Checked Then

@@ -206,10 +206,10 @@ Public Class frmTongNs
                                     ' nsd_chk receives jy_haesu, the count that ListLoad sums.
                                     ' nsd_neyong receives the category text.
                                     SqlStr = SqlStr & vbLf & "REPLACE INTO nsdrg (  nsd_nsauto, nsd_ymd, nsd_chart, nsd_suname, nsd_sex, nsd_nai, "
-                                    SqlStr = SqlStr & vbLf & " nsd_bscode, nsd_code, nsd_neyong, nsd_chk,  nsd_indate, nsd_inuser, nsd_comname ) VALUES "
+                                    SqlStr = SqlStr & vbLf & " nsd_bscode, nsd_code, nsd_neyong, nsd_chk, nsd_dc, nsd_indate, nsd_inuser, nsd_comname ) VALUES "
                                     SqlStr = SqlStr & vbLf & " (   0, '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_ymd") & "")) & "', '" & MySqlHelper.EscapeString(mCh) & "', '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_suname") & "")) & "', "
                                     SqlStr = SqlStr & vbLf & " '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_sex") & "")) & "', '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_nai") & "")) & "',  '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_bscode") & "")) & "', "
-                                    SqlStr = SqlStr & vbLf & " '" & mChart & "', '" & mBigo & "', '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_haesu") & "")) & "', DATE_FORMAT(Now(), '%Y%m%d%H%i%s'), '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "', "
+                                    SqlStr = SqlStr & vbLf & " '" & mChart & "', '" & mBigo & "', '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_haesu") & "")) & "', '0', DATE_FORMAT(Now(), '%Y%m%d%H%i%s'), '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "', "
                                     SqlStr = SqlStr & vbLf & " '" & MySqlHelper.EscapeString(COMNAME & "") & "' ) "
 
                                     My_EXECUTE(myCon, SqlStr, WSREC.DBDir)
@@ -277,10 +277,10 @@ Public Class frmTongNs
                                 Else
                                     SqlStr = ""
                                     SqlStr = SqlStr & vbLf & "REPLACE INTO nsdrg (  nsd_nsauto, nsd_ymd, nsd_chart, nsd_suname, nsd_sex, nsd_nai, "
-                                    SqlStr = SqlStr & vbLf & " nsd_bscode, nsd_code, nsd_neyong, nsd_chk, nsd_bigo, nsd_indate, nsd_inuser, nsd_comname ) VALUES "
+                                    SqlStr = SqlStr & vbLf & " nsd_bscode, nsd_code, nsd_neyong, nsd_chk, nsd_bigo, nsd_dc, nsd_indate, nsd_inuser, nsd_comname ) VALUES "
                                     SqlStr = SqlStr & vbLf & " (   0, '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_ymd") & "")) & "', '" & MySqlHelper.EscapeString(mCh) & "', '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_suname") & "")) & "', "
                                     SqlStr = SqlStr & vbLf & " '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_sex") & "")) & "', '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_nai") & "")) & "', '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_bscode") & "")) & "', "
-                                    SqlStr = SqlStr & vbLf & " '" & mChart & "', '" & mBigo & "', '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_haesu") & "")) & "', '" & MySqlHelper.EscapeString(mHaesu) & "', "
+                                    SqlStr = SqlStr & vbLf & " '" & mChart & "', '" & mBigo & "', '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_haesu") & "")) & "', '" & MySqlHelper.EscapeString(mHaesu) & "', '0', "
                                     SqlStr = SqlStr & vbLf & " DATE_FORMAT(Now(), '%Y%m%d%H%i%s'), '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "', '" & MySqlHelper.EscapeString(COMNAME & "") & "' ) "
 
                                     My_EXECUTE(myCon, SqlStr, WSREC.DBDir)

@@ -238,8 +238,8 @@ Public Class BatchActingTests
             Assert.Contains(Messages, Function(m) m.Contains("저장을 완료"))
             Assert.Equal("1|간호사|0830|0|", Md("CONCAT_WS('|', md_chk1, md_user1, md_time1, md_chk2, md_user2)", jy))
             Assert.Equal(Md("CONCAT_WS('|', md_auto, md_chk1, md_user1, md_time1)", jy), Md("CONCAT_WS('|', md_auto, md_chk1, md_user1, md_time1)", jy, "mdlog"))
-            Assert.StartsWith("1|2|nurse" & vbTab, CStr(Scalar($"SELECT CONCAT_WS('|', jy_rilto, jy_bilto, jy_etc1) FROM jinryo01.jy{ym} WHERE jy_auto = @p0", jy)))
-            Assert.StartsWith("1|2|nurse" & vbTab, CStr(Scalar($"SELECT CONCAT_WS('|', jy_rilto, jy_bilto, jy_etc1) FROM jinryo01.ji{ym} WHERE jy_chart = @p0", chart)))
+            Assert.StartsWith("1|2|" & CurrentUser.ID & vbTab, CStr(Scalar($"SELECT CONCAT_WS('|', jy_rilto, jy_bilto, jy_etc1) FROM jinryo01.jy{ym} WHERE jy_auto = @p0", jy)))
+            Assert.StartsWith("1|2|" & CurrentUser.ID & vbTab, CStr(Scalar($"SELECT CONCAT_WS('|', jy_rilto, jy_bilto, jy_etc1) FROM jinryo01.ji{ym} WHERE jy_chart = @p0", chart)))
             Assert.Equal("1", Scalar($"SELECT jr_etc4 FROM jinryo01.jr{ym} WHERE jr_auto = @p0", jrAuto))
 
             ClickCell(f.spr_ActingList, 0, Col(f, "C2"), header:=True)
@@ -266,7 +266,7 @@ Public Class BatchActingTests
             Click(f.btn_mSave)
             Dim history = CStr(Scalar($"SELECT jy_etc1 FROM jinryo01.jy{ym} WHERE jy_auto = @p0", jy))
             Click(f.btn_mSave)
-            Assert.StartsWith("nurse" & vbTab, history)
+            Assert.StartsWith(CurrentUser.ID & vbTab, history)
             Assert.Equal(history, Scalar($"SELECT jy_etc1 FROM jinryo01.jy{ym} WHERE jy_auto = @p0", jy))
         Finally
             modCommon.WSREC = old
