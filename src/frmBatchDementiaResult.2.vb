@@ -85,14 +85,14 @@ Partial Public Class frmBatchDementiaResult
         End If
 
         strNow = Format(Date.Now, "yyyy-MM-dd")
-        strWard = Format(Mtrim(dt_sYmd.Text), "yyyy년 MM월 dd일")
+        strWard = Format(dt_sYmd.Value, "yyyy년 MM월 dd일")
         strMode = "치매검사 결과 리스트"
         strSaup = Trim(com_saup.SelectedValue) & " 사업자"
 
-        If Trim(strChk1) = "" Then
+        If Val(com_bydong.SelectedValue) < 1 Then
             strChk1 = "전체"
         Else
-            strChk1 = com_bydong.SelectedText
+            strChk1 = com_bydong.Text
         End If
 
         ' In these Spread header codes /fn sets the font, /fz the size, /fb1 bold and /fu1

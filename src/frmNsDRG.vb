@@ -119,10 +119,10 @@ Public Class frmNsDRG
     End Sub
 
     ''' <summary>
-    ''' This reloads every time the form gains focus, so on-screen edits are replaced by the stored
-    ''' values.
+    ''' This loads when the window first shows (a window manager may not activate it) and reloads
+    ''' every time the form gains focus, so on-screen edits are replaced by the stored values.
     ''' </summary>
-    Private Sub frmNsDRG_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub frmNsDRG_Activated(sender As Object, e As EventArgs) Handles Me.Activated, Me.Shown
         Call DataLoad()
     End Sub
 

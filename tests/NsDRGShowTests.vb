@@ -6,7 +6,7 @@ Public Class NsDRGShowTests
     Implements IDisposable
 
     Private ReadOnly chart As String = "7" & (DateTime.Now.Ticks Mod 10000000).ToString("0000000")
-    Private ReadOnly suname As String = "점검" & chart
+    Private ReadOnly suname As String = "점" & chart.Substring(2)
 
     Private Sub Patient(c As String, name As String)
         Sql("INSERT INTO cs2002.wj (wj_chart, wj_suname) VALUES (@p0, @p1)", c, name)
@@ -71,14 +71,14 @@ Public Class NsDRGShowTests
     Public Sub LookingUpAnotherPatientByNameShowsTheirChecklist()
         Dim other = "6" & chart.Substring(1)
         Patient(chart, suname)
-        Patient(other, "다른" & chart)
+        Patient(other, "다" & chart.Substring(2))
         Item(chart, "D-01", "1")
         Item(other, "D-05", "4")
         Dim f = OpenChecklist(chart)
-        Ui(Sub() f.txtChart.Text = "다른" & chart)
+        Ui(Sub() f.txtChart.Text = "다" & chart.Substring(2))
         Ui(Sub() f.txtChart.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtChart, {New KeyEventArgs(Keys.Enter)}))
         Click(f.btnSeach)
-        Assert.Equal($"{other} (다른{chart})", Ui(Function() f.txtChart.Text))
+        Assert.Equal($"{other} (다{chart.Substring(2)})", Ui(Function() f.txtChart.Text))
         Assert.Equal({"4,4"}, Ticked(f.sprD))
     End Sub
 

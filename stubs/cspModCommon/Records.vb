@@ -61,8 +61,13 @@ Namespace cspModCommon
     Public Structure ItModel
         Public auto As Long
         Public chart, ibymd, fymd, teymd, suname, sex, birthday, jumin, jinchal, gubun, bscode, gongsang, enctype, group As String
+        ' VB passes Me of a structure ByRef as a copy, so the row is read into m and copied over.
         Public Sub New(dR As Object)
-            RowFill.Fill(Me, dR, "it_")
+            Dim m As ItModel = Nothing
+            RowFill.Fill(m, dR, "it_")
+            auto = m.auto : chart = m.chart : ibymd = m.ibymd : fymd = m.fymd : teymd = m.teymd : suname = m.suname : sex = m.sex
+            birthday = m.birthday : jumin = m.jumin : jinchal = m.jinchal : gubun = m.gubun : bscode = m.bscode : gongsang = m.gongsang
+            enctype = m.enctype : group = m.group
         End Sub
     End Structure
 
@@ -70,7 +75,10 @@ Namespace cspModCommon
         Public auto, itauto As Long
         Public chart, ibymd, yuhyung, saup, jabo, gubun, kwamok, startymd, endymd, etc2, etc4 As String
         Public Sub New(dR As Object)
-            RowFill.Fill(Me, dR, "ch_")
+            Dim m As IchModel = Nothing
+            RowFill.Fill(m, dR, "ch_")
+            auto = m.auto : itauto = m.itauto : chart = m.chart : ibymd = m.ibymd : yuhyung = m.yuhyung : saup = m.saup : jabo = m.jabo
+            gubun = m.gubun : kwamok = m.kwamok : startymd = m.startymd : endymd = m.endymd : etc2 = m.etc2 : etc4 = m.etc4
         End Sub
     End Structure
 

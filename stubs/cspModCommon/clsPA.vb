@@ -111,7 +111,7 @@ Namespace cspModCommon
             Dim times = If(dKt IsNot Nothing AndAlso dKt.TryGetValue("25" & uj, kt), Col(kt, "kt_myung"), "0800130018002200")
             Dim k = 0
             For i = 1 To 6
-                If Mid(pattern, i, 1) = "1" Then
+                If Mid(pattern, i, 1) = "1" AndAlso (n = 0 OrElse k < n) Then
                     Dim t = Mid(times, k * 4 + 1, 4)
                     k += 1
                     If t.Length = 4 AndAlso t <> "0000" Then ts(i).tTime = Ttrim(t) : ts(i).timeCheck = "1"
