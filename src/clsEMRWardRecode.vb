@@ -271,7 +271,7 @@ Public Class clsEMRWardRecode
             f.CalYmd = CalYmd
         End If
 
-        f.Environment_Setting(False)
+        f.Environment_Setting(onlyList)
         f.Show()
         f = Nothing
     End Sub

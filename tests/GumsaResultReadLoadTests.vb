@@ -3,6 +3,8 @@ Imports cspModCommon
 Imports lannoLia
 
 Public Class GumsaResultReadLoadTests
+    Implements IDisposable
+
     Private ReadOnly chart As String = "8" & (DateTime.Now.Ticks Mod 10000000).ToString("0000000")
     Private ReadOnly sfx As String = chart.Substring(2)
     Private ReadOnly kind As String = "당화혈색소" & sfx
@@ -11,6 +13,11 @@ Public Class GumsaResultReadLoadTests
         ' The kind lists EDI codes; jk maps each order code to its EDI code from a date on.
         Sql("INSERT INTO cs2002.basedata (bd_gubun, bd_code, bd_code2, bd_myung) VALUES ('검사실결과코드등록', @p0, @p1, @p2), ('검사실결과코드등록', @p0, @p3, @p2)", "G" & sfx, "E" & sfx & "A", kind, "E" & sfx & "B")
         Sql("INSERT INTO cs2002.jk (jk_code, jk_ymd, jk_ycode) VALUES (@p0, '20200101', @p1), (@p2, '20200101', @p3), (@p4, '20200101', 'OTHER')", "L" & sfx & "1", "E" & sfx & "A", "L" & sfx & "2", "E" & sfx & "B", "L" & sfx & "9")
+    End Sub
+
+    ' The kind would stay in every later user's kind list.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Sql("DELETE FROM cs2002.basedata WHERE bd_gubun = '검사실결과코드등록' AND bd_code = @p0", "G" & sfx)
     End Sub
 
     Private Sub Patient(c As String, bscode As String, Optional moved As String = "")

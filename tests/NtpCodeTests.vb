@@ -3,6 +3,8 @@ Imports cspModCommon
 Imports lannoLia
 
 Public Class NtpCodeTests
+    Implements IDisposable
+
     Private ReadOnly sec As String = "N" & NewChart().Substring(3)
 
     Public Sub New()
@@ -10,6 +12,10 @@ Public Class NtpCodeTests
         ' Sixty drug codes of the kinds the drug list shows (hcode 04..12, yakgu 1), and one it leaves out.
         Sql("INSERT IGNORE INTO cs2002.yj (ys_code, ys_hcode, jk_kormyung, ys_yakgu) SELECT CONCAT('NTP', LPAD(seq, 3, '0')), '04', CONCAT('처치약', seq), '1' FROM cs2002.seq_1_to_60")
         Sql("INSERT IGNORE INTO cs2002.yj (ys_code, ys_hcode, jk_kormyung, ys_yakgu) VALUES ('NTP000', '03', '경구약', '1')")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Sql("DELETE FROM cs2002.ntpcode WHERE ntpc_section LIKE 'N%'")
     End Sub
 
     Private Sub Section(code As String, name As String, ParamArray rows As String())

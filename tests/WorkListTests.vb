@@ -23,10 +23,10 @@ Public Class WorkListTests
 
     ' One order of the day in db (jinryo01 for 양방, mis01 for 한방).
     Private Sub Order(db As String, myung As String, hcode As String, bcode As String, Optional mcode As String = "", Optional gu As String = "",
-                      Optional wecode As String = "", Optional ymdOf As String = Nothing, Optional dc As String = "", Optional chim As String = "", Optional hyul1 As String = "")
+                      Optional wecode As String = "", Optional ymdOf As String = Nothing, Optional dc As String = "", Optional chim As String = "", Optional hyul1 As String = "", Optional jinchal As String = "01", Optional orderday As String = Nothing)
         Sql($"INSERT INTO {db}.jy{ym} (jy_jrauto, jy_saup, jy_weibgu, jy_chart, jy_ymd, jy_orderday, jy_jinchal, jy_myung, jy_hcode, jy_bcode, jy_mcode, jy_gu, jy_wecode, jy_ilto, jy_haesu, jy_yongbup, jy_dc, jy_chim, jy_hyul1)
-             VALUES (@p0, '01', '1', @p1, @p2, @p2, '01', @p3, @p4, @p5, @p6, @p7, @p8, 1.5, 3, 'TID', @p9, @p10, @p11)",
-            jrAuto, chart, If(ymdOf, ymd), myung, hcode, bcode, mcode, gu, wecode, dc, chim, hyul1)
+             VALUES (@p0, '01', '1', @p1, @p2, @p13, @p12, @p3, @p4, @p5, @p6, @p7, @p8, 1.5, 3, 'TID', @p9, @p10, @p11)",
+            jrAuto, chart, If(ymdOf, ymd), myung, hcode, bcode, mcode, gu, wecode, dc, chim, hyul1, jinchal, If(orderday, If(ymdOf, ymd)))
     End Sub
 
     Private Function OpenWorkList() As frmWorkList
@@ -60,6 +60,7 @@ Public Class WorkListTests
         Order("jinryo01", "생리식염수", "04", "", mcode:="30", wecode:="W")
         Order("jinryo01", "겐타마이신", "04", "", mcode:="10", wecode:="W")
         Order("jinryo01", "취소된약", "03", "", wecode:="W", dc:="1")
+        Order("jinryo01", "다른날약", "03", "", wecode:="W", ymdOf:=Format(If(Now.Day = 1, Now.AddDays(1), Now.AddDays(-1)), "yyyyMMdd"))
         Dim f = OpenWorkList()
         Assert.Equal("LAB명칭:CBC / XRAY명칭:Chest PA / PT명칭:ICT / MED명칭:[Pulv]타이레놀 / MED일투:1.50 / MEDD:3 / MED용법:TID / " &
                      "IVS명칭:생리식염수 / IVS일투:1.50 / IVSD:3 / IVS용법:TID / INJ명칭:겐타마이신 / INJ일투:1.50 / INJD:3 / INJ용법:TID", Shown(f, 0))
@@ -78,6 +79,26 @@ Public Class WorkListTests
         Click(f.btn_mSearch)
         Assert.Equal("한방물리명칭:경피적외선 / 한방검사명칭:맥진검사 / 한방투약명칭:쌍화탕 / 한방투약일투:1.50 / 한방투약D:3 / 한방투약용법:TID / " &
                      "한방시술명칭:침술 / 한방시술종류:화침,온침 / 한방시술일투:1.50 / 한방시술D:3 / 한방시술용법:TID / 한방시술혈명1:족삼리", Shown(f, 1))
+    End Sub
+
+    <Fact>
+    Public Sub FiltersByTheDoctorsRoomAndMarksOrdersStartedThatDay()
+        Patient()
+        Order("jinryo01", "CBC", "", "03", gu:="M", orderday:="20260101")
+        Order("jinryo01", "ESR", "", "03", gu:="M")
+        Order("jinryo01", "다른진료실", "", "03", gu:="M", jinchal:="02")
+        Dim f = OpenWorkList()
+        Ui(Sub() f.com_jinchal.SelectedValue = "01")
+        Click(f.btn_mSearch)
+        Assert.Equal("LAB명칭:CBC,ESR", Shown(f, 0))
+        Dim colours = Ui(Function()
+                             Dim sv = f.spr_WorkList.Sheets(0)
+                             Dim lab = sv.Columns("LAB명칭").Index
+                             Return Enumerable.Range(0, sv.RowCount).Where(Function(r) sv.Cells(r, lab).Text = "CBC" OrElse sv.Cells(r, lab).Text = "ESR").
+                                    Where(Function(r) Enumerable.Range(0, r + 1).Reverse().Select(Function(x) sv.Cells(x, 1).Text).First(Function(t) t <> "") = chart).
+                                    Select(Function(r) sv.Cells(r, lab).Text & "=" & (sv.Cells(r, lab).ForeColor = Drawing.Color.Blue)).ToArray()
+                         End Function)
+        Assert.Equal({"CBC=False", "ESR=True"}, colours)
     End Sub
 
     <Fact>
@@ -224,11 +245,20 @@ Public Class WorkListTests
     End Sub
 
     <Fact>
-    Public Sub ExcelAndPrintNeedThePrintRight()
+    Public Sub SearchExcelAndPrintNeedTheirRights()
+        Patient()
+        Order("jinryo01", "CBC", "", "03", gu:="M")
         Dim f = OpenWorkList()
-        Ui(Sub() f.mUsrR.aPrint = "0")
+        Ui(Sub()
+               f.mUsrR.aSelect = "0"
+               f.mUsrR.aPrint = "0"
+           End Sub)
+        Order("jinryo01", "ESR", "", "03", gu:="M")
+        Click(f.btn_mSearch)
         Click(f.btn_mExcel)
         Click(f.btn_mPrint)
+        Assert.Equal("LAB명칭:CBC", Shown(f, 0))
+        Assert.Equal(1, Messages.Where(Function(m) m.Contains("`조회`권한이 없습니다")).Count())
         Assert.Equal(2, Messages.Where(Function(m) m.Contains("`인쇄`권한이 없습니다")).Count())
     End Sub
 
@@ -243,19 +273,5 @@ Public Class WorkListTests
         Ui(Sub() f.btn화면초기화.RaiseClick())
         f = OpenWorkList()
         Assert.Equal(787, Ui(Function() f.spr_WorkList.Height))
-    End Sub
-
-    <Fact>
-    Public Sub ZzShot()
-        Patient()
-        Order("jinryo01", "CBC", "", "03", gu:="M")
-        Order("jinryo01", "타이레놀", "03", "", wecode:="W")
-        Dim f = OpenWorkList()
-        Pump(1000)
-        Process.Start(New ProcessStartInfo("import", "-window root /tmp/wl-shot0.png") With {.UseShellExecute = False}).WaitForExit()
-        Ui(Sub() f.optHanbang.Checked = True)
-        Click(f.btn_mSearch)
-        Pump(1000)
-        Process.Start(New ProcessStartInfo("import", "-window root /tmp/wl-shot1.png") With {.UseShellExecute = False}).WaitForExit()
     End Sub
 End Class

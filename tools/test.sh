@@ -3,6 +3,9 @@
 # builds everything and runs the xunit tests under Mono and Xvfb. Prints "N passed, N failed" last.
 set -e
 here=$(cd "$(dirname "$0")/.." && pwd)
+# A database of its own, new each run, beside any other one running on this machine.
+export LANNOLIA_DB_DIR=${LANNOLIA_DB_DIR:-$(mktemp -d /tmp/lannolia-test.XXXXXX)} LANNOLIA_DB_PORT=${LANNOLIA_DB_PORT:-3316}
+trap 'bash "$here/db/start.sh" stop' EXIT
 bash "$here/tools/setup.sh"
 cd "$here"
 dotnet build tests/lannoLia.Tests.vbproj -c Release -v:q -clp:NoSummary -nologo

@@ -42,7 +42,7 @@ Namespace FarPoint.Win.Spread
             vbar.Visible = False : hbar.Visible = False
             Controls.Add(vbar) : Controls.Add(hbar)
             AddHandler vbar.ValueChanged, Sub() If Not syncing Then SetTop(vbar.Value)
-            AddHandler hbar.ValueChanged, Sub() If Not syncing AndAlso ActiveSheet IsNot Nothing Then ActiveSheet.LeftCol = hbar.Value : Invalidate()
+            AddHandler hbar.ValueChanged, Sub() If Not syncing AndAlso ActiveSheet IsNot Nothing Then ActiveSheet.LeftCol = hbar.Value : EndEdit(True) : Invalidate()
         End Sub
 
 #Region "Properties"
@@ -178,12 +178,30 @@ Namespace FarPoint.Win.Spread
             End If
             Return y
         End Function
+        ' The first FrozenColumnCount columns stay at the left; the viewport's left column scrolls the rest.
+        Private Shared Function Frozen(sv As SheetView) As Integer
+            Return Math.Max(0, Math.Min(sv.FrozenColumnCount, sv.ColumnCount))
+        End Function
+        Private Shared Function FrozenWidth(sv As SheetView) As Integer
+            Dim w = 0
+            For i = 0 To Frozen(sv) - 1 : w += CW(sv, i) : Next
+            Return w
+        End Function
+        Private Shared Function LeftOf(sv As SheetView) As Integer
+            Return Math.Max(Frozen(sv), Math.Min(sv.LeftCol, sv.ColumnCount - 1))
+        End Function
         Private Function ColLeft(sv As SheetView, c As Integer) As Integer
             Dim x = 0
-            If c >= sv.LeftCol Then
-                For i = sv.LeftCol To c - 1 : x += CW(sv, i) : Next
+            If c < Frozen(sv) Then
+                For i = 0 To c - 1 : x += CW(sv, i) : Next
+                Return x
+            End If
+            Dim lc = LeftOf(sv)
+            x = FrozenWidth(sv)
+            If c >= lc Then
+                For i = lc To c - 1 : x += CW(sv, i) : Next
             Else
-                For i = c To sv.LeftCol - 1 : x -= CW(sv, i) : Next
+                For i = c To lc - 1 : x -= CW(sv, i) : Next
             End If
             Return x
         End Function
@@ -194,7 +212,6 @@ Namespace FarPoint.Win.Spread
             syncing = True
             Try
                 sv.TopRow = Math.Max(0, Math.Min(sv.TopRow, sv.RowCount - 1))
-                sv.LeftCol = Math.Max(0, Math.Min(sv.LeftCol, sv.ColumnCount - 1))
                 Dim totalH = 0, totalW = 0
                 For r = 0 To sv.RowCount - 1 : totalH += RH(sv, r) : Next
                 For c = 0 To sv.ColumnCount - 1 : totalW += CW(sv, c) : Next
@@ -210,7 +227,8 @@ Namespace FarPoint.Win.Spread
                 vbar.Minimum = 0 : vbar.Maximum = Math.Max(0, sv.RowCount - 1) : vbar.LargeChange = Math.Max(1, VisibleRows(sv)) : vbar.SmallChange = 1
                 vbar.Maximum = Math.Max(0, sv.RowCount - 1 + vbar.LargeChange - 1)
                 vbar.Value = Math.Min(sv.TopRow, vbar.Maximum)
-                hbar.Minimum = 0 : hbar.LargeChange = 1 : hbar.Maximum = Math.Max(0, sv.ColumnCount - 1) : hbar.Value = Math.Min(sv.LeftCol, hbar.Maximum)
+                hbar.Minimum = 0 : hbar.LargeChange = 1 : hbar.Maximum = Math.Max(Frozen(sv), sv.ColumnCount - 1)
+                hbar.Minimum = Math.Min(Frozen(sv), hbar.Maximum) : hbar.Value = Math.Max(hbar.Minimum, Math.Min(LeftOf(sv), hbar.Maximum))
             Finally
                 syncing = False
             End Try
@@ -252,16 +270,16 @@ Namespace FarPoint.Win.Spread
             SetTop(row)
         End Sub
         Public Sub SetViewportLeftColumn(columnViewportIndex As Integer, column As Integer)
-            SetLeft(column)
+            SetLeft(ActiveSheet, column)
         End Sub
-        Public Sub SetViewportLeftColumn(rowViewportIndex As Integer, columnViewportIndex As Integer, column As Integer)
-            SetLeft(column)
+        Public Sub SetViewportLeftColumn(sheetIndex As Integer, columnViewportIndex As Integer, column As Integer)
+            If sheetIndex >= 0 AndAlso sheetIndex < _sheets.Count Then SetLeft(_sheets(sheetIndex), column)
         End Sub
-        Private Sub SetLeft(column As Integer)
-            Dim sv = ActiveSheet
+        ' Kept as given (the designers set it before the sheet has its columns); LeftOf clamps it when used.
+        Private Sub SetLeft(sv As SheetView, column As Integer)
             If sv Is Nothing Then Return
-            sv.LeftCol = Math.Max(0, Math.Min(column, sv.ColumnCount - 1))
-            SyncBars() : Invalidate()
+            sv.LeftCol = Math.Max(0, column)
+            If sv Is ActiveSheet Then EndEdit(True) : SyncBars() : Invalidate()
         End Sub
         Public Sub SetActiveViewport(rowViewportIndex As Integer, columnViewportIndex As Integer)
         End Sub
@@ -282,7 +300,7 @@ Namespace FarPoint.Win.Spread
             Return GetViewportBottomRow(rowViewportIndex)
         End Function
         Public Function GetViewportLeftColumn(columnViewportIndex As Integer) As Integer
-            Return If(ActiveSheet Is Nothing, 0, ActiveSheet.LeftCol)
+            Return If(ActiveSheet Is Nothing, 0, LeftOf(ActiveSheet))
         End Function
         Public Sub ShowCell(rowViewportIndex As Integer, columnViewportIndex As Integer, row As Integer, column As Integer,
                             vPos As VerticalPosition, hPos As HorizontalPosition)
@@ -291,7 +309,7 @@ Namespace FarPoint.Win.Spread
             If vPos = VerticalPosition.Top OrElse row < sv.TopRow OrElse row >= sv.TopRow + VisibleRows(sv) Then SetTop(row)
             If hPos = HorizontalPosition.Left AndAlso column > 0 Then
                 Dim x = ColLeft(sv, column)
-                If x < 0 OrElse x > DataRect.Width Then SetLeft(column)
+                If column >= Frozen(sv) AndAlso (x < FrozenWidth(sv) OrElse x > DataRect.Width) Then SetLeft(sv, column)
             End If
         End Sub
 
@@ -353,15 +371,19 @@ Namespace FarPoint.Win.Spread
             Dim grid As New Pen(sv.HorizontalGridLine.Color)
             Dim hdrBack = HeaderBack()
             Dim state = g.Save()
-            g.SetClip(data)
-            ' data cells
+            ' data cells: the scrolled columns, then the frozen ones at the left
+            Dim fc = Frozen(sv), fw = FrozenWidth(sv)
+            For pane = 0 To 1
+            Dim c0 = If(pane = 0, LeftOf(sv), 0), c1 = If(pane = 0, sv.ColumnCount - 1, fc - 1)
+            If c1 < c0 Then Continue For
+            g.SetClip(If(pane = 0, New Rectangle(data.X + fw, data.Y, data.Width - fw, data.Height), New Rectangle(data.X, data.Y, fw, data.Height)))
             Dim y = data.Y
             For r = sv.TopRow To sv.RowCount - 1
                 If y > data.Bottom Then Exit For
                 Dim h = RH(sv, r)
                 If h = 0 Then Continue For
-                Dim x = data.X
-                For c = sv.LeftCol To sv.ColumnCount - 1
+                Dim x = data.X + ColLeft(sv, c0)
+                For c = c0 To c1
                     If x > data.Right Then Exit For
                     Dim w = CW(sv, c)
                     If w = 0 Then Continue For
@@ -370,7 +392,7 @@ Namespace FarPoint.Win.Spread
                     Dim sp = sv.GetSpanCell(r, c)
                     Dim draw = True
                     If sp IsNot Nothing Then
-                        draw = (r = Math.Max(sp.Row, sv.TopRow) AndAlso c = Math.Max(sp.Column, sv.LeftCol))
+                        draw = (r = Math.Max(sp.Row, sv.TopRow) AndAlso c = Math.Max(sp.Column, c0))
                         ar = sp.Row : ac = sp.Column
                         rect = SpanRect(sv, data, sp)
                     ElseIf sv.ColList_(c).MergePolicy <> MergePolicy.None Then
@@ -391,11 +413,13 @@ Namespace FarPoint.Win.Spread
                 Next
                 y += h
             Next
+            Next
+            g.SetClip(data)
             ' selection and active cell
             For Each s In sv.SelectionList
                 Dim r0 = If(s.Row < 0, 0, s.Row), c0 = If(s.Column < 0, 0, s.Column)
                 Dim rc = If(s.RowCount < 0, sv.RowCount, s.RowCount), cc = If(s.ColumnCount < 0, sv.ColumnCount, s.ColumnCount)
-                Dim rect = SpanRect(sv, data, New CellRange(r0, c0, rc, cc))
+                Dim rect = ShownRect(sv, data, New CellRange(r0, c0, rc, cc))
                 Using b As New SolidBrush(Color.FromArgb(60, 51, 153, 255))
                     g.FillRectangle(b, rect)
                 End Using
@@ -404,7 +428,7 @@ Namespace FarPoint.Win.Spread
                 Dim ar = sv.ActiveRowIndex, ac = sv.ActiveColumnIndex
                 If ar < sv.RowCount AndAlso ac < sv.ColumnCount Then
                     Dim sp = sv.GetSpanCell(ar, ac)
-                    Dim rect = SpanRect(sv, data, If(sp, New CellRange(ar, ac, 1, 1)))
+                    Dim rect = ShownRect(sv, data, If(sp, New CellRange(ar, ac, 1, 1)))
                     Using p As New Pen(Color.FromArgb(33, 115, 70), 2)
                         g.DrawRectangle(p, rect.X + 1, rect.Y + 1, rect.Width - 2, rect.Height - 2)
                     End Using
@@ -415,16 +439,18 @@ Namespace FarPoint.Win.Spread
             If hh > 0 Then
                 Dim ch = sv.ColumnHeader
                 state = g.Save()
-                g.SetClip(New Rectangle(data.X, data.Y - hh, data.Width, hh))
+                For pane = 0 To 1
+                Dim pl = If(pane = 0, data.X + fw, data.X)
+                g.SetClip(New Rectangle(pl, data.Y - hh, If(pane = 0, data.Width - fw, fw), hh))
                 Dim hy = data.Y - hh
                 For hr = 0 To ch.RowCount - 1
                     Dim h = If(ch.HRows(hr).Visible, CInt(ch.HRows(hr).Height), 0)
                     If h = 0 Then Continue For
-                    For c = 0 To sv.ColumnCount - 1
+                    For c = If(pane = 0, fc, 0) To If(pane = 0, sv.ColumnCount, fc) - 1
                         Dim w = CW(sv, c)
                         If w = 0 Then Continue For
                         Dim x = data.X + ColLeft(sv, c)
-                        If x > data.Right OrElse x + w < data.X AndAlso ch.GetSpanCell(hr, c) Is Nothing Then Continue For
+                        If x > data.Right OrElse x + w < pl AndAlso ch.GetSpanCell(hr, c) Is Nothing Then Continue For
                         Dim sp = ch.GetSpanCell(hr, c)
                         Dim rect As New Rectangle(x, hy, w, h)
                         If sp IsNot Nothing Then
@@ -441,6 +467,7 @@ Namespace FarPoint.Win.Spread
                         PaintHeaderCell(g, ch, hr, c, rect, t, font, hdrBack, showActive AndAlso c = sv.ActiveColumnIndex)
                     Next
                     hy += h
+                Next
                 Next
                 g.Restore(state)
             End If
@@ -495,6 +522,17 @@ Namespace FarPoint.Win.Spread
             grid.Dispose()
         End Sub
 
+        ' The part of a range on screen: nothing under the frozen columns unless the range starts in them.
+        Private Function ShownRect(sv As SheetView, data As Rectangle, sp As CellRange) As Rectangle
+            Dim rect = SpanRect(sv, data, sp)
+            Dim fx = data.X + FrozenWidth(sv), lastCol = Math.Min(sp.Column + sp.ColumnCount, sv.ColumnCount) - 1
+            If sp.Column >= Frozen(sv) AndAlso rect.X < fx Then
+                rect = Rectangle.FromLTRB(fx, rect.Y, Math.Max(fx, rect.Right), rect.Bottom)
+            ElseIf sp.Column < Frozen(sv) AndAlso lastCol >= Frozen(sv) Then
+                rect = Rectangle.FromLTRB(rect.X, rect.Y, Math.Max(fx, data.X + ColLeft(sv, lastCol) + CW(sv, lastCol)), rect.Bottom)
+            End If
+            Return rect
+        End Function
         Private Function SpanRect(sv As SheetView, data As Rectangle, sp As CellRange) As Rectangle
             Dim x = data.X + ColLeft(sv, sp.Column), y = data.Y + RowTop(sv, sp.Row)
             Dim w = 0, h = 0
@@ -611,8 +649,9 @@ Namespace FarPoint.Win.Spread
             If pt.X > data.Right OrElse pt.Y > data.Bottom Then Return HitArea.None
             Dim inCols = pt.X >= data.X, inRows = pt.Y >= data.Y
             If inCols Then
-                Dim x = data.X
-                For c = sv.LeftCol To sv.ColumnCount - 1
+                Dim fw = FrozenWidth(sv)
+                Dim x = If(pt.X < data.X + fw, data.X, data.X + fw)
+                For c = If(pt.X < data.X + fw, 0, LeftOf(sv)) To sv.ColumnCount - 1
                     Dim w = CW(sv, c)
                     If pt.X < x + w Then col = c : Exit For
                     x += w
@@ -757,6 +796,13 @@ Namespace FarPoint.Win.Spread
                 sv.SetActiveCell(r, c, False)
             End If
             If r < sv.TopRow OrElse r >= sv.TopRow + VisibleRows(sv) Then SetTop(If(r < sv.TopRow, r, r - VisibleRows(sv) + 1))
+            If c >= Frozen(sv) Then
+                If ColLeft(sv, c) < FrozenWidth(sv) Then sv.LeftCol = c
+                While LeftOf(sv) < c AndAlso ColLeft(sv, c) + CW(sv, c) > DataRect.Width
+                    sv.LeftCol = LeftOf(sv) + 1
+                End While
+                SyncBars()
+            End If
             Invalidate()
             Return True
         End Function
@@ -769,9 +815,15 @@ Namespace FarPoint.Win.Spread
             Return MyBase.IsInputKey(keyData)
         End Function
 
+        ' A key on the grid itself raises KeyDown (Spread raises DialogKey for the keys its cell editor passes on, see
+        ' EditorKeyDown); DialogKey and the default move follow only when the KeyDown handler neither handled the key
+        ' nor moved the active cell, so a form handling both events moves once.
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            Dim sv = ActiveSheet
+            Dim r0 = sv?.ActiveRowIndex, c0 = sv?.ActiveColumnIndex
             MyBase.OnKeyDown(e)
-            If e.Handled Then Return
+            If e.Handled OrElse sv IsNot ActiveSheet Then Return
+            If sv IsNot Nothing AndAlso (sv.ActiveRowIndex <> r0 OrElse sv.ActiveColumnIndex <> c0) Then e.Handled = True : Invalidate() : Return
             HandleNavKey(e.KeyData, e)
         End Sub
 
@@ -841,7 +893,7 @@ Namespace FarPoint.Win.Spread
             Dim ct = TryCast(sv.EffCellType(r, c), BaseCellType)
             If ct IsNot Nothing AndAlso Not ct.CanEdit Then Return
             Dim sp = sv.GetSpanCell(r, c)
-            Dim rect = SpanRect(sv, DataRect, If(sp, New CellRange(r, c, 1, 1)))
+            Dim rect = ShownRect(sv, DataRect, If(sp, New CellRange(r, c, 1, 1)))
             Dim choices = ct?.GetChoices()
             If choices IsNot Nothing Then
                 Dim cb As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList}

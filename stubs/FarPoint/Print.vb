@@ -74,6 +74,7 @@ Namespace FarPoint.Win.Spread
         Private ReadOnly cols As New List(Of Integer)
         Private nextRow As Integer
         Private page As Integer
+        Private pages As Integer = 1
 
         Private Sub New(spread As FpSpread, sheet As SheetView)
             sv = sheet
@@ -110,28 +111,52 @@ Namespace FarPoint.Win.Spread
 
         Private Sub PrintPage(sender As Object, e As PrintPageEventArgs)
             page += 1
+            ' Work in points (Mono's printer graphics draw text in points whatever the page unit): margins come in 1/100
+            ' inch, the sheet's sizes in screen pixels (0.75 point each at 96 dpi).
             Dim g = e.Graphics
-            Dim bounds = e.MarginBounds
-            Dim y As Single = bounds.Top
-            y += DrawHeaderText(g, info.Header, bounds, y, True)
+            g.PageUnit = GraphicsUnit.Point
+            Dim mb = e.MarginBounds
+            Dim bounds As New RectangleF(mb.X * 0.72F, mb.Y * 0.72F, mb.Width * 0.72F, mb.Height * 0.72F)
+            ' Margin.Top is above the header, Margin.Header between the header and the sheet (Footer likewise at the bottom).
+            Dim y As Single = bounds.Top + If(String.IsNullOrEmpty(info.Header), 0, MeasureLines(g, info.Header, bounds.Width) + info.Margin.Header * 0.72F)
             Dim rhw = 0
             If info.ShowRowHeader = PrintHeader.Show AndAlso sv.RowHeader.Visible Then
                 For Each hc In sv.RowHeader.HCols : rhw += CInt(hc.Width) : Next
             End If
             Dim totalW = rhw
             For Each c In cols : totalW += CInt(sv.ColList_(c).Width) : Next
-            Dim scale = If(totalW > bounds.Width, CSng(bounds.Width / totalW), 1.0F)
-            Dim footerH = If(String.IsNullOrEmpty(info.Footer), 0, MeasureLines(g, info.Footer))
+            Dim scale = Math.Min(0.75F, CSng(bounds.Width / Math.Max(1, totalW)))
+            Dim footerH = If(String.IsNullOrEmpty(info.Footer), 0, MeasureLines(g, info.Footer, bounds.Width) + info.Margin.Footer * 0.72F)
             Dim left As Single = bounds.Left
             If info.Centering = Centering.Horizontal OrElse info.Centering = Centering.Both Then left += (bounds.Width - totalW * scale) / 2
+            Dim avail = (bounds.Bottom - footerH - y) / scale
+            Dim grid As New Pen(If(info.ShowGrid, Color.Gray, Color.Transparent))
+            Dim showCH = info.ShowColumnHeader = PrintHeader.Show AndAlso sv.ColumnHeader.Visible
+            Dim yy = 0
+            If showCH Then
+                For Each hrow In sv.ColumnHeader.HRows
+                    If hrow.Visible Then yy += CInt(hrow.Height)
+                Next
+            End If
+            If page = 1 Then
+                ' pages for /pc: the same cut into pages as below
+                pages = 0
+                Dim k = 0
+                Do
+                    pages += 1
+                    Dim yk = yy, f0 = k
+                    While k <= lastRow AndAlso (yk + RowH(k) <= avail OrElse k = f0)
+                        yk += RowH(k) : k += 1
+                    End While
+                Loop While k <= lastRow
+            End If
+            DrawHeaderText(g, info.Header, bounds, bounds.Top, True)
             Dim state = g.Save()
             g.TranslateTransform(left, y)
             g.ScaleTransform(scale, scale)
-            Dim avail = (bounds.Bottom - footerH - y) / scale
-            Dim grid As New Pen(If(info.ShowGrid, Color.Gray, Color.Transparent))
-            Dim yy = 0
+            yy = 0
             ' column header
-            If info.ShowColumnHeader = PrintHeader.Show AndAlso sv.ColumnHeader.Visible Then
+            If showCH Then
                 Dim ch = sv.ColumnHeader
                 For hr = 0 To ch.RowCount - 1
                     If Not ch.HRows(hr).Visible Then Continue For
@@ -246,7 +271,7 @@ Namespace FarPoint.Win.Spread
                     Case "n"c
                         flush() : lines.Add(New List(Of Run)) : k += 2
                     Case "p"c
-                        If k + 2 < s.Length AndAlso Char.ToLower(s(k + 2)) = "c"c Then sb.Append("1") : k += 3 Else sb.Append(page.ToString()) : k += 2
+                        If k + 2 < s.Length AndAlso Char.ToLower(s(k + 2)) = "c"c Then sb.Append(pages.ToString()) : k += 3 Else sb.Append(page.ToString()) : k += 2
                     Case "d"c
                         sb.Append(Date.Now.ToString(If(k + 2 < s.Length AndAlso s(k + 2) = "l"c, "yyyy-MM-dd dddd", "yyyy-MM-dd"))) : k += 3
                     Case "t"c
@@ -280,28 +305,43 @@ Namespace FarPoint.Win.Spread
             For Each r In line : h = Math.Max(h, r.Font.GetHeight(g)) : Next
             Return h
         End Function
-        Private Function MeasureLines(g As Graphics, s As String) As Single
+        ' Widths of the line's left, center and right parts.
+        Private Shared Function PartWidths(g As Graphics, line As List(Of Run)) As Single()
+            Dim w(2) As Single
+            For Each r In line : w(r.Align) += g.MeasureString(r.Text, r.Font).Width : Next
+            Return w
+        End Function
+        Private Const Gap As Single = 12
+        ' A line whose parts would overlap is drawn smaller so that they fit side by side.
+        Private Shared Function LineScale(w As Single(), width As Single) As Single
+            Dim total = w(0) + w(1) + w(2) + If(w(0) > 0 AndAlso w(1) > 0, Gap, 0) + If(w(2) > 0 AndAlso w(0) + w(1) > 0, Gap, 0)
+            If w(1) > 0 Then total = Math.Max(total, w(1) + 2 * Math.Max(w(0), w(2)) + 2 * Gap)
+            Return If(total > width, width / total, 1.0F)
+        End Function
+        Private Function MeasureLines(g As Graphics, s As String, width As Single) As Single
             Dim t As Single = 0
-            For Each l In ParseLines(s) : t += LineHeight(g, l) : Next
+            For Each l In ParseLines(s) : t += LineHeight(g, l) * LineScale(PartWidths(g, l), width) : Next
             Return t + 4
         End Function
-        Private Function DrawHeaderText(g As Graphics, s As String, bounds As Rectangle, y As Single, isHeader As Boolean) As Single
+        Private Function DrawHeaderText(g As Graphics, s As String, bounds As RectangleF, y As Single, isHeader As Boolean) As Single
             If String.IsNullOrEmpty(s) Then Return 0
             Dim y0 = y
             For Each line In ParseLines(s)
-                Dim h = LineHeight(g, line)
+                Dim w = PartWidths(g, line)
+                Dim k = LineScale(w, bounds.Width), h = LineHeight(g, line)
+                Dim st = g.Save()
+                g.TranslateTransform(bounds.Left, y)
+                g.ScaleTransform(k, k)
+                Dim width = bounds.Width / k
                 For a = 0 To 2
-                    Dim parts = line.Where(Function(r) r.Align = a).ToList()
-                    If parts.Count = 0 Then Continue For
-                    Dim w As Single = 0
-                    For Each p In parts : w += g.MeasureString(p.Text, p.Font).Width : Next
-                    Dim x As Single = If(a = 0, bounds.Left, If(a = 1, bounds.Left + (bounds.Width - w) / 2, bounds.Right - w))
-                    For Each p In parts
-                        FarPoint.Win.Spread.CellType.BaseCellType.DrawAt(g, p.Text, p.Font, Brushes.Black, x, y + h - g.MeasureString(p.Text, p.Font).Height)
+                    Dim x As Single = If(a = 0, 0, If(a = 1, (width - w(1)) / 2, width - w(2)))
+                    For Each p In line.Where(Function(r) r.Align = a)
+                        FarPoint.Win.Spread.CellType.BaseCellType.DrawAt(g, p.Text, p.Font, Brushes.Black, x, h - g.MeasureString(p.Text, p.Font).Height)
                         x += g.MeasureString(p.Text, p.Font).Width
                     Next
                 Next
-                y += h
+                g.Restore(st)
+                y += h * k
             Next
             Return y - y0 + 4
         End Function

@@ -226,7 +226,8 @@ Namespace FarPoint.Win.Spread
         Private Sub SetAll(act As Action(Of CellData))
             For r = R1 To R2
                 For c = C1 To C2
-                    act(Area.Store.GetData(r, c, True))
+                    Dim d = Area.Store.GetData(r, c, True)
+                    If d IsNot Nothing Then act(d)
                 Next
             Next
             Area.Changed()
