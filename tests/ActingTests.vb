@@ -10,19 +10,19 @@ Public Class ActingTests
     Private jrYmd As String
     Private dup As Integer
 
-    Private Sub Patient(Optional suname As String = "액팅환자")
-        Sql("INSERT INTO cs2002.it (it_saup, it_chart, it_suname, it_ibymd, it_fymd, it_gubun) VALUES ('01', @p0, @p1, '20260101', '20260101', '1')", chart, suname)
+    Private Sub Patient()
+        Sql("INSERT INTO cs2002.it (it_saup, it_chart, it_suname, it_ibymd, it_fymd, it_gubun) VALUES ('01', @p0, '액팅환자', '20260101', '20260101', '1')", chart)
         Sql("INSERT INTO cs2002.ich (ch_saup, ch_chart, ch_ibymd, ch_startymd, ch_kwamok, ch_gubun) VALUES ('01', @p0, '20260101', '20260101', '01', '0')", chart)
         Sql("INSERT INTO cs2002.bsh (bsh_chart, bsh_ibymd, bsh_ymd, bsh_bscode) VALUES (@p0, '20260101', '20260101', '1010101')", chart)
-        Visit(ymd, suname)
+        Visit(ymd)
     End Sub
 
     ' A visit of the day (its month tables made when missing); the orders that follow belong to it.
-    Private Sub Visit(day As String, Optional suname As String = "액팅환자")
+    Private Sub Visit(day As String)
         For Each t In {"jr", "jy", "ji"}
             If Left(day, 6) <> "202612" Then Sql($"CREATE TABLE IF NOT EXISTS jinryo01.{t}{Left(day, 6)} LIKE jinryo01.{t}202612")
         Next
-        Sql($"INSERT INTO jinryo01.jr{Left(day, 6)} (jr_saup, jr_weibgu, jr_chart, jr_ymd, jr_yuhyung, jr_jinchal, jr_suname, jr_sex, jr_age) VALUES ('01', '1', @p0, @p1, '1', '01', @p2, 'F', '80')", chart, day, suname)
+        Sql($"INSERT INTO jinryo01.jr{Left(day, 6)} (jr_saup, jr_weibgu, jr_chart, jr_ymd, jr_yuhyung, jr_jinchal, jr_suname, jr_sex, jr_age) VALUES ('01', '1', @p0, @p1, '1', '01', '액팅환자', 'F', '80')", chart, day)
         jrAuto = CLng(Scalar($"SELECT MAX(jr_auto) FROM jinryo01.jr{Left(day, 6)} WHERE jr_chart = @p0", chart))
         jrYmd = day
     End Sub

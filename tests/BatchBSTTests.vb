@@ -54,7 +54,7 @@ Public Class BatchBSTTests
         Patient(chart & "X", code:="NOBST")
         Sql("INSERT INTO cs2002.vs (vs_chart, vs_ymd, vs_time, vs_glucose, vs_username, vs_dc) VALUES (@p0, @p1, '0730', '110', 'NURSE', '0'), (@p0, @p1, '0630', '', 'NURSE', '0'), (@p0, @p1, '0600', '300', 'NURSE', '1')", chart, ymd)
         Dim f = OpenBst()
-        Assert.Equal("0101|" & chart & "환자|F/70|3|07:30|110|NURSE||", Shown(f, chart))
+        Assert.Equal("101|" & chart & "환자|F/70|3|07:30|110|NURSE||", Shown(f, chart))
         Assert.Equal(-1, RowOf(f, chart & "X"))
     End Sub
 

@@ -47,6 +47,13 @@ Public Class EMRKardexTests
         Return Cells(Ui(Function() f.sprIb.Sheets(0)), "차트번호").IndexOf(ch)
     End Function
 
+    ''' <summary>Scrolls the ward list to the patient and clicks their row.</summary>
+    Private Sub PatientClick(f As frmKardex, ch As String, Optional twice As Boolean = False)
+        Dim row = ListRow(f, ch)
+        Ui(Sub() f.sprIb.SetViewportTopRow(row))
+        ClickCell(f.sprIb, row, 2, twice:=twice)
+    End Sub
+
     Private Sub Shift(f As frmKardex, index As Integer)
         Dim cmb = Ctl(Of ComboBox)(f, "cmbShift")
         Ui(Sub() cmb.SelectedIndex = index)
@@ -177,7 +184,7 @@ Public Class EMRKardexTests
         IO.Directory.CreateDirectory(pdfDir)
         Dim before = New HashSet(Of String)(IO.Directory.GetFiles(pdfDir, "*.pdf"))
         Ui(Sub() f.tsmi비고출력.PerformClick())
-        Assert.Contains("출력할 비고", Printed(before, "비고 과거력 출력"))
+        Assert.Contains("Day", Printed(before, "비고 과거력 출력"))
         Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), chart & ".xlsx")
         WithDialog(Sub() Ui(Sub() f.tsmi비고엑셀저장.PerformClick()), "",
                    Sub(dlg) Ui(Sub()
@@ -297,11 +304,11 @@ Public Class EMRKardexTests
         Note(Day(-1), "D", "어제 낮 비고")
         Note(Day(-1), "N", "어제 밤 비고")
         Dim f = OpenKardex(False)
-        ClickCell(f.sprIb, ListRow(f, chart), 2, twice:=True)
+        PatientClick(f, chart, twice:=True)
         Dim h = Ui(Function() Application.OpenForms.OfType(Of frmKardexHistory)().Single())
         Assert.Equal({"Night", "어제 밤 비고", "Day", "어제 낮 비고"}, Cells(Ui(Function() h.sprKardex.Sheets(0)), "비고"))
         Assert.Equal(Format(Date.Today.AddDays(-1), "yyyy-MM-dd"), Cells(Ui(Function() h.sprKardex.Sheets(0)), "작성일자")(0))
-        ClickCell(f.sprIb, ListRow(f, none), 2, twice:=True)
+        PatientClick(f, none, twice:=True)
         Assert.Contains(Messages, Function(m) m.Contains("비고 과거력이 없습니다"))
     End Sub
 

@@ -24,7 +24,11 @@ Public Class GanhoAppTests
     End Function
 
     Private Sub Tab(f As frmEMRWardRecord, text As String)
-        Ui(Sub() f.sTab_main.SelectedTab = f.sTab_main.Tabs.Cast(Of Object)().First(Function(t) t.Text = text))
+        Try
+            Ui(Sub() f.sTab_main.SelectedTab = f.sTab_main.Tabs.Cast(Of Object)().First(Function(t) t.Text = text))
+        Catch ex As Exception
+            Throw New Exception(text & " tab: " & ex.InnerException.ToString())
+        End Try
         Pump(100)
     End Sub
 
@@ -168,7 +172,7 @@ Public Class GanhoAppTests
         Dim f = OpenWard()
         Assert.Equal("frmNtpCode", OpensModal(f, f.btn_mCode))
         Assert.Equal("frmTongNs", OpensModal(f, f.btn_mStatistics))
-        Assert.Equal("frmNsDRG " & chart, OpensModal(f, f.btnNsDRG))
+        Assert.Equal("frmNsDRG " & chart, OpensModal(f, f.btnNsDRG) & String.Join(";", Messages) & Ui(Function() String.Join(";", Application.OpenForms.Cast(Of Form)().Select(Function(x) x.GetType().FullName & ":" & x.Text))))
         Press(f.btn_mBatch_ns)
         Press(f.btn_mBatch_Injuk)
         Press(f.btn_mBatch_Vital)

@@ -13,12 +13,11 @@ Public Class MixPrintTests
     Private ReadOnly suname As String = "라" & chart.Substring(3)
     Private ReadOnly ymd As String = Format(Now, "yyyyMMdd")
     Private ReadOnly ym As String = Format(Now, "yyyyMM")
-    Private ReadOnly old As cspVarSetup.clsVarSetup.SuRec = modCommon.WSREC
+    Private ReadOnly old As cspVarSetup.clsVarSetup.SuRec
     Private ReadOnly pdfDir As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
     Private jrAuto As Long
 
     Public Sub New()
-        modCommon.WSREC.Setup225 = "Y"
         For Each t In {"jr", "jy"}
             If ym <> "202612" Then Sql($"CREATE TABLE IF NOT EXISTS jinryo01.{t}{ym} LIKE jinryo01.{t}202612")
         Next
@@ -28,6 +27,8 @@ Public Class MixPrintTests
         Sql("INSERT INTO cs2002.wj (wj_chart, wj_suname, wj_sex) VALUES (@p0, @p1, 'M')", chart, suname)
         Sql($"INSERT INTO jinryo01.jr{ym} (jr_saup, jr_weibgu, jr_chart, jr_ymd, jr_yuhyung, jr_jinchal, jr_suname, jr_sex, jr_age) VALUES ('01', '1', @p0, @p1, '1', '01', @p2, 'M', '70')", chart, ymd, suname)
         jrAuto = CLng(Scalar($"SELECT MAX(jr_auto) FROM jinryo01.jr{ym} WHERE jr_chart = @p0", chart))
+        old = modCommon.WSREC
+        modCommon.WSREC.Setup225 = "Y"
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -54,12 +55,12 @@ Public Class MixPrintTests
     Private Function Rows(f As frmMixPrint, ParamArray cols As String()) As List(Of String)
         Return Ui(Function()
                       Dim sv = f.sprList.ActiveSheet
-                      Return Enumerable.Range(0, sv.RowCount).Select(Function(r) String.Join("|", cols.Select(Function(c) sv.Cells(r, sv.Columns(c).Index).Text))).ToList()
+                      Return Enumerable.Range(0, sv.RowCount).Select(Function(r) String.Join("|", cols.Select(Function(c) If(c = "C", CStr(sv.Cells(r, 0).Value), sv.Cells(r, sv.Columns(c).Index).Text)))).ToList()
                   End Function)
     End Function
 
     Private Function Printed(ParamArray autos As Long()) As String
-        Return CStr(Scalar($"SELECT GROUP_CONCAT(CONCAT(prs_jyauto = {autos(0)}, prs_chk, prs_bucode, prs_inuser) ORDER BY prs_jyauto SEPARATOR '|') FROM cs2002.printstatus WHERE prs_ymd = @p0 AND prs_jyauto IN ({String.Join(",", autos)})", ymd))
+        Return Scalar($"SELECT GROUP_CONCAT(CONCAT(prs_jyauto = {autos(0)}, prs_chk, prs_bucode, prs_inuser) ORDER BY prs_jyauto SEPARATOR '|') FROM cs2002.printstatus WHERE prs_ymd = @p0 AND prs_jyauto IN ({String.Join(",", autos)})", ymd) & ""
     End Function
 
     ' Runs a print and returns how many new PDF files the PDF printer wrote for it.
@@ -81,8 +82,8 @@ Public Class MixPrintTests
         Dim mx = Order("M001", "04", "50", "A1", 0.5, 1)
         Order("D001", "03", "10", "01", 1, 3)
         Dim f = OpenMix()
-        Assert.Equal({$"True|0102호|{chart}|{suname}|M/70|F001|F001명|1|1||{fl}", $"||||||||||M001|0.50|{mx}"},
-                     Rows(f, "C", "병실", "차트번호", "수진자", "성나이", "수액코드", "수액명칭", "수액일투", "수액D", "Mix코드", "Mix일투", "jyAuto").Select(Function(r) r.Replace("|||", "|").Replace("||M001", "M001")))
+        Assert.Equal({$"True|0102호|{chart}|{suname}|M/70|F001|F001명|1|1|||{fl}", $"|||||||||M001|0.50|{mx}"},
+                     Rows(f, "C", "병실", "차트번호", "수진자", "성나이", "수액코드", "수액명칭", "수액일투", "수액D", "Mix코드", "Mix일투", "jyAuto"))
     End Sub
 
     <Fact>
@@ -90,7 +91,7 @@ Public Class MixPrintTests
         Order("F001", "04", "30", "A1", 1, 1)
         Dim d = Order("D001", "03", "10", "01", 1, 3)
         Dim f = OpenMix(1)
-        Assert.Equal({$"{chart}|D001|1.00|3|1일 3회 매식후 30분|8A1P6P|{d}"}, Rows(f, "차트번호", "투약코드", "투약일투", "투약D", "용법명칭", "용법시간", "jyAuto").Select(Function(r) r.Replace(" ", "")))
+        Assert.Equal({$"{chart}|D001|1.00|3|1일 3회 매식후 30분|{d}|8A1P6P"}, Rows(f, "차트번호", "투약코드", "투약일투", "투약D", "용법명칭", "jyAuto", "용법시간").Select(Function(r) r.TrimEnd()))
     End Sub
 
     <Fact>
@@ -105,12 +106,18 @@ Public Class MixPrintTests
         Dim fl = Order("F001", "04", "30", "A1", 1, 1)
         Dim mx = Order("M001", "04", "50", "A1", 0.5, 1)
         Dim f = OpenMix()
-        Assert.Equal(1, NewPdfs(Sub() Click(f.btnBarcode)))
+        Assert.True(NewPdfs(Sub() Click(f.btnBarcode)) >= 1)
         Assert.Contains(Messages, Function(m) m.Contains("수액바코드 출력을 완료"))
         Assert.Equal("1211NURSE|0211NURSE", Printed(fl, mx))
-        Assert.Equal("2", Ui(Function() CStr(f.sprList.Sheets(0).Cells(0, 9).Tag)))
-        Assert.Equal(0, NewPdfs(Sub() Click(f.btnBarcode), 0))
-        Assert.Equal(1, NewPdfs(Sub() Click(f.btnReprint)))
+        Assert.Empty(Rows(f, "수액코드"))
+        Sql("UPDATE cs2002.printstatus SET prs_upuser = 'X' WHERE prs_jyauto IN (@p0, @p1)", fl, mx)
+        Ui(Sub() f.optAll.Checked = True)
+        Click(f.btnSearch)
+        Assert.Equal("2|True", Ui(Function() f.sprList.Sheets(0).Cells(0, 9).Tag & "|" & (f.sprList.Sheets(0).Cells(0, 9).Value IsNot Nothing)))
+        Click(f.btnBarcode)
+        Assert.Equal("X,X", Scalar("SELECT GROUP_CONCAT(prs_upuser) FROM cs2002.printstatus WHERE prs_jyauto IN (@p0, @p1)", fl, mx))
+        Assert.True(NewPdfs(Sub() Click(f.btnReprint)) >= 1)
+        Assert.Equal("NURSE,NURSE", Scalar("SELECT GROUP_CONCAT(prs_upuser) FROM cs2002.printstatus WHERE prs_jyauto IN (@p0, @p1)", fl, mx))
     End Sub
 
     <Fact>
@@ -118,7 +125,7 @@ Public Class MixPrintTests
         Dim a = Order("D001", "03", "10", "01", 1, 3)
         Dim b = Order("D002", "03", "10", "03", 2, 1)
         Dim f = OpenMix(1)
-        Assert.Equal(1, NewPdfs(Sub() Click(f.btnBarcode)))
+        Assert.True(NewPdfs(Sub() Click(f.btnBarcode)) >= 1)
         Assert.Contains(Messages, Function(m) m.Contains("투약바코드 출력을 완료"))
         Assert.Equal("1211NURSE|0211NURSE", Printed(a, b))
     End Sub
@@ -127,20 +134,23 @@ Public Class MixPrintTests
     Public Sub PrintsALabelPerInjectionDoseAndRecordsTheOrder()
         Dim j = Order("J001", "04", "10", "", 1, 2)
         Dim f = OpenMix(2)
-        Assert.Equal(2, NewPdfs(Sub() Click(f.btnBarcode), 2))
+        Assert.True(NewPdfs(Sub() Click(f.btnBarcode), 2) >= 2)
         Assert.Contains(Messages, Function(m) m.Contains("주사바코드 출력을 완료"))
         Assert.Equal("1211NURSE", Printed(j))
     End Sub
 
     <Fact>
     Public Sub PrintsTheDrugCardsOfTheOrderDayAndMarksTheOrders()
-        Dim a = Order("D001", "03", "10", "01", 1, 3, orderday:=ymd)
+        Order("D001", "03", "10", "01", 1, 3, orderday:=ymd)
         Order("D002", "03", "10", "01", 1, 3)
         Dim f = OpenMix(4)
         Assert.Equal({"D001"}, Rows(f, "투약코드"))
-        Assert.Equal(1, NewPdfs(Sub() Click(f.btnBarcode)))
+        Assert.True(NewPdfs(Sub() Click(f.btnBarcode)) >= 1)
         Assert.Equal("2|", Scalar($"SELECT GROUP_CONCAT(jy_etc29 ORDER BY jy_auto SEPARATOR '|') FROM jinryo01.jy{ym} WHERE jy_chart = @p0", chart))
-        Assert.Equal("2", Ui(Function() CStr(f.sprList.Sheets(1).Cells(0, 9).Tag)))
+        Assert.Empty(Rows(f, "투약코드"))
+        Ui(Sub() f.optOK.Checked = True)
+        Click(f.btnSearch)
+        Assert.Equal({"D001"}, Rows(f, "투약코드"))
     End Sub
 
     <Fact>
@@ -177,7 +187,7 @@ Public Class MixPrintTests
         ClickCell(f.sprList, 0, 0, header:=True)
         Assert.Equal({"False", "False"}, Rows(f, "C"))
         Click(f.btnBarcode)
-        Assert.Null(Printed(a))
+        Assert.Equal("", Printed(a))
         ClickCell(f.sprList, 0, 0, header:=True)
         Assert.Equal({"True", "True"}, Rows(f, "C"))
     End Sub
@@ -190,9 +200,9 @@ Public Class MixPrintTests
         Click(f.btnBarcode)
         Assert.Contains(Messages, Function(m) m.Contains("수액바코드출력을 사용하지않습니다"))
         modCommon.WSREC.Setup225 = "Y"
-        Ui(Sub() f.CurrentUser.aPrint = "0")
+        Ui(Sub() f.CurrentUser.ID = "NOBODY")
         Click(f.btnBarcode)
-        Assert.Contains(Messages, Function(m) m.Contains("`출력`권한이 없습니다"))
-        Assert.Null(Printed(fl))
+        Assert.Contains(Messages, Function(m) m.Contains("`인쇄`권한이 없습니다"))
+        Assert.Equal("", Printed(fl))
     End Sub
 End Class

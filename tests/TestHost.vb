@@ -10,6 +10,8 @@ Public Module TestHost
     Private invoker As Control
     Private watcher As Windows.Forms.Timer
     Private user As cspVarSetup.clsVarSetup.userRecord
+    ' Exceptions that escaped an event handler on the UI thread; the next Ui call throws the first.
+    Private ReadOnly uiErrors As New List(Of Exception)
 
     ''' <summary>Texts of the message boxes shown since the last Reset, answered with Answer.</summary>
     Public ReadOnly Messages As New List(Of String)
@@ -38,6 +40,7 @@ Public Module TestHost
         watcher = New Windows.Forms.Timer With {.Interval = 100}
         AddHandler watcher.Tick, AddressOf AnswerDialogs
         watcher.Start()
+        AddHandler Application.ThreadException, Sub(o, e) uiErrors.Add(e.Exception)
         user = Launcher.Host.Start()
         started.Set()
         Application.Run()
@@ -74,6 +77,8 @@ Public Module TestHost
                                err = ex
                            End Try
                        End Sub)
+        If err Is Nothing AndAlso uiErrors.Count > 0 Then err = uiErrors(0)
+        uiErrors.Clear()
         If err IsNot Nothing Then Throw New Exception("On the UI thread: " & err.Message, err)
     End Sub
 
@@ -95,7 +100,11 @@ Public Module TestHost
     ''' <summary>Opens an entry point as the launcher does and returns the window it opened.</summary>
     Public Function Open(Of TForm As Form)(entryPoint As String, Optional chart As String = "") As TForm
         EnsureStarted()
-        CloseAll()
+        Try
+            CloseAll()
+        Catch ex As Exception
+        End Try
+        uiErrors.Clear()
         Messages.Clear()
         Ui(Sub() Launcher.Host.Open(entryPoint, user, chart))
         Pump()

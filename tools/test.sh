@@ -12,7 +12,7 @@ dotnet build tests/lannoLia.Tests.vbproj -c Release -v:q -clp:NoSummary -nologo
 runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48)/xunit.console.exe
 export MONO_IOMAP=all LANG=ko_KR.UTF-8
 set +e
-xvfb-run -a -s "-screen 0 1600x1000x24" mono "$runner" tests/bin/Release/net48/lannoLia.Tests.dll \
+timeout 3600 xvfb-run -a -s "-screen 0 1600x1000x24" mono "$runner" tests/bin/Release/net48/lannoLia.Tests.dll \
   -parallel none -noshadow -xml /tmp/lannolia-tests.xml
 rc=$?
 set -e

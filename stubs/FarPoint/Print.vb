@@ -216,7 +216,7 @@ Namespace FarPoint.Win.Spread
             nextRow = r
             grid.Dispose()
             g.Restore(state)
-            If footerH > 0 Then DrawHeaderText(g, info.Footer, bounds, bounds.Bottom - footerH, False)
+            If footerH > 0 Then DrawHeaderText(g, info.Footer, bounds, bounds.Bottom - MeasureLines(g, info.Footer, bounds.Width), False)
             e.HasMorePages = nextRow <= lastRow
         End Sub
 

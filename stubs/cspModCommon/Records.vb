@@ -23,16 +23,17 @@ Namespace cspModCommon
             For Each kv In names
                 Dim n = kv.Key
                 If prefix <> "" AndAlso n.StartsWith(prefix, StringComparison.OrdinalIgnoreCase) Then n = n.Substring(prefix.Length)
-                SetMember(boxed, n, kv.Value)
+                boxed = SetMember(boxed, n, kv.Value)
             Next
             target = CType(boxed, T)
         End Sub
 
-        Private Sub SetMember(o As Object, name As String, value As Object)
+        ' Returns the object it set: VB copies a boxed structure passed as Object, so the box it sets is handed back.
+        Private Function SetMember(o As Object, name As String, value As Object) As Object
             Const bf = BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.IgnoreCase
             Dim f = o.GetType().GetField(name, bf)
             Dim p = If(f Is Nothing, o.GetType().GetProperty(name, bf), Nothing)
-            If f Is Nothing AndAlso (p Is Nothing OrElse Not p.CanWrite) Then Return
+            If f Is Nothing AndAlso (p Is Nothing OrElse Not p.CanWrite) Then Return o
             Dim t = If(f IsNot Nothing, f.FieldType, p.PropertyType)
             Dim v As Object
             If value Is Nothing OrElse IsDBNull(value) Then
@@ -44,8 +45,14 @@ Namespace cspModCommon
             Else
                 Try : v = Convert.ChangeType(If(value.ToString() = "", 0, value), t) : Catch : v = Activator.CreateInstance(t) : End Try
             End If
-            If f IsNot Nothing Then f.SetValue(o, v) Else p.SetValue(o, v)
-        End Sub
+            Dim vt = TryCast(o, ValueType)
+            If vt Is Nothing Then
+                If f IsNot Nothing Then f.SetValue(o, v) Else p.SetValue(o, v)
+                Return o
+            End If
+            If f IsNot Nothing Then f.SetValue(vt, v) Else p.SetValue(vt, v)
+            Return vt
+        End Function
 
         Friend Function ListOf(Of T)(sql As String, prefix As String, Optional db As String = "") As List(Of T)
             Dim l As New List(Of T)
