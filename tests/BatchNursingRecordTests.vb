@@ -94,11 +94,12 @@ Public Class BatchNursingRecordTests
         Patient(gone, "퇴원환자", endYmd:=Format(Now.AddDays(-1), "yyyyMMdd"))
         Dim f = OpenRecord()
         Assert.Equal({chart & "||||0"}, Rows(f, chart, gone))
-        Assert.Equal("101|입원환자|F/" & (Now.Year - 1950 - If(Now.DayOfYear = 1, 1, 0)), Ui(Function()
-                                                                                         Dim sv = f.spr_RecordList.Sheets(0)
-                                                                                         Dim r = Enumerable.Range(0, sv.RowCount).First(Function(k) sv.Cells(k, 1).Text = chart)
-                                                                                         Return sv.Cells(r, 0).Text & "|" & sv.Cells(r, 2).Text & "|" & sv.Cells(r, 3).Text
-                                                                                     End Function))
+        Dim shown = Ui(Function()
+                           Dim sv = f.spr_RecordList.Sheets(0)
+                           Dim r = Enumerable.Range(0, sv.RowCount).First(Function(k) sv.Cells(k, 1).Text = chart)
+                           Return sv.Cells(r, 0).Text & "|" & sv.Cells(r, 2).Text & "|" & sv.Cells(r, 3).Text
+                       End Function)
+        Assert.Equal("101|입원환자|F/" & (Now.Year - 1950), shown)
     End Sub
 
     <Fact>
@@ -121,8 +122,8 @@ Public Class BatchNursingRecordTests
                           DoubleClickPhrase(d, "활력징후", "V/S 측정함")
                           Click(d.btn_mSave)
                       End Sub)
-        Dim act = "처방된 약 투약함" & vbCrLf & "V/S 측정함"
-        Assert.Equal({$"{chart}|09:30|수면 양상 관찰 필요|{act}|0", $"{other}|09:30|수면 양상 관찰 필요|{act}|0"}, Rows(f, chart, other).Select(Function(r) r.Replace(vbLf, vbCrLf).Replace(vbCr & vbCrLf, vbCrLf)))
+        Dim act = "처방된 약 투약함" & vbLf & "V/S 측정함"
+        Assert.Equal({$"{chart}|09:30|수면 양상 관찰 필요|{act}|0", $"{other}|09:30|수면 양상 관찰 필요|{act}|0"}, Rows(f, chart, other).Select(Function(r) r.Replace(vbCr, "")))
     End Sub
 
     <Fact>

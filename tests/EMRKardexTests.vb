@@ -331,4 +331,136 @@ Public Class EMRKardexTests
             cspModCommon.SettingsInt.KardexFontSize = old
         End Try
     End Sub
+    <Fact>
+    Public Sub SaveRefusesAnEmptyNoteButKeepsATypedOperation()
+        Patient(chart)
+        Dim f = OpenKardex()
+        Click(f.btnReSave)
+        Assert.Contains(Messages, Function(m) m.Contains("저장할 내용이 없습니다"))
+        Assert.Equal("", Saved("kar_bigo"))
+        Ui(Sub()
+               Dim sv = f.sprInfo.Sheets(0)
+               sv.Cells(0, sv.Columns("수술일자").Index).Value = Format(Date.Today.AddDays(-3), "yyyy-MM-dd")
+               sv.Cells(0, sv.Columns("수술명").Index).Value = "충수절제술"
+           End Sub)
+        Click(f.btnReSave)
+        Assert.Equal($"01|{Day(-3)}|충수절제술|NURSE", Scalar("SELECT CONCAT_WS('|', po_saup, po_ymd, po_memo, po_username) FROM cs2002.po WHERE po_chart = @p0 AND po_dc <> '1'", chart))
+        Assert.Equal("", Saved("kar_bigo"))
+        Assert.Equal("3|충수절제술", Info(f, "POD") & "|" & Info(f, "수술명"))
+    End Sub
+
+    <Fact>
+    Public Sub DeleteButtonRemovesTheShiftsNoteOnlyWhenConfirmed()
+        Patient(chart)
+        Note(Ymd, "D", "낮 비고")
+        Note(Ymd, "N", "밤 비고")
+        Dim f = OpenKardex()
+        Shift(f, 0)
+        Answer = DialogResult.No
+        Try
+            Click(f.btnDelete)
+        Finally
+            Answer = DialogResult.Yes
+        End Try
+        Assert.Equal($"{Ymd}|D|낮 비고 {Ymd}|N|밤 비고", Saved("kar_ymd, kar_shift, kar_bigo"))
+        Click(f.btnDelete)
+        Assert.Equal($"{Ymd}|N|밤 비고", Saved("kar_ymd, kar_shift, kar_bigo"))
+        Assert.Equal("|True", Ctl(Of Control)(f, "txtBigo").Text & "|" & Ui(Function() f.sprIb.Sheets(0).Cells(ListRow(f, chart), 0).Value & ""))
+        Messages.Clear()
+        Click(f.btnDelete)
+        Assert.Contains(Messages, Function(m) m.Contains("삭제할 비고가 없습니다"))
+    End Sub
+
+    <Fact>
+    Public Sub ChangingTheDateReopensThePatientOrClosesThemWhenNotAdmitted()
+        Patient(chart)
+        Note(Day(-1), "D", "어제 비고")
+        Dim f = OpenKardex()
+        Shift(f, 0)
+        Dim dti = Ctl(Of DevComponents.Editors.DateTimeAdv.DateTimeInput)(f, "dtiYmd")
+        Ui(Sub() dti.Value = Date.Today.AddDays(-1))
+        Assert.Equal(chart & "|어제 비고", Info(f, "차트번호") & "|" & Ctl(Of Control)(f, "txtBigo").Text)
+        Ui(Sub() dti.Value = #2026-11-30#)
+        Assert.Equal("", Info(f, "차트번호"))
+    End Sub
+
+    <Fact>
+    Public Sub ClickingOrEnteringAPatientOpensThemButTheOpenOneKeepsWhatIsTyped()
+        Dim other = chart & "O"
+        Patient(chart) : Patient(other)
+        Dim f = OpenKardex()
+        Dim bigo = Ctl(Of Control)(f, "txtBigo")
+        Ui(Sub() bigo.Text = "쓰는 중")
+        PatientClick(f, chart)
+        Assert.Equal("쓰는 중", Ui(Function() bigo.Text))
+        PatientClick(f, other)
+        Assert.Equal(other & "|", Info(f, "차트번호") & "|" & Ui(Function() bigo.Text))
+        Ui(Sub()
+               f.sprIb.Sheets(0).SetActiveCell(ListRow(f, chart), 0)
+               f.sprIb.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.sprIb, {New KeyEventArgs(Keys.Enter)})
+           End Sub)
+        Assert.Equal(chart, Info(f, "차트번호"))
+    End Sub
+
+    <Fact>
+    Public Sub CtrlSInTheHistoryBoxReSavesTheNote()
+        Patient(chart)
+        Dim f = OpenKardex()
+        Shift(f, 0)
+        Ui(Sub()
+               f.txtHistory.Text = "당뇨"
+               f.txtHistory.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtHistory, {New KeyEventArgs(Keys.Control Or Keys.S)})
+           End Sub)
+        Pump(100)
+        Assert.Equal($"{Ymd}|D|당뇨", Saved("kar_ymd, kar_shift, kar_history"))
+        Assert.Equal(chart, Info(f, "차트번호"))
+    End Sub
+
+    <Fact>
+    Public Sub TheSecondNoteGridCopiesAndDeletesItsOwnNotes()
+        Patient(chart)
+        Note(Day(-1), "D", "", "어제 비고2")
+        Note(Day(-2), "D", "그제 비고", "")
+        Dim f = OpenKardex()
+        Dim spr2 = Ctl(Of FarPoint.Win.Spread.FpSpread)(f, "sprKardex2")
+        Assert.Equal({"어제 비고2"}, Cells(Ui(Function() spr2.Sheets(0)), "비고"))
+        Ui(Sub() Ctl(Of DevExpress.XtraTab.XtraTabControl)(f, "XtraTabControl1").SelectedTabPage = Ctl(Of DevExpress.XtraTab.XtraTabPage)(f, "XtraTabPage2"))
+        Pump(100)
+        ClickCell(spr2, 0, 2, twice:=True)
+        ClickCell(spr2, 0, 2, MouseButtons.Right)
+        Ui(Sub() f.ctmsBigo2.Hide())
+        Ui(Sub() f.tsmiCopy과거력2.PerformClick())
+        Assert.Equal("어제 비고2|어제 비고2", Ctl(Of Control)(f, "txtBigo2").Text & "|" & Ui(Function() f.txtHistory.Text))
+        Ui(Sub() f.비고삭제2ToolStripMenuItem.PerformClick())
+        Assert.Equal($"{Day(-2)}|그제 비고", Saved("kar_ymd, kar_bigo"))
+    End Sub
+
+    <Fact>
+    Public Sub OrderPeriodMustStartBeforeItEndsAndPrnsStillRunningCanBeIncluded()
+        Patient(chart)
+        Sql("INSERT INTO cs2002.odr (or_saup, or_gubun, or_code, or_chart, or_ibymd, or_ymd, or_eymd, or_myung) VALUES ('01', 'C', 'PRN2', @p0, @p1, @p2, @p3, '수면제 PRN')", chart, Ibymd, Day(-10), Day(5))
+        Dim f = OpenKardex()
+        Ui(Sub() f.tabData2.SelectedTab = f.tabiPRN처방)
+        Pump(100)
+        Dim names = Function() Cells(Ui(Function() f.sprData2.Sheets("PRN처방")), "명칭")
+        Assert.Empty(names())
+        Ui(Sub() f.chkPRNNotEnd.Checked = True)
+        Assert.Equal({"수면제 PRN"}, names())
+        Ui(Sub()
+               f.chkPRNNotEnd.Checked = False
+               Ctl(Of DevExpress.XtraEditors.DateEdit)(f, "dteSymd").DateTime = Date.Today.AddDays(-10)
+           End Sub)
+        Click(Ctl(Of Control)(f, "btnSearch2"))
+        Assert.Equal({"수면제 PRN"}, names())
+        Ui(Sub() Ctl(Of DevExpress.XtraEditors.DateEdit)(f, "dteSymd").DateTime = Date.Today.AddDays(1))
+        Click(Ctl(Of Control)(f, "btnSearch2"))
+        Assert.Contains(Messages, Function(m) m.Contains("조회 시작일자가 종료일자보다 늦습니다"))
+    End Sub
+
+    <Fact>
+    Public Sub NursingRecordsNeedAPatient()
+        Dim f = OpenKardex(False)
+        Click(Ctl(Of Control)(f, "btnNurseRecords"))
+        Assert.Contains(Messages, Function(m) m.Contains("환자를 먼저 선택해주세요"))
+    End Sub
 End Class

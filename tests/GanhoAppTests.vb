@@ -70,6 +70,20 @@ Public Class GanhoAppTests
     End Function
 
     <Fact>
+    Public Sub ZzDebug()
+        Patient()
+        Dim f = OpenWard()
+        Dim t = "NBE=" & modCommon.WSREC.NewByEntry & " ins=" & Ui(Function() (f.frmInsulinData Is Nothing).ToString() & " vis=" & f.stabi_insulin.Visible)
+        Dim before = Ui(Function() Application.OpenForms.Cast(Of Form)().ToList())
+        Ui(Sub() f.BeginInvoke(New Action(Sub() f.btnNsDRG.RaiseClick())))
+        Pump(800)
+        t &= vbLf & Ui(Function() String.Join(vbLf, Application.OpenForms.Cast(Of Form)().Select(Function(x) x.GetType().FullName & ":" & x.Name & ":" & x.Text & ":" & String.Join(",", x.Controls.Cast(Of Control).Select(Function(c) c.GetType().Name & "=" & c.Text)))))
+        t &= vbLf & String.Join(";", Messages)
+        IO.File.WriteAllText("/tmp/ward2dbg.txt", t)
+        CloseAll()
+    End Sub
+
+    <Fact>
     Public Sub ListsTheWardsInpatientsOfTheDate()
         Patient()
         Dim f = OpenWard(False)

@@ -72,12 +72,7 @@ Public Class NsPsyShowTests
         Dim a = Sent(chart)
         Dim b = Sent(chart & "B")
         Dim f = OpenPsy()
-        Ui(Sub()
-               Dim sv = f.sprList.Sheets(0)
-               For r = 0 To sv.RowCount - 1
-                   If sv.Cells(r, sv.Columns("차트번호").Index).Text = chart & "B" Then sv.Cells(r, 0).Value = False
-               Next
-           End Sub)
+        TickOnly(f, chart)
         Click(f.btnSave)
         Assert.Equal("1|간호사|NURSE|NURSE", Scalar("SELECT CONCAT_WS('|', ns_etc3, ns_nurse, ns_username, ns_upuser) FROM cs2002.ns WHERE ns_auto = @p0", a))
         Assert.Equal("U|1", Scalar("SELECT CONCAT(GROUP_CONCAT(ns_logindex), '|', MAX(ns_etc3)) FROM cs2002.nslogs WHERE ns_auto = @p0", a))
@@ -89,9 +84,20 @@ Public Class NsPsyShowTests
                f.opt처리.Checked = True
            End Sub)
         Click(f.btnSearch)
+        TickOnly(f, chart)
         Click(f.btnSave)
         Assert.Equal("0|0", State(a, b))
         Assert.Equal("U,U", Scalar("SELECT GROUP_CONCAT(ns_logindex) FROM cs2002.nslogs WHERE ns_auto = @p0", a))
+    End Sub
+
+    ' Leaves only the row of the chart ticked (other records of the day are not this test's).
+    Private Sub TickOnly(f As frmBatchNsPsy, c As String)
+        Ui(Sub()
+               Dim sv = f.sprList.Sheets(0)
+               For r = 0 To sv.RowCount - 1
+                   sv.Cells(r, 0).Value = sv.Cells(r, sv.Columns("차트번호").Index).Text = c
+               Next
+           End Sub)
     End Sub
 
     <Fact>

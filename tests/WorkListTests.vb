@@ -3,6 +3,7 @@ Imports cspModCommon
 Imports lannoLia
 
 Public Class WorkListTests
+    Implements IDisposable
     Private ReadOnly chart As String = NewChart()
     Private ReadOnly ymd As String = Format(Now, "yyyyMMdd")
     Private ReadOnly ym As String = Format(Now, "yyyyMM")
@@ -27,6 +28,14 @@ Public Class WorkListTests
         Sql($"INSERT INTO {db}.jy{ym} (jy_jrauto, jy_saup, jy_weibgu, jy_chart, jy_ymd, jy_orderday, jy_jinchal, jy_myung, jy_hcode, jy_bcode, jy_mcode, jy_gu, jy_wecode, jy_ilto, jy_haesu, jy_yongbup, jy_dc, jy_chim, jy_hyul1)
              VALUES (@p0, '01', '1', @p1, @p2, @p13, @p12, @p3, @p4, @p5, @p6, @p7, @p8, 1.5, 3, 'TID', @p9, @p10, @p11)",
             jrAuto, chart, If(ymdOf, ymd), myung, hcode, bcode, mcode, gu, wecode, dc, chim, hyul1, jinchal, If(orderday, If(ymdOf, ymd)))
+    End Sub
+
+    ' Every open lists the whole day, so the test's rows go when it ends.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each t In {$"jinryo01.jr{ym} WHERE jr_chart", $"jinryo01.jy{ym} WHERE jy_chart", $"mis01.jy{ym} WHERE jy_chart", "cs2002.wj WHERE wj_chart",
+                       "cs2002.bsh WHERE bsh_chart", "cs2002.it WHERE it_chart", "cs2002.ich WHERE ch_chart", "cs2002.hhy WHERE hy_code"}
+            Sql($"DELETE FROM {t} = @p0", chart)
+        Next
     End Sub
 
     Private Function OpenWorkList() As frmWorkList

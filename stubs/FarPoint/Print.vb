@@ -116,6 +116,7 @@ Namespace FarPoint.Win.Spread
             Dim g = e.Graphics
             g.PageUnit = GraphicsUnit.Point
             Dim mb = e.MarginBounds
+            Console.Error.WriteLine($"MB {mb} PB {e.PageBounds}")
             Dim bounds As New RectangleF(mb.X * 0.72F, mb.Y * 0.72F, mb.Width * 0.72F, mb.Height * 0.72F)
             ' Margin.Top is above the header, Margin.Header between the header and the sheet (Footer likewise at the bottom).
             Dim y As Single = bounds.Top + If(String.IsNullOrEmpty(info.Header), 0, MeasureLines(g, info.Header, bounds.Width) + info.Margin.Header * 0.72F)
