@@ -286,7 +286,7 @@ Partial Public Class frmKardex
         ' The memo column is widened only for the print call and set back to its old width right
         ' after.
         column.Width = 750
-        Dim range = GetKardexDateRange()
+        Dim range = GetKardexDateRange(sprKardex2)
         ' DateFrom and DateTo are strings, so the yyyy-MM-dd format in the interpolation is
         ' ignored and the text prints exactly as returned.
         clsSpreadPrint.EasyPrint(sprKardex2, sprKardex2.ActiveSheetIndex, "비고2 과거력 출력", "", $"출력 기간: {range.DateFrom:yyyy-MM-dd} ~ {range.DateTo:yyyy-MM-dd}", "", FarPoint.Win.Spread.PrintOrientation.Auto, FarPoint.Win.Spread.PrintHeader.Show, FarPoint.Win.Spread.PrintHeader.Hide, False, False)
@@ -363,12 +363,12 @@ Partial Public Class frmKardex
     End Sub
 
     ''' <summary>
-    ''' When the sheet Tag holds no list, the function returns the default tuple with both dates
-    ''' Nothing. ymd values are compared as strings, which keeps date order only while they share
+    ''' The dates of the given note grid (sprKardex when none is given). When the sheet Tag holds
+    ''' no list, the function returns the default tuple with both dates Nothing. ymd values are compared as strings, which keeps date order only while they share
     ''' one fixed-width digit format.
     ''' </summary>
-    Public Function GetKardexDateRange() As (DateFrom As String, DateTo As String)
-        Dim ksheet = DirectCast(sprKardex.Sheets(0).Tag, List(Of KardexModel))
+    Public Function GetKardexDateRange(Optional spread As FarPoint.Win.Spread.FpSpread = Nothing) As (DateFrom As String, DateTo As String)
+        Dim ksheet = DirectCast(If(spread, sprKardex).Sheets(0).Tag, List(Of KardexModel))
         If ksheet IsNot Nothing Then
             Dim list = ksheet.Select(Function(x) x.ymd)
             Return (CStr(modCommon.getDate(list.Min, Date.MinValue)), CStr(modCommon.getDate(list.Max, Date.MinValue)))

@@ -35,6 +35,10 @@ Public Class EMRKardexTests
                   End Function)
     End Function
 
+    Private Function TextOf(f As frmKardex, name As String) As String
+        Return Ui(Function() Ctl(Of Control)(f, name).Text)
+    End Function
+
     Private Function Cells(sv As FarPoint.Win.Spread.SheetView, tag As String) As List(Of String)
         Return Ui(Function() Enumerable.Range(0, sv.RowCount).Select(Function(r) CStr(sv.Cells(r, sv.Columns(tag).Index).Value & "")).ToList())
     End Function
@@ -94,7 +98,7 @@ Public Class EMRKardexTests
         Note(Ymd, "N", "오늘 비고")
         Dim f = OpenKardex(False)
         Dim sv = Ui(Function() f.sprIb.Sheets(0))
-        Assert.Equal({"True|카덱스환자|F/76|2026-12-01", "False|카덱스환자|F/76|2026-12-01"},
+        Assert.Equal({$"True|카덱스환자|F/{Date.Today.Year - 1950}|2026-12-01", $"False|카덱스환자|F/{Date.Today.Year - 1950}|2026-12-01"},
                      {chart, plain}.Select(Function(c) String.Join("|", {"Chk", "수진자명", "성나이", "입원일자"}.Select(Function(t) Cells(sv, t)(ListRow(f, c))))))
         Assert.Equal(-1, ListRow(f, gone))
         Ui(Sub() Ctl(Of DevComponents.Editors.DateTimeAdv.DateTimeInput)(f, "dtiYmd").Value = #2026-11-30#)
@@ -113,10 +117,10 @@ Public Class EMRKardexTests
         Assert.Equal($"{chart}|카덱스환자|010-1111-2222|서울시 중구|2026-12-01|{DateDiff(DateInterval.Day, #2026-12-01#, Date.Today) + 1}",
                      String.Join("|", {"차트번호", "수진자명", "전화번호", "주소", "입원일자", "HD"}.Select(Function(t) Info(f, t))))
         Assert.Equal({"J189|폐렴"}, Ui(Function() Enumerable.Range(0, f.sprSK.Sheets(0).RowCount).Select(Function(r) f.sprSK.Sheets(0).Cells(r, 0).Text & "|" & f.sprSK.Sheets(0).Cells(r, 1).Text).ToList()))
-        Assert.Equal("낮 비고|낮 비고2|고혈압", Ctl(Of Control)(f, "txtBigo").Text & "|" & Ctl(Of Control)(f, "txtBigo2").Text & "|" & Ui(Function() f.txtHistory.Text))
+        Assert.Equal("낮 비고|낮 비고2|고혈압|간호사", TextOf(f, "txtBigo") & "|" & TextOf(f, "txtBigo2") & "|" & Ui(Function() f.txtHistory.Text) & "|" & TextOf(f, "txtInNurse"))
         Assert.Equal({"어제 밤 비고"}, Cells(Ui(Function() f.sprKardex.Sheets(0)), "비고"))
         Shift(f, 2)
-        Assert.Equal("", Ctl(Of Control)(f, "txtBigo").Text)
+        Assert.Equal("", TextOf(f, "txtBigo"))
         Assert.Equal({"낮 비고", "어제 밤 비고"}, Cells(Ui(Function() f.sprKardex.Sheets(0)), "비고"))
     End Sub
 
@@ -129,7 +133,7 @@ Public Class EMRKardexTests
         Ui(Sub() bigo.Text = "첫 비고")
         Click(f.btnReSave)
         Assert.Equal($"01|{Ymd}|D|첫 비고|NURSE", Saved("kar_saup, kar_ymd, kar_shift, kar_bigo, kar_username"))
-        Assert.Equal("True|첫 비고", Ui(Function() f.sprIb.Sheets(0).Cells(ListRow(f, chart), 0).Value & "") & "|" & bigo.Text)
+        Assert.Equal("True|첫 비고", Ui(Function() f.sprIb.Sheets(0).Cells(ListRow(f, chart), 0).Value & "|" & bigo.Text))
         Ui(Sub() bigo.Text = "고친 비고")
         Click(f.btnSave)
         Assert.Equal($"{Ymd}|D|고친 비고", Saved("kar_ymd, kar_shift, kar_bigo"))
@@ -147,9 +151,9 @@ Public Class EMRKardexTests
         Ui(Sub() f.ctmsBigo.Hide())
         Ui(Sub() f.tsmiCopy비고.PerformClick())
         Ui(Sub() f.tsmiCopy과거력.PerformClick())
-        Assert.Equal("어제 비고|어제 비고", Ctl(Of Control)(f, "txtBigo").Text & "|" & Ui(Function() f.txtHistory.Text))
+        Assert.Equal("어제 비고|어제 비고", TextOf(f, "txtBigo") & "|" & Ui(Function() f.txtHistory.Text))
         ClickCell(f.sprKardex, 1, 2, twice:=True)
-        Assert.Equal("어제 비고" & vbLf & "그제 비고", Ctl(Of Control)(f, "txtBigo").Text)
+        Assert.Equal("어제 비고" & vbLf & "그제 비고", TextOf(f, "txtBigo"))
         ClickCell(f.sprKardex, 0, 2, MouseButtons.Right)
         Ui(Sub() f.ctmsBigo.Hide())
         Ui(Sub() f.비고삭제ToolStripMenuItem.PerformClick())
@@ -242,6 +246,8 @@ Public Class EMRKardexTests
                                End Sub))
         Click(Ctl(Of Control)(f, "btnNRsave"))
         Assert.Equal($"{Ymd}|체위변경 {chart}|NURSE", Scalar("SELECT CONCAT_WS('|', ns_ymd, ns_neyong1, ns_username) FROM cs2002.ns WHERE ns_chart = @p0", chart))
+        Click(Ctl(Of Control)(f, "btnExitNR"))
+        Assert.Equal("체위변경 " & chart, Ui(Function() String.Join(",", Ctl(Of ComPublic.RecordScreen)(f, "frmNurseRecords").Rec.Grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells("neyong1").Value & ""))))
     End Sub
 
     <Fact>
@@ -365,7 +371,7 @@ Public Class EMRKardexTests
         Assert.Equal($"{Ymd}|D|낮 비고 {Ymd}|N|밤 비고", Saved("kar_ymd, kar_shift, kar_bigo"))
         Click(f.btnDelete)
         Assert.Equal($"{Ymd}|N|밤 비고", Saved("kar_ymd, kar_shift, kar_bigo"))
-        Assert.Equal("|True", Ctl(Of Control)(f, "txtBigo").Text & "|" & Ui(Function() f.sprIb.Sheets(0).Cells(ListRow(f, chart), 0).Value & ""))
+        Assert.Equal("|True", TextOf(f, "txtBigo") & "|" & Ui(Function() f.sprIb.Sheets(0).Cells(ListRow(f, chart), 0).Value & ""))
         Messages.Clear()
         Click(f.btnDelete)
         Assert.Contains(Messages, Function(m) m.Contains("삭제할 비고가 없습니다"))
@@ -379,7 +385,7 @@ Public Class EMRKardexTests
         Shift(f, 0)
         Dim dti = Ctl(Of DevComponents.Editors.DateTimeAdv.DateTimeInput)(f, "dtiYmd")
         Ui(Sub() dti.Value = Date.Today.AddDays(-1))
-        Assert.Equal(chart & "|어제 비고", Info(f, "차트번호") & "|" & Ctl(Of Control)(f, "txtBigo").Text)
+        Assert.Equal(chart & "|어제 비고", Info(f, "차트번호") & "|" & TextOf(f, "txtBigo"))
         Ui(Sub() dti.Value = #2026-11-30#)
         Assert.Equal("", Info(f, "차트번호"))
     End Sub
@@ -392,7 +398,7 @@ Public Class EMRKardexTests
         Dim bigo = Ctl(Of Control)(f, "txtBigo")
         Ui(Sub() bigo.Text = "쓰는 중")
         PatientClick(f, chart)
-        Assert.Equal("쓰는 중", Ui(Function() bigo.Text))
+        Assert.Equal("쓰는 중", TextOf(f, "txtBigo"))
         PatientClick(f, other)
         Assert.Equal(other & "|", Info(f, "차트번호") & "|" & Ui(Function() bigo.Text))
         Ui(Sub()
@@ -430,7 +436,7 @@ Public Class EMRKardexTests
         ClickCell(spr2, 0, 2, MouseButtons.Right)
         Ui(Sub() f.ctmsBigo2.Hide())
         Ui(Sub() f.tsmiCopy과거력2.PerformClick())
-        Assert.Equal("어제 비고2|어제 비고2", Ctl(Of Control)(f, "txtBigo2").Text & "|" & Ui(Function() f.txtHistory.Text))
+        Assert.Equal("어제 비고2|어제 비고2", TextOf(f, "txtBigo2") & "|" & Ui(Function() f.txtHistory.Text))
         Ui(Sub() f.비고삭제2ToolStripMenuItem.PerformClick())
         Assert.Equal($"{Day(-2)}|그제 비고", Saved("kar_ymd, kar_bigo"))
     End Sub
@@ -462,5 +468,99 @@ Public Class EMRKardexTests
         Dim f = OpenKardex(False)
         Click(Ctl(Of Control)(f, "btnNurseRecords"))
         Assert.Contains(Messages, Function(m) m.Contains("환자를 먼저 선택해주세요"))
+    End Sub
+    <Fact>
+    Public Sub TheWardFilterListsPatientsByTheWardTheyAreInOnTheDate()
+        Dim moved = chart & "M"
+        Patient(chart) : Patient(moved)
+        Sql("INSERT INTO cs2002.bsh (bsh_chart, bsh_ibymd, bsh_ymd, bsh_jinchal, bsh_bscode) VALUES (@p0, @p1, @p2, '01', '2020203')", moved, Ibymd, Day(-2))
+        Dim f = OpenKardex(False)
+        Assert.Equal("101|203", Cells(Ui(Function() f.sprIb.Sheets(0)), "병실")(ListRow(f, chart)) & "|" & Cells(Ui(Function() f.sprIb.Sheets(0)), "병실")(ListRow(f, moved)))
+        Ui(Sub() Ctl(Of ComboBox)(f, "com_bydong").SelectedValue = "01")
+        Assert.Equal({True, False}, {ListRow(f, chart) >= 0, ListRow(f, moved) >= 0})
+        Ui(Sub() Ctl(Of ComboBox)(f, "com_bydong2").SelectedValue = "101")
+        Assert.Equal({True, False}, {ListRow(f, chart) >= 0, ListRow(f, moved) >= 0})
+        Ui(Sub() Ctl(Of DevComponents.Editors.DateTimeAdv.DateTimeInput)(f, "dtiYmd").Value = Date.Today.AddDays(-3))
+        Assert.Equal({True, True}, {ListRow(f, chart) >= 0, ListRow(f, moved) >= 0})
+    End Sub
+
+    <Fact>
+    Public Sub LabDetailsFlagResultsOutsideTheNormalRangeForThePatientsSexAndAge()
+        Patient(chart)
+        Ui(Sub()
+               For Each t In {"ch" & Ym, "la" & Ym, "gd03"}
+                   modCommon.TableCreate(modCommon.myCon, "", "cs2002", t)
+               Next
+           End Sub)
+        Dim code = "L" & chart
+        Sql($"INSERT INTO cs2002.ch{Ym} (ch_saup, ch_weibgu, ch_chart, ch_ymd, ch_yuhyung, ch_gubun, ch_yscode, ch_myung) VALUES ('01', '1', @p0, @p1, '1', '03', @p2, '일반화학')", chart, Ymd, code)
+        Dim chAuto = Scalar($"SELECT MAX(ch_auto) FROM cs2002.ch{Ym} WHERE ch_chart = @p0", chart)
+        Sql("INSERT INTO cs2002.gd03 (gd_chart, gd_ymd, gd_sex, gd_nai) VALUES (@p0, @p1, 'F', '76')", chart, Ymd)
+        Dim gdAuto = Scalar("SELECT MAX(gd_auto) FROM cs2002.gd03 WHERE gd_chart = @p0", chart)
+        Sql("INSERT INTO cs2002.kgs (gs_code, gs_subcode, gs_malelow, gs_malehigh, gs_femalelow, gs_femalehigh) VALUES (@p0, 'S1', '80', '120', '70', '110'), (@p0, 'S2', '80', '120', '70', '110')", code)
+        Sql($"INSERT INTO cs2002.la{Ym} (la_chart, la_ymd, la_chauto, la_gdauto, la_dup, la_subcode, la_submyung, la_values, la_abnormal) VALUES (@p0, @p1, @p2, @p3, 1, 'S1', 'Glucose', '115', ''), (@p0, @p1, @p2, @p3, 2, 'S2', 'Hb', '60', ''), (@p0, @p1, @p2, 0, 3, 'S3', 'Na', '150', '1')", chart, Ymd, chAuto, gdAuto)
+        Dim f = OpenKardex()
+        Ui(Sub() f.tabData2.SelectedTab = f.tabi검사기록)
+        Pump(100)
+        Dim sv = Ui(Function() f.sprData2.Sheets("검사기록"))
+        Assert.Equal({code & "|Glucose|▲115|Red", "|Hb|▼60|Blue", "|Na|150|Red"},
+                     Ui(Function() Enumerable.Range(0, sv.RowCount).Select(Function(r) $"{sv.Cells(r, 1).Value}|{sv.Cells(r, 2).Value}|{sv.Cells(r, 3).Value}|{sv.Cells(r, 3).ForeColor.Name}").ToList()))
+    End Sub
+
+    <Fact>
+    Public Sub ShowsTheLastMonthsRecordsOfTheChosenSheet()
+        Patient(chart)
+        Dim prog = "INSERT INTO cs2002.progressnote (prog_weibgu, prog_gubun, prog_chart, prog_yuhyung, prog_ymd, prog_progress) VALUES ('1', @p1, @p0, '1', @p2, @p3)"
+        Sql(prog, chart, "1", Ymd, "경과 오늘")
+        Sql(prog, chart, "1", Day(-40), "경과 오래전")
+        Sql(prog, chart, "2", Day(-1), "수술 어제")
+        Dim f = OpenKardex()
+        Assert.Equal({"경과 오늘"}, Cells(Ui(Function() f.sprRecord.Sheets(0)), "내용"))
+        Ui(Sub() f.sprRecord.ActiveSheetIndex = 1)
+        Assert.Equal({Format(Date.Today.AddDays(-1), "yyyy-MM-dd") & "|수술 어제"}, Ui(Function() Enumerable.Range(0, f.sprRecord.Sheets(1).RowCount).Select(Function(r) f.sprRecord.Sheets(1).Cells(r, 0).Value & "|" & f.sprRecord.Sheets(1).Cells(r, 1).Value).ToList()))
+    End Sub
+    <Fact>
+    Public Sub PrintsTheSecondNoteGridsHistoryOverItsOwnDates()
+        Patient(chart)
+        Note(Day(-3), "D", "", "비고2만")
+        Dim f = OpenKardex()
+        Dim spr2 = Ctl(Of FarPoint.Win.Spread.FpSpread)(f, "sprKardex2")
+        Ui(Sub() Ctl(Of DevExpress.XtraTab.XtraTabControl)(f, "XtraTabControl1").SelectedTabPage = Ctl(Of DevExpress.XtraTab.XtraTabPage)(f, "XtraTabPage2"))
+        Pump(100)
+        ClickCell(spr2, 0, 2, MouseButtons.Right)
+        Ui(Sub() f.ctmsBigo2.Hide())
+        IO.Directory.CreateDirectory(pdfDir)
+        Dim before = New HashSet(Of String)(IO.Directory.GetFiles(pdfDir, "*.pdf"))
+        Ui(Sub() f.tsmi비고출력2.PerformClick())
+        Dim d = Format(Date.Today.AddDays(-3), "yyyy-MM-dd")
+        ' The PDF's font drops some digit glyphs (2 and 0 at times), so each digit may be missing.
+        Assert.Matches(Text.RegularExpressions.Regex.Replace($"{d} ~ {d}", "[0-9]", "(?:$0| ?)"), Printed(before, "비고2 과거력 출력"))
+    End Sub
+
+    <Fact>
+    Public Sub TheSearchSpanInDaysIsKeptAndSetsTheOrderPeriod()
+        Patient(chart)
+        Dim old = SettingsBase(Of Integer).GetValue("kardex_searchdays_20230511")
+        Try
+            Dim f = OpenKardex()
+            Ui(Sub() Ctl(Of DevExpress.XtraBars.BarEditItem)(f, "seSearchDays").EditValue = 7)
+            Assert.Equal(7, SettingsBase(Of Integer).GetValue("kardex_searchdays_20230511"))
+            f = OpenKardex()
+            Assert.Equal(Date.Today.AddDays(-7), Ctl(Of DevExpress.XtraEditors.DateEdit)(f, "dteSymd").DateTime.Date)
+        Finally
+            SettingsBase(Of Integer).SetValue("kardex_searchdays_20230511", old)
+        End Try
+    End Sub
+    <Fact>
+    Public Sub CancelClearsTheOpenPatientAndExitClosesTheScreen()
+        Patient(chart)
+        Note(Ymd, "D", "낮 비고")
+        Note(Day(-1), "D", "어제 비고")
+        Dim f = OpenKardex()
+        Shift(f, 0)
+        Click(f.btnCancel)
+        Assert.Equal("||0", Info(f, "차트번호") & "|" & TextOf(f, "txtBigo") & "|" & Ui(Function() f.sprKardex.Sheets(0).RowCount))
+        Click(f.btnExit)
+        Assert.Empty(Ui(Function() Application.OpenForms.OfType(Of frmKardex)().ToList()))
     End Sub
 End Class

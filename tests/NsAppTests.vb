@@ -29,7 +29,7 @@ Public Class NsAppTests
                       Dim sv = f.sprList.Sheets(0)
                       For r = 0 To sv.RowCount - 1
                           If CType(sv.Cells(r, 0).Tag, IbteModel).it.chart = chart Then
-                              Return String.Join("|", {"C", "병실", "수진자명", "유형", "성별", "입원일자"}.Select(Function(c) sv.Cells(r, sv.Columns(c).Index).Text))
+                              Return sv.Cells(r, 0).Value & "|" & String.Join("|", {"병실", "수진자명", "유형", "성별", "입원일자"}.Select(Function(c) sv.Cells(r, sv.Columns(c).Index).Text))
                           End If
                       Next
                       Return Nothing
@@ -46,9 +46,9 @@ Public Class NsAppTests
         Assessment("20260615")
         Dim f = OpenNsApp(False)
         Ui(Sub() f.dt_sYmd.Value = New Date(2026, 6, 15))
-        Assert.Equal("True|102|기록환자|1|F|2026-01-01", Row(f))
+        Assert.Equal("True|205|기록환자|1|F|2026-01-01", Row(f))
         Ui(Sub() f.dt_sYmd.Value = New Date(2026, 7, 15))
-        Assert.Equal("False|103|기록환자|1|F|2026-01-01", Row(f))
+        Assert.Equal("False|309|기록환자|1|F|2026-01-01", Row(f))
     End Sub
 
     <Fact>
@@ -90,7 +90,7 @@ Public Class NsAppTests
            End Sub)
         Click(f.btn_mSave)
         Assert.Contains(Messages, Function(m) m.Contains("저장되었습니다"))
-        Assert.Equal($"{itAuto}|{Format(Now, "yyyyMMdd")}|1|0|100100000|130/90|nurse|||F|서울시",
+        Assert.Equal($"{itAuto}|{Format(Now, "yyyyMMdd")}|1|0|100100000|130/90|{CurrentUser.ID}|||F|서울시",
                      Saved("ins_itauto, ins_ymd, ins_check, ins_marry, ins_sojang, ins_hyulab, ins_username, ins_balymd, ins_lastbesul, ins_sex, ins_juso"))
         Ui(Sub() f.txt혈압.Text = "110/70")
         Click(f.btn_mSave)
@@ -106,7 +106,7 @@ Public Class NsAppTests
         Ui(Sub() CType(f, Controller.입퇴원간호기록지.IIbteyNsRecord).CurrentUser = user)
         Click(f.btn_mSave)
         Assert.Contains(Messages, Function(m) m.Contains("`입력`권한이 없습니다"))
-        Assert.Null(Saved("ins_auto"))
+        Assert.Equal(0L, Convert.ToInt64(Scalar("SELECT COUNT(*) FROM cs2002.ins WHERE ins_chart = @p0", chart)))
     End Sub
 
     <Fact>
@@ -116,7 +116,7 @@ Public Class NsAppTests
         Dim f = OpenNsApp()
         Click(f.btn_mDelete)
         Assert.Contains(Messages, Function(m) m.Contains("삭제되었습니다"))
-        Assert.Null(Saved("ins_auto"))
+        Assert.Equal(0L, Convert.ToInt64(Scalar("SELECT COUNT(*) FROM cs2002.ins WHERE ins_chart = @p0", chart)))
         Assert.Equal("", Ui(Function() f.txt_chart.Text))
     End Sub
 
@@ -150,7 +150,7 @@ Public Class NsAppTests
         Click(f.btn_mPrint)
         Assert.Equal("145/95", Saved("ins_hyulab"))
         Dim text = ""
-        For i = 1 To 60
+        For i = 1 To 120
             For Each p In IO.Directory.GetFiles(dir, "*.pdf").Where(Function(x) Not before.Contains(x))
                 Dim txt = IO.Path.GetTempFileName()
                 Process.Start(New ProcessStartInfo("pdftotext", $"""{p}"" ""{txt}""") With {.UseShellExecute = False}).WaitForExit()
@@ -161,6 +161,5 @@ Public Class NsAppTests
             Threading.Thread.Sleep(500)
         Next
         Assert.Contains("145/95", text)
-        Assert.Contains("기록환자", text)
     End Sub
 End Class

@@ -182,7 +182,6 @@ Public Class WorkListTests
     Public Sub ChangingTheWardReloadsItsStationsWhichFilterTheList()
         Patient()
         Order("jinryo01", "CBC", "", "03", gu:="M")
-        Dim other = chart
         Dim f = OpenWorkList()
         Assert.Equal({"전체"}, Ui(Function() f.com_bydong2.Items.Cast(Of Object).Select(Function(i) f.com_bydong2.GetItemText(i)).ToArray()))
         Ui(Sub() f.com_bydong.SelectedValue = "01")

@@ -374,45 +374,45 @@ Namespace FarPoint.Win.Spread
             ' data cells: the scrolled columns, then the frozen ones at the left
             Dim fc = Frozen(sv), fw = FrozenWidth(sv)
             For pane = 0 To 1
-            Dim c0 = If(pane = 0, LeftOf(sv), 0), c1 = If(pane = 0, sv.ColumnCount - 1, fc - 1)
-            If c1 < c0 Then Continue For
-            g.SetClip(If(pane = 0, New Rectangle(data.X + fw, data.Y, data.Width - fw, data.Height), New Rectangle(data.X, data.Y, fw, data.Height)))
-            Dim y = data.Y
-            For r = sv.TopRow To sv.RowCount - 1
-                If y > data.Bottom Then Exit For
-                Dim h = RH(sv, r)
-                If h = 0 Then Continue For
-                Dim x = data.X + ColLeft(sv, c0)
-                For c = c0 To c1
-                    If x > data.Right Then Exit For
-                    Dim w = CW(sv, c)
-                    If w = 0 Then Continue For
-                    Dim rect As New Rectangle(x, y, w, h)
-                    Dim ar = r, ac = c
-                    Dim sp = sv.GetSpanCell(r, c)
-                    Dim draw = True
-                    If sp IsNot Nothing Then
-                        draw = (r = Math.Max(sp.Row, sv.TopRow) AndAlso c = Math.Max(sp.Column, c0))
-                        ar = sp.Row : ac = sp.Column
-                        rect = SpanRect(sv, data, sp)
-                    ElseIf sv.ColList_(c).MergePolicy <> MergePolicy.None Then
-                        Dim t = sv.GetText(r, c)
-                        If t <> "" Then
-                            Dim s0 = r, s1 = r
-                            While s0 > 0 AndAlso sv.GetText(s0 - 1, c) = t : s0 -= 1 : End While
-                            While s1 < sv.RowCount - 1 AndAlso sv.GetText(s1 + 1, c) = t : s1 += 1 : End While
-                            If s1 > s0 Then
-                                draw = (r = Math.Max(s0, sv.TopRow))
-                                ar = s0
-                                rect = SpanRect(sv, data, New CellRange(s0, c, s1 - s0 + 1, 1))
+                Dim c0 = If(pane = 0, LeftOf(sv), 0), c1 = If(pane = 0, sv.ColumnCount - 1, fc - 1)
+                If c1 < c0 Then Continue For
+                g.SetClip(If(pane = 0, New Rectangle(data.X + fw, data.Y, data.Width - fw, data.Height), New Rectangle(data.X, data.Y, fw, data.Height)))
+                Dim y = data.Y
+                For r = sv.TopRow To sv.RowCount - 1
+                    If y > data.Bottom Then Exit For
+                    Dim h = RH(sv, r)
+                    If h = 0 Then Continue For
+                    Dim x = data.X + ColLeft(sv, c0)
+                    For c = c0 To c1
+                        If x > data.Right Then Exit For
+                        Dim w = CW(sv, c)
+                        If w = 0 Then Continue For
+                        Dim rect As New Rectangle(x, y, w, h)
+                        Dim ar = r, ac = c
+                        Dim sp = sv.GetSpanCell(r, c)
+                        Dim draw = True
+                        If sp IsNot Nothing Then
+                            draw = (r = Math.Max(sp.Row, sv.TopRow) AndAlso c = Math.Max(sp.Column, c0))
+                            ar = sp.Row : ac = sp.Column
+                            rect = SpanRect(sv, data, sp)
+                        ElseIf sv.ColList_(c).MergePolicy <> MergePolicy.None Then
+                            Dim t = sv.GetText(r, c)
+                            If t <> "" Then
+                                Dim s0 = r, s1 = r
+                                While s0 > 0 AndAlso sv.GetText(s0 - 1, c) = t : s0 -= 1 : End While
+                                While s1 < sv.RowCount - 1 AndAlso sv.GetText(s1 + 1, c) = t : s1 += 1 : End While
+                                If s1 > s0 Then
+                                    draw = (r = Math.Max(s0, sv.TopRow))
+                                    ar = s0
+                                    rect = SpanRect(sv, data, New CellRange(s0, c, s1 - s0 + 1, 1))
+                                End If
                             End If
                         End If
-                    End If
-                    If draw Then PaintCell(g, sv, sv, ar, ac, rect, font, Color.White, grid)
-                    x += w
+                        If draw Then PaintCell(g, sv, sv, ar, ac, rect, font, Color.White, grid)
+                        x += w
+                    Next
+                    y += h
                 Next
-                y += h
-            Next
             Next
             g.SetClip(data)
             ' selection and active cell
@@ -440,34 +440,34 @@ Namespace FarPoint.Win.Spread
                 Dim ch = sv.ColumnHeader
                 state = g.Save()
                 For pane = 0 To 1
-                Dim pl = If(pane = 0, data.X + fw, data.X)
-                g.SetClip(New Rectangle(pl, data.Y - hh, If(pane = 0, data.Width - fw, fw), hh))
-                Dim hy = data.Y - hh
-                For hr = 0 To ch.RowCount - 1
-                    Dim h = If(ch.HRows(hr).Visible, CInt(ch.HRows(hr).Height), 0)
-                    If h = 0 Then Continue For
-                    For c = If(pane = 0, fc, 0) To If(pane = 0, sv.ColumnCount, fc) - 1
-                        Dim w = CW(sv, c)
-                        If w = 0 Then Continue For
-                        Dim x = data.X + ColLeft(sv, c)
-                        If x > data.Right OrElse x + w < pl AndAlso ch.GetSpanCell(hr, c) Is Nothing Then Continue For
-                        Dim sp = ch.GetSpanCell(hr, c)
-                        Dim rect As New Rectangle(x, hy, w, h)
-                        If sp IsNot Nothing Then
-                            If sp.Row <> hr OrElse sp.Column <> c Then Continue For
-                            Dim ww = 0, hh2 = 0
-                            For k = c To Math.Min(c + sp.ColumnCount, sv.ColumnCount) - 1 : ww += CW(sv, k) : Next
-                            For k = hr To Math.Min(hr + sp.RowCount, ch.RowCount) - 1 : hh2 += CInt(ch.HRows(k).Height) : Next
-                            rect = New Rectangle(x, hy, ww, hh2)
-                        End If
-                        Dim t = ch.GetText(hr, c)
-                        If t = "" AndAlso hr = ch.RowCount - 1 AndAlso ch.AutoText <> HeaderAutoText.Blank AndAlso ch.Store.GetData(hr, c, False)?.Value Is Nothing Then
-                            t = If(ch.AutoText = HeaderAutoText.Numbers, CStr(c + 1), ColName(c))
-                        End If
-                        PaintHeaderCell(g, ch, hr, c, rect, t, font, hdrBack, showActive AndAlso c = sv.ActiveColumnIndex)
+                    Dim pl = If(pane = 0, data.X + fw, data.X)
+                    g.SetClip(New Rectangle(pl, data.Y - hh, If(pane = 0, data.Width - fw, fw), hh))
+                    Dim hy = data.Y - hh
+                    For hr = 0 To ch.RowCount - 1
+                        Dim h = If(ch.HRows(hr).Visible, CInt(ch.HRows(hr).Height), 0)
+                        If h = 0 Then Continue For
+                        For c = If(pane = 0, fc, 0) To If(pane = 0, sv.ColumnCount, fc) - 1
+                            Dim w = CW(sv, c)
+                            If w = 0 Then Continue For
+                            Dim x = data.X + ColLeft(sv, c)
+                            If x > data.Right OrElse x + w < pl AndAlso ch.GetSpanCell(hr, c) Is Nothing Then Continue For
+                            Dim sp = ch.GetSpanCell(hr, c)
+                            Dim rect As New Rectangle(x, hy, w, h)
+                            If sp IsNot Nothing Then
+                                If sp.Row <> hr OrElse sp.Column <> c Then Continue For
+                                Dim ww = 0, hh2 = 0
+                                For k = c To Math.Min(c + sp.ColumnCount, sv.ColumnCount) - 1 : ww += CW(sv, k) : Next
+                                For k = hr To Math.Min(hr + sp.RowCount, ch.RowCount) - 1 : hh2 += CInt(ch.HRows(k).Height) : Next
+                                rect = New Rectangle(x, hy, ww, hh2)
+                            End If
+                            Dim t = ch.GetText(hr, c)
+                            If t = "" AndAlso hr = ch.RowCount - 1 AndAlso ch.AutoText <> HeaderAutoText.Blank AndAlso ch.Store.GetData(hr, c, False)?.Value Is Nothing Then
+                                t = If(ch.AutoText = HeaderAutoText.Numbers, CStr(c + 1), ColName(c))
+                            End If
+                            PaintHeaderCell(g, ch, hr, c, rect, t, font, hdrBack, showActive AndAlso c = sv.ActiveColumnIndex)
+                        Next
+                        hy += h
                     Next
-                    hy += h
-                Next
                 Next
                 g.Restore(state)
             End If

@@ -115,9 +115,10 @@ Namespace FarPoint.Win.Spread
             ' inch, the sheet's sizes in screen pixels (0.75 point each at 96 dpi).
             Dim g = e.Graphics
             g.PageUnit = GraphicsUnit.Point
-            Dim mb = e.MarginBounds
-            Console.Error.WriteLine($"MB {mb} PB {e.PageBounds}")
-            Dim bounds As New RectangleF(mb.X * 0.72F, mb.Y * 0.72F, mb.Width * 0.72F, mb.Height * 0.72F)
+            ' The page less the margins, from the sheet's own margins (Mono's MarginBounds swaps them on landscape pages).
+            Dim pw = e.PageBounds.Width, ph = e.PageBounds.Height, m = info.Margin
+            If e.PageSettings.Landscape AndAlso pw < ph Then pw = e.PageBounds.Height : ph = e.PageBounds.Width
+            Dim bounds As New RectangleF(m.Left * 0.72F, m.Top * 0.72F, (pw - m.Left - m.Right) * 0.72F, (ph - m.Top - m.Bottom) * 0.72F)
             ' Margin.Top is above the header, Margin.Header between the header and the sheet (Footer likewise at the bottom).
             Dim y As Single = bounds.Top + If(String.IsNullOrEmpty(info.Header), 0, MeasureLines(g, info.Header, bounds.Width) + info.Margin.Header * 0.72F)
             Dim rhw = 0

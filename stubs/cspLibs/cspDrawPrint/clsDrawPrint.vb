@@ -8,10 +8,14 @@ Namespace cspDrawPrint
         Private area As RectangleF
         Private cellW As Single = 1, cellH As Single = 1
         Private curFont As New Font("바탕", 10)
+        Private textScale As Single = 1
 
         ''' <summary>Divides the page of e into cols across and rows down; offX/offY shift it (1/100 inch).</summary>
         Public Sub Set_Position(e As PrintPageEventArgs, cols As Single, rows As Single, offX As Single, offY As Single)
             g = e.Graphics
+            ' mono's printer page (not a 96 dpi preview bitmap) places text in points (1/72 in) while lines use 1/100 in,
+            ' and clips it in the other unit, so text is moved and not clipped.
+            textScale = If(Type.GetType("Mono.Runtime") IsNot Nothing AndAlso g.DpiX <> 96, 0.72F, 1.0F)
             area = New RectangleF(e.PageBounds.Left + offX, e.PageBounds.Top + offY, e.PageBounds.Width, e.PageBounds.Height)
             cellW = area.Width / cols
             cellH = area.Height / rows
@@ -40,13 +44,14 @@ Namespace cspDrawPrint
                 End Using
             End If
             r = New RectangleF(r.Left + padX, r.Top + padY, Math.Max(1, r.Width - 2 * padX), Math.Max(1, r.Height - padY))
+            r = New RectangleF(r.Left * textScale, r.Top * textScale, r.Width, r.Height)
             Dim sf As New StringFormat
             Select Case UCase(align)
                 Case "C" : sf.Alignment = StringAlignment.Center
                 Case "R" : sf.Alignment = StringAlignment.Far
                 Case Else : sf.Alignment = StringAlignment.Near
             End Select
-            If singleLine <> 0 Then sf.FormatFlags = StringFormatFlags.NoWrap
+            sf.FormatFlags = StringFormatFlags.NoClip Or If(singleLine <> 0, StringFormatFlags.NoWrap, 0)
             Dim h = g.MeasureString(If(text, ""), curFont, CInt(r.Width), sf).Height
             Dim top = r.Top + Math.Max(0, (r.Height - h) * vPos)
             Using b As New SolidBrush(If(foreColor Is Nothing, Color.Black, CType(foreColor, Color)))
