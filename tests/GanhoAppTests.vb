@@ -4,7 +4,7 @@ Imports cspModCommon
 Imports lannoLia
 
 Public Class GanhoAppTests
-    Private ReadOnly chart As String = NewChart()
+    Private ReadOnly chart As String = "7" & NewChart().Substring(2)
     Private ReadOnly ymd As String = Format(Now, "yyyyMMdd")
 
     ' An inpatient of ward 101 admitted on 20260101 (first admitted on fymd).
@@ -70,20 +70,6 @@ Public Class GanhoAppTests
     End Function
 
     <Fact>
-    Public Sub ZzDebug()
-        Patient()
-        Dim f = OpenWard()
-        Dim t = "NBE=" & modCommon.WSREC.NewByEntry & " ins=" & Ui(Function() (f.frmInsulinData Is Nothing).ToString() & " vis=" & f.stabi_insulin.Visible)
-        Dim before = Ui(Function() Application.OpenForms.Cast(Of Form)().ToList())
-        Ui(Sub() f.BeginInvoke(New Action(Sub() f.btnNsDRG.RaiseClick())))
-        Pump(800)
-        t &= vbLf & Ui(Function() String.Join(vbLf, Application.OpenForms.Cast(Of Form)().Select(Function(x) x.GetType().FullName & ":" & x.Name & ":" & x.Text & ":" & String.Join(",", x.Controls.Cast(Of Control).Select(Function(c) c.GetType().Name & "=" & c.Text)))))
-        t &= vbLf & String.Join(";", Messages)
-        IO.File.WriteAllText("/tmp/ward2dbg.txt", t)
-        CloseAll()
-    End Sub
-
-    <Fact>
     Public Sub ListsTheWardsInpatientsOfTheDate()
         Patient()
         Dim f = OpenWard(False)
@@ -109,13 +95,33 @@ Public Class GanhoAppTests
         Pump(100)
         Assert.Equal(chart & "|기록환자|101/0101/|20251220", Ui(Function() f.txt_chart.Text & "|" & f.txt_suName.Text & "|" & f.txt_BSCode.Text & "|" & Format(f.dt_IbYmd.Value, "yyyyMMdd")))
         Assert.Contains(Grid(f.frmNurseRecord), Function(r) r.Contains("잘 잠"))
+        Assert.DoesNotContain(Messages, Function(m) m.Contains("입원중인 환자가 아닙니다"))
+    End Sub
+
+    <Fact>
+    Public Sub APatientNotInHospitalThatDayIsLockedExceptForTheWardNursingDepartment()
+        Patient()
+        Dim jd As New ComPublic.JdIbRecord With {.Chart = chart, .Ibymd = "20260101", .suName = "기록환자", .Saup = "01", .Yuhyung = "04", .Jinchal = "01", .bsCode = "1010101"}
+        Dim f = OpenWard(False)
+        Ui(Sub() f.dt_ymd.Value = New Date(2025, 12, 31))
+        Ui(Sub() f.Read_IB(jd))
+        Assert.Contains(Messages, Function(m) m.Contains("입원중인 환자가 아닙니다"))
+        Assert.Equal("True|False|" & chart, Ui(Function() f.btn_mSave.Enabled & "|" & f.tab_Medication.Visible & "|" & f.txt_chart.Text))
+        Ui(Sub()
+               f.mUsrR.Bu = "12"
+               f.Read_IB(jd)
+           End Sub)
+        Assert.Equal("False|", Ui(Function() f.btn_mSave.Enabled & "|" & f.txt_chart.Text))
     End Sub
 
     <Fact>
     Public Sub EachTabShowsThePatientsRecordOfTheDay()
         Patient()
         Sql("INSERT INTO cs2002.vs (vs_saup, vs_chart, vs_ibymd, vs_ymd, vs_time, vs_hulap2, vs_hulap1, vs_intake, vs_dc) VALUES ('01', @p0, '20260101', @p1, '0800', '130', '80', '300', '0')", chart, ymd)
+        Dim old = modCommon.WSREC
+        modCommon.WSREC.NewByEntry = "Y"
         Dim f = OpenWard()
+        modCommon.WSREC = old
         Tab(f, "Vital Sign")
         Assert.Contains(Grid(f.frmVital), Function(r) r.StartsWith("0800|130|80|"))
         Tab(f, "I/O Sheet")
@@ -186,7 +192,7 @@ Public Class GanhoAppTests
         Dim f = OpenWard()
         Assert.Equal("frmNtpCode", OpensModal(f, f.btn_mCode))
         Assert.Equal("frmTongNs", OpensModal(f, f.btn_mStatistics))
-        Assert.Equal("frmNsDRG " & chart, OpensModal(f, f.btnNsDRG) & String.Join(";", Messages) & Ui(Function() String.Join(";", Application.OpenForms.Cast(Of Form)().Select(Function(x) x.GetType().FullName & ":" & x.Text))))
+        Assert.Equal("frmNsDRG " & chart & " (기록환자)", OpensModal(f, f.btnNsDRG))
         Press(f.btn_mBatch_ns)
         Press(f.btn_mBatch_Injuk)
         Press(f.btn_mBatch_Vital)
