@@ -42,6 +42,13 @@ Public Module TestHost
         watcher.Start()
         AddHandler Application.ThreadException, Sub(o, e) uiErrors.Add(e.Exception)
         user = Launcher.Host.Start()
+        ' The month tables of the months around today, as other programs would have made them for the orders.
+        For m = -2 To 1
+            Dim ym = Format(Today.AddMonths(m), "yyyyMM")
+            For Each t In {"jinryo01.jr", "jinryo01.jy", "jinryo01.ji", "mis01.jr", "mis01.jy", "mis01.ji", "cs2002.ch", "cs2002.hch", "cs2002.la"}
+                modCommon.TableCreate(modCommon.myCon, "", t.Split("."c)(0), t.Split("."c)(1) & ym)
+            Next
+        Next
         started.Set()
         Application.Run()
     End Sub

@@ -404,6 +404,11 @@ Namespace DevComponents.DotNetBar.Controls
         Public Sub Close()
             _host?.Close()
         End Sub
+        ' The pop-up (and the Content it took in) goes with the owner's components.
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then _host?.Dispose() : _host = Nothing
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
     ''' <summary>An on/off switch drawn as a sliding button; click toggles Value.</summary>
