@@ -3,19 +3,10 @@ Imports cspModCommon
 Imports lannoLia
 
 Public Class EMRKardexTests
-    Implements IDisposable
     Private ReadOnly chart As String = NewChart()
     Private Shared ReadOnly Ymd As String = Date.Today.ToString("yyyyMMdd")
     Private Shared ReadOnly Ym As String = Left(Ymd, 6)
     Private Const Ibymd As String = "20261201"
-
-    ' Closes the test's windows and finalizes what they left while the display is up: Mono's finalizer of a
-    ' window buffer left for the end of the run fails there (NullReferenceException in DestroyOffscreenDrawable).
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAll()
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
-    End Sub
 
     Private Shared Function Day(n As Integer) As String
         Return Date.Today.AddDays(n).ToString("yyyyMMdd")

@@ -13,12 +13,13 @@ runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48)/xunit.c
 export MONO_IOMAP=all LANG=ko_KR.UTF-8
 set +e
 timeout 3600 xvfb-run -a -s "-screen 0 1600x1000x24" mono "$runner" tests/bin/Release/net48/lannoLia.Tests.dll \
-  -parallel none -noshadow -xml /tmp/lannolia-tests.xml
+  -parallel none -noshadow -noappdomain -xml "$LANNOLIA_DB_DIR/tests.xml"
 rc=$?
 set -e
-python3 - <<'PY'
+python3 - "$LANNOLIA_DB_DIR/tests.xml" <<'PY'
 import xml.etree.ElementTree as ET
-a = ET.parse('/tmp/lannolia-tests.xml').getroot().find('assembly')
+import sys
+a = ET.parse(sys.argv[1]).getroot().find('assembly')
 t, f, s = int(a.get('total')), int(a.get('failed')) + int(a.get('errors', 0)), int(a.get('skipped'))
 print(f"{t - f - s} passed, {f} failed" + (f", {s} skipped" if s else ""))
 PY
