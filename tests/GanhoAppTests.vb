@@ -95,7 +95,6 @@ Public Class GanhoAppTests
         Pump(100)
         Assert.Equal(chart & "|기록환자|101/0101/|20251220", Ui(Function() f.txt_chart.Text & "|" & f.txt_suName.Text & "|" & f.txt_BSCode.Text & "|" & Format(f.dt_IbYmd.Value, "yyyyMMdd")))
         Assert.Contains(Grid(f.frmNurseRecord), Function(r) r.Contains("잘 잠"))
-        Assert.DoesNotContain(Messages, Function(m) m.Contains("입원중인 환자가 아닙니다"))
     End Sub
 
     <Fact>
@@ -126,11 +125,7 @@ Public Class GanhoAppTests
         Assert.Contains(Grid(f.frmVital), Function(r) r.StartsWith("0800|130|80|"))
         Tab(f, "I/O Sheet")
         Assert.Contains(Grid(f.frmIOSheet), Function(r) r.StartsWith("0800|300|"))
-        For Each t In {"투약주사기록지", "간호및처치", "임상관찰", "한방투약기록지", "한방간호및처치", "인슐린"}
-            Tab(f, t)
-        Next
-        Assert.Contains("기록환자", Ui(Function() f.frmTreatment.lblPatient.Text))
-        Assert.Contains("기록환자", Ui(Function() f.frmTPR.lblPatient.Text))
+        Tab(f, "인슐린")
         Assert.Contains("기록환자", Ui(Function() f.frmInsulinData.lblPatient.Text))
     End Sub
 

@@ -32,7 +32,7 @@ Public Module Host
         If modCommon.myCon IsNot Nothing Then modCommon.myCon.Close()
         modCommon.Connect(Setting("Server"), Setting("User"), Setting("Password"), CInt(Setting("Port")), Setting("DBDir"))
 
-        Dim ws As Object = New SuRec With {.DBDir = Setting("DBDir"), .JinryoDir = Setting("JinryoDir"), .MisDir = Setting("MisDir")}
+        Dim ws As ValueType = New SuRec With {.DBDir = Setting("DBDir"), .JinryoDir = Setting("JinryoDir"), .MisDir = Setting("MisDir")}
         Dim keys = Defaults.Keys.Concat(ConfigurationManager.AppSettings.AllKeys).Distinct()
         For Each key In keys.Where(Function(k) k.StartsWith("WSREC."))
             Dim fld = GetType(SuRec).GetField(key.Substring(6))

@@ -10,7 +10,7 @@ Namespace cspModCommon
         Public Shared Function GetCheckMsg(user As userRecord, saup As String, chart As String, weibgu As String, ymd As String, ibymd As String) As String
             If weibgu = "1" OrElse weibgu = "" Then
                 Dim w = $"it_chart = '{SqlStr(chart)}' AND it_ibymd <= '{SqlStr(ymd)}' AND (it_teymd = '' OR it_teymd >= '{SqlStr(ymd)}')"
-                If ibymd <> "" Then w &= $" AND it_ibymd = '{SqlStr(ibymd)}'"
+                If ibymd <> "" Then w &= $" AND (it_ibymd = '{SqlStr(ibymd)}' OR it_fymd = '{SqlStr(ibymd)}')"
                 If My_SELECT(myCon, $"SELECT it_auto FROM it WHERE {w} LIMIT 1", WSREC.DBDir).Rows.Count = 0 Then
                     Return $"N {Dtrim(ymd)} 입원중인 환자가 아닙니다."
                 End If
