@@ -213,4 +213,29 @@ Public Class BatchPickupTests
         Assert.Equal(New Date(2026, 2, 7), endAfter(f.btn7Day))
         Assert.Equal(New Date(2026, 2, 28), endAfter(f.btn1Month))
     End Sub
+
+    <Fact>
+    Public Sub PrintsTheListOnThePrinterChosen()
+        Patient()
+        Order("A001")
+        Dim f = OpenPickup()
+        Click(f.btn_mSearch)
+        Dim pdf = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim before = New HashSet(Of String)(IO.Directory.GetFiles(pdf))
+        Dim printing = Threading.Tasks.Task.Run(Sub() Click(f.btn_mPrint))
+        Dim dlg As Form = Nothing
+        For i = 1 To 100
+            dlg = Ui(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(d) d.Modal AndAlso d.AcceptButton IsNot Nothing AndAlso Not d.GetType().FullName.Contains("MessageBox")))
+            If dlg IsNot Nothing OrElse printing.IsCompleted Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.NotNull(dlg)
+        Ui(Sub() dlg.AcceptButton.PerformClick())
+        Assert.True(printing.Wait(30000))
+        Dim waited = 0
+        Do While Not IO.Directory.GetFiles(pdf, "*.pdf").Any(Function(x) Not before.Contains(x)) AndAlso waited < 20000
+            Threading.Thread.Sleep(500) : waited += 500
+        Loop
+        Assert.True(IO.Directory.GetFiles(pdf, "*.pdf").Any(Function(x) Not before.Contains(x)), "no PDF came out")
+    End Sub
 End Class

@@ -193,4 +193,54 @@ Public Class BatchVitalSignTests
             s.Save()
         End Try
     End Sub
+
+    ' Runs a job that shows a modal dialog on a background task, lets answer fill the dialog, presses its OK.
+    Private Sub Answering(job As Action, answer As Action(Of Form))
+        Dim running = Threading.Tasks.Task.Run(job)
+        Dim dlg As Form = Nothing
+        For i = 1 To 100
+            dlg = Ui(Function() Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(d) d.Modal AndAlso Not d.GetType().FullName.Contains("MessageBox")))
+            If dlg IsNot Nothing OrElse running.IsCompleted Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.NotNull(dlg)
+        Ui(Sub()
+               answer(dlg)
+               If dlg.AcceptButton IsNot Nothing Then dlg.AcceptButton.PerformClick() Else AllOf(dlg).OfType(Of Button)().First().PerformClick()
+           End Sub)
+        Assert.True(running.Wait(30000))
+    End Sub
+
+    Private Iterator Function AllOf(c As Control) As IEnumerable(Of Control)
+        For Each ch As Control In c.Controls
+            Yield ch
+            For Each g In AllOf(ch)
+                Yield g
+            Next
+        Next
+    End Function
+
+    <Fact>
+    Public Sub RightClickOnAColumnHeaderFillsTheColumnWithTheValueTyped()
+        Patient()
+        Dim f = OpenVital()
+        Dim col = Ui(Function() f.sprList.Sheets("조회").Columns("맥박").Index)
+        Answering(Sub() ClickCell(f.sprList, 0, col, MouseButtons.Right, header:=True), Sub(d) AllOf(d).OfType(Of TextBox)().First().Text = " 88 ")
+        Assert.Equal("88", Shown(f, {"맥박"}))
+        Assert.True(Ui(Function() Enumerable.Range(0, f.sprList.Sheets("조회").RowCount).All(Function(r) f.sprList.Sheets("조회").Cells(r, col).Text = "88")))
+    End Sub
+
+    <Fact>
+    Public Sub ExportsTheListToExcel()
+        Patient()
+        Dim f = OpenVital()
+        Dim xlsx = IO.Path.Combine(IO.Path.GetTempPath(), chart & ".xlsx")
+        Answering(Sub() Click(f.btn_mExcel), Sub(d) AllOf(d).OfType(Of ComboBox)().First(Function(c) c.Text.EndsWith(".xlsx")).Text = xlsx)
+        Assert.Contains(Messages, Function(m) m.Contains("엑셀파일로 저장하시겠습니까"))
+        Dim sheet = New NPOI.XSSF.UserModel.XSSFWorkbook(xlsx).GetSheetAt(0)
+        IO.File.Delete(xlsx)
+        Dim cells = Enumerable.Range(0, sheet.LastRowNum + 1).SelectMany(Function(r) sheet.GetRow(r).Cells.Select(Function(c) c.ToString())).ToList()
+        Assert.Contains("수진자명", cells)
+        Assert.Contains(chart, cells)
+    End Sub
 End Class

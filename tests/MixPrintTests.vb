@@ -206,4 +206,62 @@ Public Class MixPrintTests
         Assert.Contains(Messages, Function(m) m.Contains("`인쇄`권한이 없습니다"))
         Assert.Equal("", Printed(fl))
     End Sub
+
+    ' Opens MixPrint through clsEMRWardRecode with the program name and 한방 flag the launcher does not pass.
+    Private Function OpenAs(pgName As String, han As Boolean) As frmMixPrint
+        CloseAll()
+        Messages.Clear()
+        Ui(Sub() Call New clsEMRWardRecode().MixPrint(modCommon.WSREC, modCommon.myCon, CurrentUser, chart, "1", pgName, han))
+        Pump()
+        Return Ui(Function() Application.OpenForms.OfType(Of frmMixPrint)().LastOrDefault())
+    End Function
+
+    <Fact>
+    Public Sub HanbangListsTheDaysHerbalOrdersAndPrintsTheirBarcodes()
+        If ym <> "202612" Then
+            Sql($"CREATE TABLE IF NOT EXISTS mis01.jr{ym} LIKE mis01.jr202612")
+            Sql($"CREATE TABLE IF NOT EXISTS mis01.jy{ym} LIKE mis01.jy202612")
+        End If
+        Sql($"INSERT INTO mis01.jr{ym} (jr_saup, jr_weibgu, jr_chart, jr_ymd, jr_yuhyung, jr_jinchal, jr_suname, jr_sex, jr_age, jr_birthday) VALUES ('01', '1', @p0, @p1, '1', '81', @p2, 'M', '70', '19560101')", chart, ymd, suname)
+        Dim jr = CLng(Scalar($"SELECT MAX(jr_auto) FROM mis01.jr{ym} WHERE jr_chart = @p0", chart))
+        Sql($"INSERT INTO mis01.jy{ym} (jy_jrauto, jy_saup, jy_weibgu, jy_chart, jy_ymd, jy_yuhyung, jy_jinchal, jy_yscode, jy_myung, jy_hcode, jy_mcode, jy_yongbup, jy_ilto, jy_haesu, jy_dc, jy_lilto) VALUES (@p0, '01', '1', @p1, @p2, '1', '81', '첩약-병동', '보중익기탕', '03', '40', '01', 1, 2, '0', '0')", jr, chart, ymd)
+        Dim jy = CLng(Scalar($"SELECT MAX(jy_auto) FROM mis01.jy{ym} WHERE jy_chart = @p0", chart))
+        ' The 한방 screen offers only businesses with a doctor of 과목 80 or above; the seed has none.
+        Sql("INSERT INTO cs2002.doctor (doctor_saup, doctor_code, doctor_ymd, doctor_jungji, doctor_kwamok, doctor_myung) VALUES ('01', '81', '20000101', '', '80', '한의사')")
+        Dim f As frmMixPrint
+        Try
+            f = OpenAs("", True)
+        Finally
+            Sql("DELETE FROM cs2002.doctor WHERE doctor_code = '81' AND doctor_myung = '한의사'")
+        End Try
+        Assert.Equal({$"{chart}|첩약-병동|보중익기탕"}, Ui(Function()
+                                                            Dim sv = f.sprList.Sheets("첩약")
+                                                            Return Enumerable.Range(0, sv.RowCount).Select(Function(r) sv.Cells(r, sv.Columns("차트번호").Index).Text & "|" & sv.Cells(r, sv.Columns("코드").Index).Text & "|" & sv.Cells(r, sv.Columns("명칭").Index).Text).ToArray()
+                                                        End Function))
+        Assert.True(NewPdfs(Sub() Click(f.btnBarcode)) >= 1)
+        Assert.Contains(Messages, Function(m) m.Contains("첩약바코드 출력을 완료"))
+        Assert.Equal("2", Scalar($"SELECT jy_lilto FROM mis01.jy{ym} WHERE jy_auto = @p0", jy) & "")
+    End Sub
+
+    <Fact>
+    Public Sub PharmacyCoverTabListsTheWardInjectionsAndPrintsACoverLabel()
+        Sql("INSERT INTO cs2002.gd01 (gd_saup, gd_weibgu, gd_gubun, gd_chart, gd_ymd, gd_jinchal, gd_bscode, gd_suname, gd_sex, gd_nai, gd_dc) VALUES ('01', '1', '01', @p0, @p1, '01', '101010201', @p2, 'M', '70', '0')", chart, ymd, suname)
+        Dim gd = CLng(Scalar("SELECT MAX(gd_auto) FROM cs2002.gd01 WHERE gd_chart = @p0", chart))
+        If ym <> "202612" Then Sql($"CREATE TABLE IF NOT EXISTS cs2002.ch{ym} LIKE cs2002.ch202612")
+        ' Two orders of the same injection and one return (outage 2) that cancels one of them.
+        For Each d In {"0", "0", "2"}
+            Sql($"INSERT INTO cs2002.ch{ym} (ch_saup, ch_weibgu, ch_gubun, ch_chart, ch_ymd, ch_gdauto, ch_hcode, ch_yscode, ch_myung, ch_ilto, ch_haesu, ch_chongto, ch_yongbup, ch_outage, ch_dc) VALUES ('01', '1', '01', @p0, @p1, @p2, '04', 'J001', '주사명', 2, 2, 4, '01', @p3, '0')", chart, ymd, gd, d)
+        Next
+        Dim f = OpenAs("약국", False)
+        Ui(Sub()
+               f.stabList.SelectedTab = f.tabi표지
+               f.dtiEymd.Value = Date.Now
+           End Sub)
+        Click(f.btnSearch)
+        Assert.Equal({$"{chart}|J001|주사명|4"}, Ui(Function()
+                                                      Dim sv = f.sprList.Sheets("표지")
+                                                      Return Enumerable.Range(0, sv.RowCount).Select(Function(r) sv.Cells(r, sv.Columns("차트").Index).Text & "|" & sv.Cells(r, sv.Columns("코드").Index).Text & "|" & sv.Cells(r, sv.Columns("명칭").Index).Text & "|" & sv.Cells(r, sv.Columns("총").Index).Text).ToArray()
+                                                  End Function))
+        Assert.True(NewPdfs(Sub() Click(f.btnBarcode)) >= 1)
+    End Sub
 End Class

@@ -19,8 +19,11 @@ set -e
 python3 - "$LANNOLIA_DB_DIR/tests.xml" <<'PY'
 import xml.etree.ElementTree as ET
 import sys
-a = ET.parse(sys.argv[1]).getroot().find('assembly')
-t, f, s = int(a.get('total')), int(a.get('failed')) + int(a.get('errors', 0)), int(a.get('skipped'))
+try:
+    a = ET.parse(sys.argv[1]).getroot().find('assembly')
+    t, f, s = int(a.get('total')), int(a.get('failed')) + int(a.get('errors', 0)), int(a.get('skipped'))
+except (OSError, ET.ParseError, AttributeError):
+    t, f, s = 1, 1, 0  # the runner left no results: count the run as failed
 print(f"{t - f - s} passed, {f} failed" + (f", {s} skipped" if s else ""))
 PY
 exit $rc
