@@ -1,4 +1,4 @@
-' MixPrint → frmMixPrint: one day's orders per tab (수액, 투약, 주사, 약카드), their labels and drug cards printed to
+' MixPrint → frmMixPrint: one day's orders per tab (수액, 투약, 주사, 약카드; 한방 첩약; 약국 표지), their labels and drug cards printed to
 ' the PDF printer with the printed state kept (printstatus, jy_etc29), reprinting, patient lookup, tick all.
 Imports System.IO
 Imports System.Threading
