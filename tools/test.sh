@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # The README's test command: installs what is missing, starts MariaDB (db/ loaded) and the PDF printer,
-# builds everything and runs the xunit tests under Mono and Xvfb. Prints "N passed, N failed" last.
+# builds everything and runs the xunit tests under Mono and Xvfb (arguments go to the runner: -class X). Prints "N passed, N failed" last.
 set -e
 here=$(cd "$(dirname "$0")/.." && pwd)
 # A database of its own, new each run, beside any other one running on this machine.
@@ -13,7 +13,7 @@ runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48)/xunit.c
 export MONO_IOMAP=all LANG=ko_KR.UTF-8
 set +e
 timeout 3600 xvfb-run -a -s "-screen 0 1600x1000x24" mono "$runner" tests/bin/Release/net48/lannoLia.Tests.dll \
-  -parallel none -noshadow -noappdomain -xml "$LANNOLIA_DB_DIR/tests.xml"
+  -parallel none -noshadow -noappdomain -xml "$LANNOLIA_DB_DIR/tests.xml" "$@"
 rc=$?
 set -e
 python3 - "$LANNOLIA_DB_DIR/tests.xml" <<'PY'

@@ -38,10 +38,16 @@ Namespace cspModCommon
             Return con
         End Function
 
-        Private Function Cmd(con As MySqlConnection, sql As String) As MySqlCommand
+        ' param: an object whose properties give the values of @Name in the SQL (New With {.chart = …}).
+        Private Function Cmd(con As MySqlConnection, sql As String, Optional param As Object = Nothing) As MySqlCommand
             Dim c As New MySqlCommand(sql, con)
             c.CommandTimeout = 120
             If _tx IsNot Nothing AndAlso _tx.Connection Is con Then c.Transaction = _tx
+            If param IsNot Nothing Then
+                For Each p In param.GetType().GetProperties()
+                    c.Parameters.AddWithValue("@" & p.Name, p.GetValue(param))
+                Next
+            End If
             Return c
         End Function
 
@@ -50,11 +56,11 @@ Namespace cspModCommon
             Return Nothing
         End Function
 
-        Public Function My_SELECT(con As MySqlConnection, sql As String, Optional db As String = "") As DataTable
+        Public Function My_SELECT(con As MySqlConnection, sql As String, Optional db As String = "", Optional param As Object = Nothing) As DataTable
             Dim dt As New DataTable
             Try
                 con = Prepare(con, db)
-                Using c = Cmd(con, sql), da As New MySqlDataAdapter(c)
+                Using c = Cmd(con, sql, param), da As New MySqlDataAdapter(c)
                     da.Fill(dt)
                 End Using
             Catch ex As Exception
@@ -65,10 +71,10 @@ Namespace cspModCommon
         End Function
 
         ' Runs one statement; newId gets LAST_INSERT_ID(). Returns the affected row count (-1 on error).
-        Public Function My_EXECUTE(con As MySqlConnection, sql As String, Optional db As String = "", Optional ByRef newId As Long = 0) As Integer
+        Public Function My_EXECUTE(con As MySqlConnection, sql As String, Optional db As String = "", Optional ByRef newId As Long = 0, Optional param As Object = Nothing) As Integer
             Try
                 con = Prepare(con, db)
-                Using c = Cmd(con, sql)
+                Using c = Cmd(con, sql, param)
                     Dim n = c.ExecuteNonQuery()
                     newId = c.LastInsertedId
                     Return n
@@ -80,10 +86,10 @@ Namespace cspModCommon
             End Try
         End Function
 
-        Public Function MyReader(con As MySqlConnection, sql As String, Optional db As String = "") As MySqlDataReader
+        Public Function MyReader(con As MySqlConnection, sql As String, Optional db As String = "", Optional param As Object = Nothing) As MySqlDataReader
             con = Prepare(con, db)
             Try
-                Return Cmd(con, sql).ExecuteReader()
+                Return Cmd(con, sql, param).ExecuteReader()
             Catch ex As MySqlException
                 ErrLog2(ex.Message & vbLf & sql, False)
                 If _tx IsNot Nothing Then Throw
@@ -151,7 +157,7 @@ Namespace cspModCommon
         ' ---- tables ----
         Public Function TableExists(db As String, table As String) As Boolean
             If String.IsNullOrEmpty(db) Then db = WSREC.DBDir
-            Dim dt = My_SELECT(myCon, $"SELECT 1 FROM information_schema.tables WHERE table_schema = '{SqlStr(db)}' AND table_name = '{SqlStr(table)}' LIMIT 1", db)
+            Dim dt = My_SELECT(myCon, "SELECT 1 FROM information_schema.tables WHERE table_schema = @db AND table_name = @table LIMIT 1", db, New With {db, table})
             Return dt.Rows.Count > 0
         End Function
 
