@@ -373,8 +373,7 @@ Public Class frmNtpCode
     End Sub
 
     Private Sub btn_mExit_Click(sender As Object, e As EventArgs) Handles btn_mExit.Click
-        ' Disposing the form closes it.
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     ''' <summary>

@@ -183,7 +183,7 @@ Partial Public Class frmBatchActing
     Private Sub mtxtTime_Leave(sender As Object, e As EventArgs) Handles mtxtTime.Leave
         ' Clearing Tag detaches the editor from the column it was opened on.
         mtxtTime.Tag = Nothing
-        mtxtTime.Text = Nothing
+        mtxtTime.Text = ""
 
         mtxtTime.Visible = False
     End Sub

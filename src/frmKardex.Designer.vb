@@ -754,6 +754,9 @@ Partial Class frmKardex
         Me.barDockControlRight.Dock = System.Windows.Forms.DockStyle.Right
         Me.barDockControlRight.Size = New System.Drawing.Size(0, 860)
         Me.seSearchDays.EditValue = 7
+        Me.seSearchDays.Caption = "조회일수"
+        Me.popSearchSetting.AddItem(Me.seSearchDays)
+        Me.btnSearch2.DropDownControl = Me.popSearchSetting
         '
         'sprIb_Sheet1
         '

@@ -59,7 +59,7 @@ Public Class frmNstrpHMChoice
     End Sub
 
     Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub btnUp_Click(sender As Object, e As EventArgs) Handles btnUp.Click
@@ -224,7 +224,7 @@ Public Class frmNstrpHMChoice
 
             Call Msg("사용항목 및 순서가 저장되었습니다.", MessageBoxButtons.OK, 1, "")
             ' Closes the form right after saving.
-            Me.Dispose()
+            Me.Close()
         End With
     End Sub
 

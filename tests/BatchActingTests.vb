@@ -198,6 +198,8 @@ Public Class BatchActingTests
         Ui(Sub() f.mtxtTime.Text = "1415")
         Key(f.mtxtTime, Keys.Enter)
         Assert.Equal({"A001 1일 3회 매식후 30분 | 008:30 014:15 018:30", "A003 1일 1회 아침 식후 30분 | 008:30"}, Rows(f))
+        ClickCell(f.spr_ActingList, 0, Col(f, "코드"))
+        Assert.False(Ui(Function() f.mtxtTime.Visible))
     End Sub
 
     <Fact>

@@ -296,6 +296,7 @@ Public Class EMRKardexTests
                                        d.btnSave.PerformClick()
                                    End Sub))
             Assert.StartsWith("1:식사:Checked 2:Glucose(BST):Checked 3:Insulin(인슐린):Unchecked", Ui(Function() New lannoLia.My.MySettings().kardex_nstprNum))
+            Assert.True(TakesInput(f))
             Dim sv = Ui(Function() f.spr식이임상관찰.Sheets("임상관찰"))
             Assert.Equal("죽|09:30|135", Ui(Function() sv.Cells(2, 0).Value & "|" & sv.Cells(5, 0).Value & "|" & sv.Cells(6, 0).Value))
         Finally
@@ -551,6 +552,23 @@ Public Class EMRKardexTests
             SettingsBase(Of Integer).SetValue("kardex_searchdays_20230511", old)
         End Try
     End Sub
+    <Fact>
+    Public Sub TheSearchButtonsArrowSetsTheSearchSpan()
+        Patient(chart)
+        Dim old = SettingsBase(Of Integer).GetValue("kardex_searchdays_20230511")
+        Try
+            Dim f = OpenKardex()
+            Dim btn = Ctl(Of DevExpress.XtraEditors.DropDownButton)(f, "btnSearch2")
+            Ui(Sub() btn.DropDownControl.ShowPopup(btn.PointToScreen(New Point(0, btn.Height))))
+            Dim shown = Ui(Function() DirectCast(btn.DropDownControl.GetType().GetField("dropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(btn.DropDownControl), ToolStripDropDown))
+            Ui(Sub() shown.Items.OfType(Of ToolStripControlHost)().Select(Function(h) h.Control).OfType(Of NumericUpDown)().Single().Value = 12)
+            Assert.Equal(12, SettingsBase(Of Integer).GetValue("kardex_searchdays_20230511"))
+            Ui(Sub() shown.Close())
+        Finally
+            SettingsBase(Of Integer).SetValue("kardex_searchdays_20230511", old)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub CancelClearsTheOpenPatientAndExitClosesTheScreen()
         Patient(chart)

@@ -195,6 +195,19 @@ Public Class GanhoAppTests
     End Sub
 
     <Fact>
+    Public Sub CodeRegistrationClosedWithExitLeavesTheWardRecordUsable()
+        Patient()
+        Dim f = OpenWard()
+        Ui(Sub() f.BeginInvoke(New Action(Sub() f.btn_mCode.PerformClick())))
+        Pump(800)
+        Dim codes = Ui(Function() Application.OpenForms.OfType(Of frmNtpCode)().Single())
+        Ui(Sub() codes.btn_mExit.RaiseClick())
+        Pump(300)
+        Assert.False(Ui(Function() Application.OpenForms.OfType(Of frmNtpCode)().Any()))
+        Assert.True(TakesInput(f))
+    End Sub
+
+    <Fact>
     Public Sub TheChosenShiftGoesWithTheNursingRecord()
         Patient()
         Dim f = OpenWard()

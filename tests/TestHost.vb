@@ -183,6 +183,12 @@ Public Module TestHost
         Pump(100)
     End Sub
 
+    ''' <summary>Whether the window takes input, that is no modal window left it disabled.</summary>
+    Public Function TakesInput(f As Form) As Boolean
+        Dim x = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Return Ui(Function() CBool(x.GetMethod("IsEnabled", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(Nothing, {f.Handle})))
+    End Function
+
     ''' <summary>Clicks a control as a user does (raises its Click through PerformClick where it has one).</summary>
     Public Sub Click(c As Control)
         Ui(Sub()

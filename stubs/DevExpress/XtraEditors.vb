@@ -48,6 +48,8 @@ Namespace DevExpress.XtraEditors
         Private Const ArrowWidth As Integer = 16
 
         Public Event ArrowButtonClick As EventHandler
+        ''' <summary>Shown under the button when its arrow is clicked.</summary>
+        Public Property DropDownControl As XtraBars.PopupMenu
 
         Public Sub New()
             Padding = New Padding(0, 0, ArrowWidth, 0)
@@ -57,6 +59,7 @@ Namespace DevExpress.XtraEditors
             Dim p = PointToClient(Control.MousePosition)
             If ClientRectangle.Contains(p) AndAlso p.X >= Width - ArrowWidth Then
                 RaiseEvent ArrowButtonClick(Me, e)
+                If DropDownControl IsNot Nothing Then DropDownControl.ShowPopup(PointToScreen(New Point(0, Height)))
             Else
                 MyBase.OnClick(e)
             End If
