@@ -29,7 +29,7 @@ Namespace DevExpress.XtraBars
                 box.Value = Math.Max(box.Minimum, Math.Min(box.Maximum, CDec(Val(it.EditValue & ""))))
                 AddHandler box.ValueChanged, Sub() it.EditValue = CInt(box.Value)
                 dd.Items.Add(New ToolStripLabel(it.Caption))
-                dd.Items.Add(New ToolStripControlHost(box))
+                dd.Items.Add(New ToolStripControlHost(box) With {.AutoSize = False, .Size = New Size(60, box.Height)})
             Next
             dd.Show(pt)
         End Sub
