@@ -350,4 +350,25 @@ Public Class CatheterMngTests
         Assert.Equal(3, Messages.Where(Function(m) m.Contains("출력이 완료되었습니다")).Count())
         Assert.Contains("[ 총 계 ]", ExportsToExcel(f.btnTongExcel))
     End Sub
+
+    <Fact>
+    Public Sub WardFilterKeepsThePatientsOfTheChosenStation()
+        Dim elsewhere = NewChart()
+        Patient(chart) : Patient(elsewhere)
+        Sql("UPDATE cs2002.it SET it_bscode = '9990101' WHERE it_chart = @p0", elsewhere)
+        Catheter(chart, "20261203") : Catheter(elsewhere, "20261203")
+        Dim f = OpenCatheter()
+        Ui(Sub() f.cmbBs.SelectedIndex = 1)
+        Assert.Equal("01 1병동", Ui(Function() f.cmbBs.Text))
+        Assert.Contains(chart, Column(f.sprAllList, "차트번호"))
+        Assert.DoesNotContain(elsewhere, Column(f.sprAllList, "차트번호"))
+    End Sub
+
+    <Fact>
+    Public Sub PatientListExcelStartsWithTheColumnNames()
+        Patient(chart)
+        Catheter(chart, "20261203")
+        Dim f = OpenCatheter()
+        Assert.Equal({"차트번호", "성명"}, ExportsToExcel(f.btnListExcel).Take(2))
+    End Sub
 End Class

@@ -217,4 +217,21 @@ Public Class GanhoAppTests
         End Try
         Assert.Null(New Global.lannoLia.My.MySettings().EMRWardRecord_MainSetting)
     End Sub
+
+    <Fact>
+    Public Sub OneClickOnAPatientLoadsThatPatient()
+        Patient()
+        Dim f = OpenWard(False)
+        Ui(Sub()
+               Dim g = f.frmJd_ib.Grid
+               Dim row = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("chart").Value) = chart)
+               g.FirstDisplayedScrollingRowIndex = row.Index
+               Dim box = g.GetCellDisplayRectangle(1, row.Index, False)
+               Dim ev As New MouseEventArgs(MouseButtons.Left, 1, box.X + 3, box.Y + 3, 0)
+               g.GetType().GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {ev})
+               g.GetType().GetMethod("OnMouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {ev})
+           End Sub)
+        Pump(100)
+        Assert.Equal(chart, Ui(Function() f.txt_chart.Text))
+    End Sub
 End Class

@@ -63,4 +63,17 @@ Public Class PainListTests
         ClickCell(f.sprList, 1, 0, twice:=True)
         Assert.Equal("20260105|True|memo8", Ui(Function() Format(f.dtiYmd.Value, "yyyyMMdd") & "|" & f.optPain3.Checked & "|" & f.txtMemo.Text))
     End Sub
+
+    <Fact>
+    Public Sub SavesAMemoWithAnEmptyLineAndListsIt()
+        Dim f = OpenPainList()
+        Ui(Sub()
+               f.dtiYmd.Value = New Date(2026, 1, 7)
+               f.optPain2.Checked = True
+               f.txtMemo.Text = vbLf & "아픔"
+           End Sub)
+        Click(f.btnSave)
+        Pump()
+        Assert.Equal(vbLf & "아픔", Scalar("SELECT pl_memo FROM cs2002.painlist WHERE pl_chart = @p0", chart))
+    End Sub
 End Class

@@ -20,9 +20,10 @@ Namespace ComPublic
             Next
             Controls.Add(Grid)
             Controls.Add(lblCount)
-            AddHandler Grid.CellClick, Sub(s, e) If e.RowIndex >= 0 Then Picked()
+            ' The clicked row: under Mono CellClick comes before the click selects it.
+            AddHandler Grid.CellClick, Sub(s, e) If e.RowIndex >= 0 Then Picked(Grid.Rows(e.RowIndex))
             AddHandler Grid.KeyDown, Sub(s, e)
-                                         If e.KeyCode = Keys.Enter Then Picked() : e.Handled = True
+                                         If e.KeyCode = Keys.Enter Then Picked(Grid.SelectedRows.Cast(Of DataGridViewRow)().FirstOrDefault()) : e.Handled = True
                                      End Sub
         End Sub
 
@@ -68,10 +69,10 @@ Namespace ComPublic
             Return a.ToString()
         End Function
 
-        Private Sub Picked()
-            If Grid.SelectedRows.Count = 0 Then Return
+        Private Sub Picked(row As DataGridViewRow)
+            If row Is Nothing Then Return
             Dim host = TryCast(Public_Main, IPublicMainBy)
-            If host IsNot Nothing Then host.Read_IB(CType(Grid.SelectedRows(0).Tag, JdIbRecord))
+            If host IsNot Nothing Then host.Read_IB(CType(row.Tag, JdIbRecord))
         End Sub
 
         ' Marks the patients that already have nursing notes (ns) on ymd.

@@ -57,7 +57,8 @@ Namespace FarPoint.Win.Spread.CellType
             If h = CellHorizontalAlignment.General Then h = If(numeric, CellHorizontalAlignment.Right, CellHorizontalAlignment.Left)
             Dim lines As New List(Of String)
             For Each para In text.Replace(vbCrLf, vbLf).Split(ChrW(10))
-                If Not wrap Then lines.Add(Fit(g, para, font, bw)) : Continue For
+                ' An empty line stays an empty line.
+                If Not wrap OrElse para.Length = 0 Then lines.Add(Fit(g, para, font, bw)) : Continue For
                 Dim rest = para
                 Do
                     Dim part = Fit(g, rest, font, bw)

@@ -217,7 +217,8 @@ Namespace cspModCommon
             If show Then MessageBox.Show(text, "오류", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Sub
 
-        ' Finds a class by name among the loaded assemblies (or the named DLL beside the program) and makes one.
+        ' Finds a class by its name, as CreateObject does, wherever its assembly lies (the named DLL beside the program, the
+        ' loaded assemblies, the application folder's assemblies not loaded yet) and makes one.
         Public Function DllReflection(dllName As String, className As String, Optional args As Object() = Nothing) As Object
             Dim want = className.Split("."c).Last()
             Dim asms As New List(Of Assembly)(AppDomain.CurrentDomain.GetAssemblies())
@@ -227,7 +228,7 @@ Namespace cspModCommon
             End If
             For Each a In asms
                 Dim types As Type()
-                Try : types = a.GetTypes() : Catch ex As ReflectionTypeLoadException : types = ex.Types.Where(Function(x) x IsNot Nothing).ToArray() : End Try
+                Try : types = a.GetTypes() : Catch ex As ReflectionTypeLoadException : types = ex.Types.Where(Function(x) x IsNot Nothing).ToArray() : Catch : Continue For : End Try
                 For Each t In types
                     If t.Name = want AndAlso t.IsClass AndAlso Not t.IsAbstract Then
                         Try
@@ -238,6 +239,14 @@ Namespace cspModCommon
                     End If
                 Next
             Next
+            Dim loaded = asms.Select(Function(a) a.GetName().Name).ToList(), more = 0
+            For Each f In IO.Directory.GetFiles(APPPATH, "*.dll")
+                Try
+                    If Not loaded.Contains(AssemblyName.GetAssemblyName(f).Name) Then Assembly.LoadFrom(f) : more += 1
+                Catch
+                End Try
+            Next
+            If more > 0 Then Return DllReflection(dllName, className, args)
             Throw New TypeLoadException($"{className} ({dllName}) is not loaded")
         End Function
     End Module

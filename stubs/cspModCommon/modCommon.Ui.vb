@@ -135,8 +135,9 @@ Namespace cspModCommon
             FillCombo(cmb, My_SELECT(myCon, "SELECT bsb_station, bsb_stationname FROM bsbase WHERE bsb_index = '1' ORDER BY bsb_station", WSREC.DBDir), listAll)
         End Sub
 
+        ' The stations (bsbase index 1): "01 1병동".
         Public Sub ComboSet_Station(cmb As Object, Optional listAll As Boolean = False)
-            FillCombo(cmb, My_SELECT(myCon, "SELECT bsb_ward, bsb_wardname FROM bsbase WHERE bsb_index = '2' ORDER BY bsb_ward", WSREC.DBDir), listAll)
+            FillCombo(cmb, My_SELECT(myCon, "SELECT bsb_station, bsb_stationname FROM bsbase WHERE bsb_index = @index ORDER BY bsb_station", WSREC.DBDir, param:=New With {.index = "1"}), listAll)
         End Sub
 
         Public Sub ComboSet_Saup(cmb As Object, ymd As String, Optional listAll As Boolean = False, Optional all As Boolean = False, Optional hanbang As Boolean = False)

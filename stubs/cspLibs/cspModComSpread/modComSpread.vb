@@ -155,7 +155,7 @@ Namespace cspModComSpread
             End Try
         End Sub
 
-        ''' <summary>Asks for a file name and writes the active sheet's visible columns (with the header row when
+        ''' <summary>Asks for a file name and writes the active sheet's visible columns (with the header rows when
         ''' withHeader) to an Excel workbook.</summary>
         Public Function SaveExcel(title As String, spr As FpSpread, Optional withHeader As Boolean = True) As Boolean
             Using dlg As New SaveFileDialog With {.Filter = "Excel (*.xlsx)|*.xlsx", .FileName = title & ".xlsx"}
@@ -172,13 +172,16 @@ Namespace cspModComSpread
                 If sheet.Columns(c).Visible Then cols.Add(c)
             Next
             Dim rowOut = 0
-            If withHeader AndAlso sheet.ColumnHeader.RowCount > 0 Then
+            ' The column-header rows that carry text (the names; a blank filter row stays out).
+            For h = 0 To If(withHeader, sheet.ColumnHeader.RowCount - 1, -1)
+                Dim texts = cols.Select(Function(c) sheet.ColumnHeader.Cells(h, c).Text & "").ToList()
+                If texts.All(Function(t) Trim(t) = "") Then Continue For
                 Dim hr = ws.CreateRow(rowOut)
                 For i = 0 To cols.Count - 1
-                    hr.CreateCell(i).SetCellValue(sheet.ColumnHeader.Cells(sheet.ColumnHeader.RowCount - 1, cols(i)).Text & "")
+                    hr.CreateCell(i).SetCellValue(texts(i))
                 Next
                 rowOut += 1
-            End If
+            Next
             For r = 0 To sheet.RowCount - 1
                 If Not sheet.Rows(r).Visible Then Continue For
                 Dim xr = ws.CreateRow(rowOut)
