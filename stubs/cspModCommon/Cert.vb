@@ -56,8 +56,9 @@ Namespace cspModCommon
         Public Shared Function RequestE(user As userRecord, logKind As SaveLogKind, kind As RequestKind, key As Cert.RequestKey, Optional x As Object = Nothing, Optional y As Object = Nothing) As Boolean
             If String.IsNullOrEmpty(user.ID) OrElse user.ID <> SignedUser.ID OrElse Not certR.certYes Then Return False
             Dim autos = If(key.autoList Is Nothing, If(key.auto <> 0, key.auto.ToString(), ""), String.Join(",", key.autoList))
-            My_EXECUTE(myCon, $"INSERT INTO certlog (cl_user, cl_username, cl_dn, cl_kind, cl_logkind, cl_chart, cl_ymd, cl_autos, cl_indate)
-                VALUES ('{SqlStr(user.ID)}', '{SqlStr(user.Name)}', '{SqlStr(certR.certDN)}', {CInt(kind)}, {CInt(logKind)}, '{SqlStr(key.chart)}', '{SqlStr(key.ymd)}', '{SqlStr(autos)}', DATE_FORMAT(NOW(), '%Y%m%d%H%i%s'))", WSREC.DBDir)
+            My_EXECUTE(myCon, "INSERT INTO certlog (cl_user, cl_username, cl_dn, cl_kind, cl_logkind, cl_chart, cl_ymd, cl_autos, cl_indate)
+                VALUES (@id, @name, @dn, @kind, @logKind, @chart, @ymd, @autos, DATE_FORMAT(NOW(), '%Y%m%d%H%i%s'))", WSREC.DBDir,
+                param:=New With {.id = user.ID & "", .name = user.Name & "", .dn = certR.certDN & "", .kind = CInt(kind), .logKind = CInt(logKind), .chart = key.chart & "", .ymd = key.ymd & "", autos})
             Return True
         End Function
     End Class

@@ -12,11 +12,12 @@ Namespace cspSeek
                 Dim grid As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False, .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .MultiSelect = False}
                 f.Controls.Add(grid) : f.Controls.Add(box)
                 Dim load = Sub()
-                               Dim k = cspModCommon.SqlStr(box.Text.Trim())
+                               Dim k = box.Text.Trim()
                                grid.DataSource = cspModCommon.My_SELECT(cspModCommon.myCon,
-                                   $"SELECT wj_chart AS 차트번호, wj_suname AS 성명, wj_birthday AS 생년월일, wj_sex AS 성별,
+                                   "SELECT wj_chart AS 차트번호, wj_suname AS 성명, wj_birthday AS 생년월일, wj_sex AS 성별,
                                      (SELECT MAX(it_ibymd) FROM it WHERE it_chart = wj_chart) AS 입원일
-                                     FROM wj WHERE wj_chart LIKE '{k}%' OR wj_suname LIKE '%{k}%' ORDER BY wj_chart LIMIT 200", cspModCommon.WSREC.DBDir)
+                                     FROM wj WHERE wj_chart LIKE @chart OR wj_suname LIKE @name ORDER BY wj_chart LIMIT 200", cspModCommon.WSREC.DBDir,
+                                   New With {.chart = k & "%", .name = "%" & k & "%"})
                            End Sub
                 Dim picked As DataGridViewRow = Nothing
                 AddHandler box.KeyDown, Sub(s, e)
@@ -44,7 +45,7 @@ Namespace cspCalculate
         ' The drug master row (ys) of a code; ReadResult is "" when the code is unknown.
         Public Function ysReadFromCode(ysCode As String, ymd As String, yuhyung As String) As wysRecord
             Dim r As New wysRecord With {.ReadResult = ""}
-            Dim dt = cspModCommon.My_SELECT(cspModCommon.myCon, $"SELECT * FROM ys WHERE ys_code = '{cspModCommon.SqlStr(ysCode)}' LIMIT 1", cspModCommon.WSREC.DBDir)
+            Dim dt = cspModCommon.My_SELECT(cspModCommon.myCon, "SELECT * FROM ys WHERE ys_code = @ysCode LIMIT 1", cspModCommon.WSREC.DBDir, New With {.ysCode = ysCode & ""})
             If dt.Rows.Count = 0 Then Return r
             Dim row = dt.Rows(0)
             Dim c = Function(n As String) If(dt.Columns.Contains(n), row(n).ToString().Trim(), "")

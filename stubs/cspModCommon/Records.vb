@@ -54,9 +54,9 @@ Namespace cspModCommon
             Return vt
         End Function
 
-        Friend Function ListOf(Of T)(sql As String, prefix As String, Optional db As String = "") As List(Of T)
+        Friend Function ListOf(Of T)(sql As String, prefix As String, Optional db As String = "", Optional param As Object = Nothing) As List(Of T)
             Dim l As New List(Of T)
-            For Each r As DataRow In My_SELECT(myCon, sql, If(db = "", WSREC.DBDir, db)).Rows
+            For Each r As DataRow In My_SELECT(myCon, sql, If(db = "", WSREC.DBDir, db), param).Rows
                 Dim m As T = Nothing
                 Fill(m, r, prefix)
                 l.Add(m)
@@ -179,37 +179,37 @@ Namespace cspModCommon
         Public Property ymd As String = ""
         Public Property value As String = ""
         Public Shared Function GetLatestModels(ymd As String) As List(Of PatientstateModel)
-            Return RowFill.ListOf(Of PatientstateModel)($"SELECT p.ps_chart, p.ps_ibymd, p.ps_ymd, p.ps_value FROM patientstate p
-                JOIN (SELECT ps_chart c, ps_ibymd i, MAX(ps_ymd) m FROM patientstate WHERE ps_ymd <= '{SqlStr(ymd)}' GROUP BY ps_chart, ps_ibymd) l
-                  ON p.ps_chart = l.c AND p.ps_ibymd = l.i AND p.ps_ymd = l.m", "ps_")
+            Return RowFill.ListOf(Of PatientstateModel)("SELECT p.ps_chart, p.ps_ibymd, p.ps_ymd, p.ps_value FROM patientstate p
+                JOIN (SELECT ps_chart c, ps_ibymd i, MAX(ps_ymd) m FROM patientstate WHERE ps_ymd <= @ymd GROUP BY ps_chart, ps_ibymd) l
+                  ON p.ps_chart = l.c AND p.ps_ibymd = l.i AND p.ps_ymd = l.m", "ps_", param:=New With {.ymd = ymd & ""})
         End Function
     End Class
 
-    ' "where" parts start with AND (they may end with GROUP BY / ORDER BY).
+    ' "where" parts start with AND (they may end with GROUP BY / ORDER BY); param gives the values of their @Name parts.
     Public Class ItData
-        Public Shared Function GetList(fields As String, Optional where As String = "") As List(Of ItModel)
-            Return RowFill.ListOf(Of ItModel)($"SELECT {fields} FROM it WHERE 1 = 1 {where}", "it_")
+        Public Shared Function GetList(fields As String, Optional where As String = "", Optional param As Object = Nothing) As List(Of ItModel)
+            Return RowFill.ListOf(Of ItModel)($"SELECT {fields} FROM it WHERE 1 = 1 {where}", "it_", param:=param)
         End Function
     End Class
 
     Public Class InsData
-        Public Shared Function GetList(fields As String, Optional where As String = "") As List(Of InsModel)
-            Return RowFill.ListOf(Of InsModel)($"SELECT {fields} FROM ins WHERE 1 = 1 {where}", "ins_")
+        Public Shared Function GetList(fields As String, Optional where As String = "", Optional param As Object = Nothing) As List(Of InsModel)
+            Return RowFill.ListOf(Of InsModel)($"SELECT {fields} FROM ins WHERE 1 = 1 {where}", "ins_", param:=param)
         End Function
-        Public Shared Function GetModel(fields As String, Optional where As String = "") As InsModel
-            Return GetList(fields, where & " LIMIT 1").FirstOrDefault()
+        Public Shared Function GetModel(fields As String, Optional where As String = "", Optional param As Object = Nothing) As InsModel
+            Return GetList(fields, where & " LIMIT 1", param).FirstOrDefault()
         End Function
     End Class
 
     Public Class WjData
-        Public Shared Function GetList(con As Object, fields As String, Optional where As String = "", Optional x As Boolean = False) As List(Of WjModel)
-            Return RowFill.ListOf(Of WjModel)($"SELECT {fields} FROM wj WHERE 1 = 1 {where}", "wj_")
+        Public Shared Function GetList(con As Object, fields As String, Optional where As String = "", Optional x As Boolean = False, Optional param As Object = Nothing) As List(Of WjModel)
+            Return RowFill.ListOf(Of WjModel)($"SELECT {fields} FROM wj WHERE 1 = 1 {where}", "wj_", param:=param)
         End Function
     End Class
 
     Public Class NsData
-        Public Shared Function GetList(fields As String, Optional where As String = "", Optional x As Boolean = False) As List(Of DataRow)
-            Return My_SELECT(myCon, $"SELECT {fields} FROM ns WHERE 1 = 1 {where}", WSREC.DBDir).Rows.Cast(Of DataRow).ToList()
+        Public Shared Function GetList(fields As String, Optional where As String = "", Optional x As Boolean = False, Optional param As Object = Nothing) As List(Of DataRow)
+            Return My_SELECT(myCon, $"SELECT {fields} FROM ns WHERE 1 = 1 {where}", WSREC.DBDir, param).Rows.Cast(Of DataRow).ToList()
         End Function
     End Class
 End Namespace

@@ -40,8 +40,9 @@ Namespace cspModCommon
             Return Not String.IsNullOrEmpty(WSREC.MisDir) AndAlso WSREC.MisDir <> WSREC.JinryoDir AndAlso If(db, "").StartsWith(WSREC.MisDir, StringComparison.OrdinalIgnoreCase)
         End Function
 
+        ' A value as text for a parameter ("" for Nothing).
         Private Shared Function S(v As Object) As String
-            Return SqlStr(v)
+            Return If(v Is Nothing OrElse IsDBNull(v), "", v.ToString())
         End Function
 
         ' ---- code tables read once per search ----
@@ -134,14 +135,16 @@ Namespace cspModCommon
         End Sub
 
         Public Shared Function mdAutoSeek(saup As String, chart As String, ymd As String, jyAuto As Long, hanbang As Boolean) As Long
-            Dim dt = My_SELECT(myCon, $"SELECT md_auto FROM {MdTable(hanbang)} WHERE md_saup = '{S(saup)}' AND md_chart = '{S(chart)}' AND md_ymd = '{S(ymd)}' AND md_jyauto = {jyAuto} AND md_dc <> '1' ORDER BY md_auto LIMIT 1", WSREC.DBDir)
+            Dim dt = My_SELECT(myCon, $"SELECT md_auto FROM {MdTable(hanbang)} WHERE md_saup = @saup AND md_chart = @chart AND md_ymd = @ymd AND md_jyauto = @jyAuto AND md_dc <> '1' ORDER BY md_auto LIMIT 1", WSREC.DBDir,
+                               New With {.saup = S(saup), .chart = S(chart), .ymd = S(ymd), jyAuto})
             Return If(dt.Rows.Count = 0, 0, CLng(dt.Rows(0)(0)))
         End Function
 
-        Private Shared Function SlotSql(md As mdRecord) As String
+        ' The slot columns 1..6 as SET parts with the parameters @chk1, @user1, @time1 .. @time6.
+        Private Shared Function SlotSql() As String
             Dim sb As New Text.StringBuilder
             For i = 1 To 6
-                sb.Append($", md_chk{i} = '{S(md.Chk(i))}', md_user{i} = '{S(md.User(i))}', md_time{i} = '{S(md.Time(i))}'")
+                sb.Append($", md_chk{i} = @chk{i}, md_user{i} = @user{i}, md_time{i} = @time{i}")
             Next
             Return sb.ToString()
         End Function
@@ -149,31 +152,46 @@ Namespace cspModCommon
         Public Shared Function InsertMd(db As String, md As mdRecord, hanbang As Boolean, userId As String, userName As String, Optional x As Boolean = False) As Long
             Dim t = MdTable(hanbang)
             If md.Dup = 0 Then
-                Dim dt = My_SELECT(myCon, $"SELECT IFNULL(MAX(md_dup), 0) + 1 FROM {t} WHERE md_saup = '{S(md.Saup)}' AND md_chart = '{S(md.Chart)}' AND md_ymd = '{S(md.Ymd)}'", WSREC.DBDir)
+                Dim dt = My_SELECT(myCon, $"SELECT IFNULL(MAX(md_dup), 0) + 1 FROM {t} WHERE md_saup = @saup AND md_chart = @chart AND md_ymd = @ymd", WSREC.DBDir,
+                                   New With {.saup = S(md.Saup), .chart = S(md.Chart), .ymd = S(md.Ymd)})
                 md.Dup = CInt(dt.Rows(0)(0))
             End If
             Dim id As Long
-            My_EXECUTE(myCon, $"INSERT INTO {t} SET md_saup = '{S(md.Saup)}', md_chart = '{S(md.Chart)}', md_ibymd = '{S(md.IbYmd)}', md_ymd = '{S(md.Ymd)}', md_dup = {md.Dup},
-                md_teymd = '{S(md.Teymd)}', md_yuhyung = '{S(md.Yuhyung)}', md_bscode = '{S(md.bsCode)}', md_jinchal = '{S(md.Jinchal)}', md_suname = '{S(md.Suname)}',
-                md_nurse = '{S(userName)}', md_ilto = {md.ilto}, md_haesu = {md.Haesu}, md_hcode = '{S(md.hCode)}', md_mcode = '{S(md.mCode)}', md_yongbup = '{S(md.Yongbup)}',
-                md_chamgo = '{S(md.Chamgo)}', md_yscode = '{S(md.ysCode)}', md_username = '{S(If(md.Username, userId))}', md_jyauto = {md.jyAuto},
-                md_etc1 = '{S(md.Etc1)}', md_etc2 = '{S(md.YongbupName)}', md_dc = '0'{SlotSql(md)}", WSREC.DBDir, id)
+            My_EXECUTE(myCon, $"INSERT INTO {t} SET md_saup = @saup, md_chart = @chart, md_ibymd = @ibymd, md_ymd = @ymd, md_dup = @dup,
+                md_teymd = @teymd, md_yuhyung = @yuhyung, md_bscode = @bscode, md_jinchal = @jinchal, md_suname = @suname,
+                md_nurse = @nurse, md_ilto = @ilto, md_haesu = @haesu, md_hcode = @hcode, md_mcode = @mcode, md_yongbup = @yongbup,
+                md_chamgo = @chamgo, md_yscode = @yscode, md_username = @username, md_jyauto = @jyauto,
+                md_etc1 = @etc1, md_etc2 = @etc2, md_dc = '0'{SlotSql()}", WSREC.DBDir, id,
+                       New With {.saup = S(md.Saup), .chart = S(md.Chart), .ibymd = S(md.IbYmd), .ymd = S(md.Ymd), .dup = md.Dup,
+                           .teymd = S(md.Teymd), .yuhyung = S(md.Yuhyung), .bscode = S(md.bsCode), .jinchal = S(md.Jinchal), .suname = S(md.Suname),
+                           .nurse = S(userName), .ilto = md.ilto, .haesu = md.Haesu, .hcode = S(md.hCode), .mcode = S(md.mCode), .yongbup = S(md.Yongbup),
+                           .chamgo = S(md.Chamgo), .yscode = S(md.ysCode), .username = S(If(md.Username, userId)), .jyauto = md.jyAuto,
+                           .etc1 = S(md.Etc1), .etc2 = S(md.YongbupName),
+                           .chk1 = S(md.Chk(1)), .user1 = S(md.User(1)), .time1 = S(md.Time(1)), .chk2 = S(md.Chk(2)), .user2 = S(md.User(2)), .time2 = S(md.Time(2)),
+                           .chk3 = S(md.Chk(3)), .user3 = S(md.User(3)), .time3 = S(md.Time(3)), .chk4 = S(md.Chk(4)), .user4 = S(md.User(4)), .time4 = S(md.Time(4)),
+                           .chk5 = S(md.Chk(5)), .user5 = S(md.User(5)), .time5 = S(md.Time(5)), .chk6 = S(md.Chk(6)), .user6 = S(md.User(6)), .time6 = S(md.Time(6))})
             md.Auto = id
             Return id
         End Function
 
         Public Shared Sub UpdateMd(db As String, md As mdRecord, userId As String, Optional x As Boolean = False)
-            My_EXECUTE(myCon, $"UPDATE {MdTable(IsHanDb(db))} SET md_username = '{S(If(md.Username, userId))}'{SlotSql(md)} WHERE md_auto = {md.Auto}", WSREC.DBDir)
+            My_EXECUTE(myCon, $"UPDATE {MdTable(IsHanDb(db))} SET md_username = @username{SlotSql()} WHERE md_auto = @auto", WSREC.DBDir,
+                       param:=New With {.username = S(If(md.Username, userId)), .auto = md.Auto,
+                           .chk1 = S(md.Chk(1)), .user1 = S(md.User(1)), .time1 = S(md.Time(1)), .chk2 = S(md.Chk(2)), .user2 = S(md.User(2)), .time2 = S(md.Time(2)),
+                           .chk3 = S(md.Chk(3)), .user3 = S(md.User(3)), .time3 = S(md.Time(3)), .chk4 = S(md.Chk(4)), .user4 = S(md.User(4)), .time4 = S(md.Time(4)),
+                           .chk5 = S(md.Chk(5)), .user5 = S(md.User(5)), .time5 = S(md.Time(5)), .chk6 = S(md.Chk(6)), .user6 = S(md.User(6)), .time6 = S(md.Time(6))})
         End Sub
 
         ' Acting count (rilto), state (bilto: 1 done, 2 partly) and who/when (etc1 "user<TAB>time") of one order.
         Public Shared Sub UpdateJy(table As String, db As String, actingHaesu As Integer, tActing As Integer, actUser As String, actTime As String, jyAuto As Long, ymd As String)
-            My_EXECUTE(myCon, $"UPDATE {table} SET jy_rilto = {actingHaesu}, jy_bilto = {tActing}, jy_etc1 = '{S(actUser & vbTab & actTime)}' WHERE jy_auto = {jyAuto}", db)
+            My_EXECUTE(myCon, $"UPDATE {table} SET jy_rilto = @actingHaesu, jy_bilto = @tActing, jy_etc1 = @etc1 WHERE jy_auto = @jyAuto", db,
+                       param:=New With {actingHaesu, tActing, .etc1 = actUser & vbTab & actTime, jyAuto})
         End Sub
 
         ' The ji row that mirrors a jy row.
         Public Shared Function JiAutoSeek(db As String, jiTable As String, jrAuto As Long, saup As String, ymd As String, ysCode As String, jyAuto As Long, ByRef errText As String) As Long
-            Dim dt = My_SELECT(myCon, $"SELECT jy_auto FROM {jiTable} WHERE jy_jrauto = {jrAuto} AND jy_saup = '{S(saup)}' AND jy_ymd = '{S(ymd)}' AND jy_yscode = '{S(ysCode)}' AND jy_dc <> '1' ORDER BY jy_auto LIMIT 1", db)
+            Dim dt = My_SELECT(myCon, $"SELECT jy_auto FROM {jiTable} WHERE jy_jrauto = @jrAuto AND jy_saup = @saup AND jy_ymd = @ymd AND jy_yscode = @ysCode AND jy_dc <> '1' ORDER BY jy_auto LIMIT 1", db,
+                               New With {jrAuto, .saup = S(saup), .ymd = S(ymd), .ysCode = S(ysCode)})
             If dt.Rows.Count = 0 Then errText = $"{jiTable}: {ysCode} 없음" : Return 0
             Return CLng(dt.Rows(0)(0))
         End Function
@@ -181,12 +199,13 @@ Namespace cspModCommon
         ' jr_etc4: 2 when every order of the visit is acted, 1 when some are, 0 when none.
         Public Shared Sub JrActingSave(hanbang As Boolean, db As String, jrAuto As Long, chart As String, ymd As String)
             Dim jy = "jy" & Left(ymd, 6), jr = "jr" & Left(ymd, 6)
-            Dim baseW = $"FROM {jy} WHERE jy_jrauto = {jrAuto} AND jy_chart = '{S(chart)}' AND jy_ymd = '{S(ymd)}' AND jy_gu <> 'M' AND jy_yscode <> '' AND jy_bs <> '2' AND jy_dc <> '1'"
+            Dim baseW = $"FROM {jy} WHERE jy_jrauto = @jrAuto AND jy_chart = @chart AND jy_ymd = @ymd AND jy_gu <> 'M' AND jy_yscode <> '' AND jy_bs <> '2' AND jy_dc <> '1'"
+            Dim p = New With {jrAuto, .chart = S(chart), .ymd = S(ymd)}
             Dim st = 2
-            If My_SELECT(myCon, $"SELECT jy_auto {baseW} AND jy_bilto <> '1' LIMIT 1", db).Rows.Count > 0 Then
-                st = If(My_SELECT(myCon, $"SELECT jy_auto {baseW} AND jy_bilto >= 1 LIMIT 1", db).Rows.Count > 0, 1, 0)
+            If My_SELECT(myCon, $"SELECT jy_auto {baseW} AND jy_bilto <> '1' LIMIT 1", db, p).Rows.Count > 0 Then
+                st = If(My_SELECT(myCon, $"SELECT jy_auto {baseW} AND jy_bilto >= 1 LIMIT 1", db, p).Rows.Count > 0, 1, 0)
             End If
-            My_EXECUTE(myCon, $"UPDATE {jr} SET jr_etc4 = '{st}' WHERE jr_auto = {jrAuto} AND jr_chart = '{S(chart)}'", db)
+            My_EXECUTE(myCon, $"UPDATE {jr} SET jr_etc4 = @st WHERE jr_auto = @jrAuto AND jr_chart = @chart", db, param:=New With {.st = CStr(st), jrAuto, .chart = S(chart)})
         End Sub
 
         ' Pickup state of orders: jy_bs (1 picked up, 0 cancelled, 2 hold), jy_etc5 "user<TAB>time"; also ch (and ji when Setup204).
@@ -194,17 +213,25 @@ Namespace cspModCommon
                                        userId As String, curTime As String, dcPickup As Boolean, dcIndex As Integer)
             For Each kv In dicJy
                 If kv.Value.Count = 0 Then Continue For
-                Dim autos = String.Join(",", kv.Value.Select(Function(a) CLng(Val(a)).ToString()))
+                Dim autos = kv.Value.Select(Function(a) CLng(Val(a))).ToList()
                 Dim ym = Right(kv.Key, 6)
-                Dim setSql = $"jy_bs = '{churi}', jy_dilto = 1, jy_etc5 = '{S(userId & vbTab & curTime)}'" &
-                             If(dcPickup, $", jy_etc11 = '{dcIndex}'", "") & If(churi > 0, ", jy_changeorder = '0', jy_etc15 = '0'", "")
-                My_EXECUTE(myCon, $"UPDATE jy{ym} SET {setSql} WHERE jy_auto IN ({autos})", db)
+                Dim setSql = "jy_bs = @churi, jy_dilto = 1, jy_etc5 = @etc5" &
+                             If(dcPickup, ", jy_etc11 = @dcIndex", "") & If(churi > 0, ", jy_changeorder = '0', jy_etc15 = '0'", "")
+                ' One statement per order: each auto is a parameter.
+                Dim p = Function(auto As Long) New With {.churi = CStr(churi), .etc5 = userId & vbTab & curTime, .dcIndex = CStr(dcIndex), auto}
+                For Each a In autos
+                    My_EXECUTE(myCon, $"UPDATE jy{ym} SET {setSql} WHERE jy_auto = @auto", db, param:=p(a))
+                Next
                 If UCase(WSREC.Setup204) = "Y" AndAlso TableManagement.Instance.Exists(db, "ji" & ym) Then
-                    My_EXECUTE(myCon, $"UPDATE ji{ym} SET {setSql} WHERE jy_auto IN ({autos})", db)
+                    For Each a In autos
+                        My_EXECUTE(myCon, $"UPDATE ji{ym} SET {setSql} WHERE jy_auto = @auto", db, param:=p(a))
+                    Next
                 End If
                 Dim ch = If(hanbang, "hch", "ch") & ym
                 If TableManagement.Instance.Exists(WSREC.DBDir, ch) Then
-                    My_EXECUTE(myCon, $"UPDATE {ch} SET ch_etc3 = '{churi}'{If(dcPickup, $", ch_etc7 = '{dcIndex}'", "")} WHERE ch_jyauto IN ({autos})", WSREC.DBDir)
+                    For Each a In autos
+                        My_EXECUTE(myCon, $"UPDATE {ch} SET ch_etc3 = @churi{If(dcPickup, ", ch_etc7 = @dcIndex", "")} WHERE ch_jyauto = @auto", WSREC.DBDir, param:=p(a))
+                    Next
                 End If
             Next
         End Sub
@@ -215,11 +242,12 @@ Namespace cspModCommon
                 Dim ym = Right(kv.Key, 6)
                 For Each a In kv.Value
                     Dim jrAuto = CLng(Val(a))
-                    Dim dt = My_SELECT(myCon, $"SELECT COUNT(*), SUM(jy_bs >= '1'), SUM(jy_bilto >= 1) FROM jy{ym} WHERE jy_jrauto = {jrAuto} AND jy_gu <> 'M' AND jy_yscode <> '' AND jy_dc <> '1'", db)
+                    Dim dt = My_SELECT(myCon, $"SELECT COUNT(*), SUM(jy_bs >= '1'), SUM(jy_bilto >= 1) FROM jy{ym} WHERE jy_jrauto = @jrAuto AND jy_gu <> 'M' AND jy_yscode <> '' AND jy_dc <> '1'", db, New With {jrAuto})
                     If dt.Rows.Count = 0 Then Continue For
                     Dim n = Val(dt.Rows(0)(0) & ""), picked = Val(dt.Rows(0)(1) & ""), acted = Val(dt.Rows(0)(2) & "")
                     Dim st = Function(k As Double) If(n > 0 AndAlso k >= n, "2", If(k > 0, "1", "0"))
-                    My_EXECUTE(myCon, $"UPDATE jr{ym} SET jr_etc3 = '{st(picked)}', jr_etc4 = '{st(acted)}', jr_etc5 = '{S(userId & vbTab & curTime)}' WHERE jr_auto = {jrAuto} AND jr_chart = '{S(chart)}'", db)
+                    My_EXECUTE(myCon, $"UPDATE jr{ym} SET jr_etc3 = @etc3, jr_etc4 = @etc4, jr_etc5 = @etc5 WHERE jr_auto = @jrAuto AND jr_chart = @chart", db,
+                               param:=New With {.etc3 = st(picked), .etc4 = st(acted), .etc5 = userId & vbTab & curTime, jrAuto, .chart = S(chart)})
                 Next
             Next
         End Sub

@@ -126,9 +126,9 @@ Namespace cspModCommon
         ' ---- combos: items show "code name" and keep the code as value ----
         Public Sub ComboSet_Doctor(cmb As Object, ymd As String, Optional listAll As Boolean = False, Optional all As Boolean = False, Optional hanbang As Boolean = False)
             If ymd = "" Then ymd = Now.ToString("yyyyMMdd")
-            Dim sql = $"SELECT doctor_code, MAX(doctor_myung) AS myung FROM doctor WHERE doctor_ymd <= '{SqlStr(ymd)}' AND (doctor_jungji = '' OR doctor_jungji >= '{SqlStr(ymd)}')"
+            Dim sql = "SELECT doctor_code, MAX(doctor_myung) AS myung FROM doctor WHERE doctor_ymd <= @ymd AND (doctor_jungji = '' OR doctor_jungji >= @ymd)"
             If Not all Then sql &= If(hanbang, " AND doctor_kwamok >= '80'", " AND doctor_kwamok < '80'")
-            FillCombo(cmb, My_SELECT(myCon, sql & " GROUP BY doctor_code ORDER BY doctor_code", WSREC.DBDir), listAll)
+            FillCombo(cmb, My_SELECT(myCon, sql & " GROUP BY doctor_code ORDER BY doctor_code", WSREC.DBDir, New With {ymd}), listAll)
         End Sub
 
         Public Sub ComboSet_Ward(cmb As Object, Optional listAll As Boolean = False)
@@ -141,7 +141,7 @@ Namespace cspModCommon
 
         Public Sub ComboSet_Saup(cmb As Object, ymd As String, Optional listAll As Boolean = False, Optional all As Boolean = False, Optional hanbang As Boolean = False)
             If ymd = "" Then ymd = Now.ToString("yyyyMMdd")
-            Dim dt = My_SELECT(myCon, $"SELECT DISTINCT doctor_saup, '' AS nm FROM doctor WHERE doctor_ymd <= '{SqlStr(ymd)}' AND (doctor_jungji = '' OR doctor_jungji >= '{SqlStr(ymd)}') ORDER BY doctor_saup", WSREC.DBDir)
+            Dim dt = My_SELECT(myCon, "SELECT DISTINCT doctor_saup, '' AS nm FROM doctor WHERE doctor_ymd <= @ymd AND (doctor_jungji = '' OR doctor_jungji >= @ymd) ORDER BY doctor_saup", WSREC.DBDir, New With {ymd})
             For Each r As DataRow In dt.Rows
                 Dim i = CInt(Val(r(0)))
                 r(1) = If(i >= 0 AndAlso i <= WKSREC.GetUpperBound(0) AndAlso Not String.IsNullOrEmpty(WKSREC(i).Name), WKSREC(i).Name, "사업자")
