@@ -117,7 +117,6 @@ Partial Public Class frmEMRWardRecord
         ' selection.
         MCombox_Bsbase_sub(cmbWard, com_bydong.SelectedValue)
 
-        Gan.Station = com_bydong.SelectedValue
         Call Environment_Setting()
         Call MSearch()
         '20160824 읽기전용 설정다른것과 동일하게
@@ -138,7 +137,6 @@ Partial Public Class frmEMRWardRecord
         Call SpreadSetCursor(Me)
         Me.Text = "병동기록지[" & mUsrR.ID & "-" & mUsrR.Name & "]"
         FormLoad = True
-        If Trim(Gan.Chart) <> "" Then IB_Information()
     End Sub
 
     ''' <summary>

@@ -7,7 +7,7 @@ Partial Public Class frmEMRWardRecord
 	Implements ComPublic.IPublicMainBy
 	Implements ComPublic.IPublicMainSchedule
 
-	Public Sub Environment_Setting()
+	Public Sub Environment_Setting() Implements ComPublic.PublicMainScheduleLink.Environment_Setting
 
 
 		' Hosts a user control in a panel. When the flag is set, the control gets a back-reference
@@ -98,7 +98,7 @@ Partial Public Class frmEMRWardRecord
 			tab_Treatment.Visible = True
 			tab_HMedication.Visible = True
 			tab_HTreatment.Visible = True
-			stabi_insulin.Visible = frmInsulinData IsNot Nothing
+			stabi_insulin.Visible = True
 
 		End If
 	End Sub
@@ -131,7 +131,7 @@ Partial Public Class frmEMRWardRecord
 
 		' The first character of the result is a status code. The text from the third character on
 		' is shown to the user.
-		sPatientCheck = PStatusData.GetCheckMsg(mUsrR, Gan.Saup, Gan.Chart, Weibgu, Gan.Ymd, Gan.Ibymd)
+		sPatientCheck = PStatusData.GetCheckMsg(mUsrR, SAUP, Gan.Chart, Weibgu, Gan.Ymd, Gan.Ibymd)
 
 		' Left of Nothing or "" gives "", so an empty result falls to Case Else and editing stays
 		' enabled.
@@ -228,8 +228,8 @@ Partial Public Class frmEMRWardRecord
 	End Sub
 
 	''' <summary>
-	''' Returns it_fymd from the first matching row with it_dc other than '1'. With no row or an
-	''' empty it_fymd, the given Ibymd comes back unchanged.
+	''' Returns it_fymd from the first matching row with it_dc other than '1'. With no row, the
+	''' given Ibymd comes back unchanged.
 	''' </summary>
 	Friend Shared Function FymdSeek(Chart As String, Ibymd As String) As String
 		Dim sSql As String
@@ -241,7 +241,8 @@ Partial Public Class frmEMRWardRecord
 		sSql = sSql & " AND it_ibymd = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(If(Ibymd, "")) & "' "
 		sSql = sSql & " AND it_dc <> '1' "
 		tbl = My_SELECT(myCon, sSql, WSREC.DBDir)
-		If tbl.Rows.Count > 0 AndAlso Trim(tbl.Rows(0)!it_fymd & "") <> "" Then
+		If tbl.Rows.Count > 0 Then
+			' A NULL it_fymd becomes "", not the original admission date.
 			Res = Trim(tbl.Rows(0)!it_fymd & "")
 		End If
 		tbl.Dispose()
@@ -267,7 +268,6 @@ Partial Public Class frmEMRWardRecord
 
 	'환자정보 Load
 	Public Sub IB_Information()
-		If Not FormLoad Then Exit Sub
 		' A blank chart skips the header fields, but wardRecordLoad still runs.
 		If Trim(Gan.Chart) <> "" Then
 			txt_chart.Text = Gan.Chart
@@ -341,7 +341,7 @@ Partial Public Class frmEMRWardRecord
 
 	Private Sub btn_mDelete_Click(sender As Object, e As EventArgs) Handles btn_mDelete.Click
 		If sTab_main.SelectedTab.Text = "간호기록지" Then
-			If stab_Ns.SelectedTab.Text = "간호기록" Then frmNurseRecord.mDelete()
+			frmNurseRecord.mDelete()
 		ElseIf sTab_main.SelectedTab.Text = "투약주사기록지" Then
 			frmMedication.mDelete()
 			frmMedication.mSearch()
@@ -368,7 +368,7 @@ Partial Public Class frmEMRWardRecord
 	Private Sub btn_mCancel_Click(sender As Object, e As EventArgs) Handles btn_mCancel.Click
 		mCancel()
 		If sTab_main.SelectedTab.Text = "간호기록지" Then
-			If stab_Ns.SelectedTab.Text = "점검기록" Then frmNsDRG.mCancel() Else frmNurseRecord.mCancel(True)
+			frmNurseRecord.mCancel(True)
 		ElseIf sTab_main.SelectedTab.Text = "투약주사기록지" Then
 			frmMedication.mCancel()
 		ElseIf sTab_main.SelectedTab.Text = "Vital Sign" Then
@@ -396,7 +396,7 @@ Partial Public Class frmEMRWardRecord
 
 		Select Case sTab_main.SelectedTab.Text '보류
 			Case "간호기록지"
-				If stab_Ns.SelectedTab.Text = "점검기록" Then frmNsDRG.mPrint() Else frmNurseRecord.mPrint()
+				frmNurseRecord.mPrint()
 			Case "투약주사기록지"
 				frmMedication.mPrint()
 			Case "Vital Sign"

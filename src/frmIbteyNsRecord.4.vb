@@ -51,7 +51,7 @@ Partial Public Class frmIbteyNsRecord
         inItem.ibbang = GetValue({opt입원방법_휠체어, opt입원방법_눕는차, opt입원방법_도보, opt입원방법_기타})
 
         '6.발병일
-        inItem.balymd = If(dti발병일.IsEmpty, "", dti발병일.Value.ToString("yyyyMMdd"))
+        inItem.balymd = dti발병일.Value.ToString("yyyyMMdd")
 
         '7.주증상
         inItem.jujung = Trim(txt주증상.Text)
@@ -97,7 +97,9 @@ Partial Public Class frmIbteyNsRecord
         inItem.besul = GetValueChk({chk배설상태_정상, chk배설상태_배설, chk배설상태_실변, chk배설상태_변비})
 
         inItem.besulbojo = Trim(txt배설상태_보조방법.Text)
-        inItem.lastbesul = If(dt배설상태_마지막배변일.IsEmpty, "", dt배설상태_마지막배변일.Value.ToString("yyyyMMdd"))
+        ' Dates are always taken from the picker in yyyyMMdd form, even if the nurse never
+        ' changed them.
+        inItem.lastbesul = dt배설상태_마지막배변일.Value.ToString("yyyyMMdd")
 
         '13.배뇨상태
         inItem.benyo = GetValueChk({chk배뇨상태_정상, chk배뇨상태_빈뇨, chk배뇨상태_혈뇨, chk배뇨상태_기저귀, chk배뇨상태_배뇨곤란, chk배뇨상태_유치도뇨})

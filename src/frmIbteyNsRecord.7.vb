@@ -31,8 +31,9 @@ Partial Public Class frmIbteyNsRecord
     Private Sub NsLoad()
 
         '******************************* Public 값으로 선별된 값을 Nsrec 으로 다시 불러오기 ***************************
-        NursingRecordData = New Nsrec
         If txt_chart.Text <> "" Then
+            ' An empty chart box leaves Ns.Chart as it was, so the query then runs for the
+            ' previously loaded chart.
             NursingRecordData.Chart = txt_chart.Text
         End If
         If dti입원일자.Value.ToString("yyyyMMdd") <> "" Then
@@ -51,7 +52,8 @@ Partial Public Class frmIbteyNsRecord
         Dim dt As DataTable
         dt = cspModCommon.modCommon.My_SELECT(modCommon.myCon, Sql, WSREC.DBDir)
 
-        ' If several rows match, only the first is read.
+        ' Ns is not reset first, so when no row matches, every field keeps its previous value. If
+        ' several rows match, only the first is read.
         If dt.Rows.Count() <> 0 Then
 
             ' Every listed column must be non-NULL: Trim takes a String, and converting a DBNull

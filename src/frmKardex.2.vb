@@ -45,12 +45,13 @@ Partial Public Class frmKardex
         txtBigo.Text = ""
         txtBigo2.Text = ""
 
+        tab간호기록.SelectedTabIndex = 0
+        tabData2.SelectedTabIndex = 0
+
         If RecordNothing = True Then
             _kardexRecord = New KardexRec()
         End If
 
-        tab간호기록.SelectedTabIndex = 0
-        tabData2.SelectedTabIndex = 0
 
     End Sub
 
@@ -355,7 +356,8 @@ GROUP BY it_chart, it_ibymd ) x ", Ymd)
     End Sub
 
     Private Sub LoadRecordTab()
-        If Trim(_kardexRecord.Chart) = "" Then Exit Sub
+        ' Clear empties the info row before it resets the tabs, so nothing loads while it runs.
+        If Trim(_kardexRecord.Chart) = "" OrElse InfoSet("차트번호") = "" Then Exit Sub
         Dim tab = tab간호기록.SelectedTab
         If tab Is tabi간호기록 Then
             Read_NurseRecord(_kardexRecord)

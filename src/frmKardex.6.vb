@@ -262,8 +262,8 @@ Partial Public Class frmKardex
     End Sub
     Private Sub 비고삭제2ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 비고삭제2ToolStripMenuItem.Click
         Dim mdl = DirectCast(ctmsBigo2.Tag, KardexModel)
-        ' A note is identified for deletion by its date, admission date and shift.
-        KardexDelete(mdl.ymd, mdl.ibymd, mdl.shift)
+        ' A note is identified for deletion by its date together with the admission date.
+        KardexDelete(mdl.ymd, mdl.ibymd)
     End Sub
     Private Sub tsmiCopy비고2_Click(sender As Object, e As EventArgs) Handles tsmiCopy비고2.Click
         CopyBigo(txtBigo2, True)
@@ -297,7 +297,7 @@ Partial Public Class frmKardex
     End Sub
     Private Sub 비고삭제ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 비고삭제ToolStripMenuItem.Click
         Dim mdl = DirectCast(ctmsBigo.Tag, KardexModel)
-        KardexDelete(mdl.ymd, mdl.ibymd, mdl.shift)
+        KardexDelete(mdl.ymd, mdl.ibymd)
     End Sub
     Private Sub tsmiCopy비고_Click(sender As Object, e As EventArgs) Handles tsmiCopy비고.Click
         CopyBigo(txtBigo)

@@ -327,7 +327,8 @@ Partial Public Class frmKardex
     End Sub
 
     Private Sub DataLoad2()
-        If Trim(_kardexRecord.Chart) = "" Then Exit Sub
+        ' Clear empties the info row before it resets the tabs, so nothing loads while it runs.
+        If Trim(_kardexRecord.Chart) = "" OrElse InfoSet("차트번호") = "" Then Exit Sub
         If dteSymd.DateTime.Date > EndDateEdit.DateTime.Date Then
             Msg("조회 시작일자가 종료일자보다 늦습니다.", MessageBoxButtons.OK, 1, "")
             Exit Sub

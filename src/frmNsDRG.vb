@@ -75,14 +75,14 @@ Public Class frmNsDRG
                 Dim nsChk As String = Trim(R("nsd_chk") & "")
                 Dim Tmp As String = Replace(nsCode, "-", "")
 
-                ' Code "D-03" becomes "D03", and "03" gives row 2. The level in the value is its
-                ' column (column 0 holds the labels). A zero or non-numeric part is skipped below.
+                ' Code "D-03" becomes "D03", and "03" gives row 2. Value "2" gives column 1. A
+                ' zero or non-numeric part gives -1, and the guard below skips that row.
                 Dim nsRow As Integer = Val(Mid(Tmp, 2, 2)) - 1
-                Dim nsCol As Integer = Val(nsValue)
+                Dim nsCol As Integer = Val(nsValue) - 1
                 Select Case Strings.Left(nsCode, 1)
                     Case "D"
                         With sprD.Sheets(0)
-                            If nsRow >= 0 And nsCol >= 1 Then .Cells(nsRow, nsCol).Value = IIf(nsChk = "1", True, False)
+                            If nsRow >= 0 And nsCol >= 0 Then .Cells(nsRow, nsCol).Value = IIf(nsChk = "1", True, False)
                         End With
 
                     Case "E"
@@ -107,7 +107,7 @@ Public Class frmNsDRG
                     Case "G"
 
                         With sprG2.Sheets(0)
-                            If nsRow >= 0 And nsCol >= 1 Then .Cells(nsRow, nsCol).Value = IIf(nsChk = "1", True, False)
+                            If nsRow >= 0 And nsCol >= 0 Then .Cells(nsRow, nsCol).Value = IIf(nsChk = "1", True, False)
                         End With
 
                     Case "M"

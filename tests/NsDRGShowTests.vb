@@ -13,7 +13,7 @@ Public Class NsDRGShowTests
         Sql("INSERT INTO cs2002.bsh (bsh_chart, bsh_ibymd, bsh_ymd, bsh_bscode) VALUES (@p0, '20261101', '20261101', '101010101'), (@p0, '20261101', '20261110', '101020302')", c)
     End Sub
 
-    ' A checklist row as ComPublic.frmNsDRG saves it: nsauto 0, date 99991231, the level in nsd_value.
+    ' A checklist row as ComPublic.frmNsDRG saves it: nsauto 0, date 99991231, the level's column + 1 in nsd_value.
     Private Sub Item(c As String, code As String, value As String, Optional dc As String = "0")
         Sql("INSERT INTO cs2002.nsdrg (nsd_nsauto, nsd_ymd, nsd_chart, nsd_code, nsd_value, nsd_chk, nsd_dc) VALUES (0, '99991231', @p0, @p1, @p2, '1', @p3)", c, code, value, dc)
     End Sub
@@ -52,12 +52,12 @@ Public Class NsDRGShowTests
     <Fact>
     Public Sub ShowsThePatientsChecklistAtTheLevelsRecorded()
         Patient(chart, suname)
-        Item(chart, "D-01", "1")
-        Item(chart, "D-02", "2", dc:="1")
-        Item(chart, "D-03", "6")
+        Item(chart, "D-01", "2")
+        Item(chart, "D-02", "3", dc:="1")
+        Item(chart, "D-03", "7")
         Item(chart, "E-12", "1")
         Item(chart, "E-21", "1")
-        Item(chart, "G-02", "3")
+        Item(chart, "G-02", "4")
         Item(chart, "M", "낙상 주의")
         Dim f = OpenChecklist(chart)
         Assert.Equal({"0,1", "2,6"}, Ticked(f.sprD))
@@ -72,8 +72,8 @@ Public Class NsDRGShowTests
         Dim other = "6" & chart.Substring(1)
         Patient(chart, suname)
         Patient(other, "다" & chart.Substring(2))
-        Item(chart, "D-01", "1")
-        Item(other, "D-05", "4")
+        Item(chart, "D-01", "2")
+        Item(other, "D-05", "5")
         Dim f = OpenChecklist(chart)
         Ui(Sub() f.txtChart.Text = "다" & chart.Substring(2))
         Ui(Sub() f.txtChart.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtChart, {New KeyEventArgs(Keys.Enter)}))
@@ -85,7 +85,7 @@ Public Class NsDRGShowTests
     <Fact>
     Public Sub WithoutTheSelectRightTheChecklistStaysEmpty()
         Patient(chart, suname)
-        Item(chart, "D-01", "1")
+        Item(chart, "D-01", "2")
         Dim f = OpenChecklist(chart)
         Ui(Sub() f.mUsrR.aSelect = "0")
         Click(f.btnSeach)

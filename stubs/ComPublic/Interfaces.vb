@@ -12,7 +12,13 @@ Namespace ComPublic
         Function Read_HistoryToNurse(ddR As cspCalculateStructure.clsCalculateStructure.ddRecord) As Boolean
     End Interface
 
+    ' The host screen sets itself up again (after the date or the patient changed).
+    Public Interface PublicMainScheduleLink
+        Sub Environment_Setting()
+    End Interface
+
     Public Interface IPublicMainSchedule
+        Inherits PublicMainScheduleLink
         ' The date the host screen works on.
         Property Schedule As Date
     End Interface

@@ -1,7 +1,7 @@
 ' Replacement for the maker's library ComPublic, written from its callers in lannoLia:
 ' the patient basic checklist (점검기록) hosted by frmEMRWardRecord. It edits the rows of
 ' nsdrg that lannoLia.frmNsDRG shows (nsd_nsauto = 0, nsd_ymd = '99991231'):
-' D-01..D-10 and G-01..G-03 with the chosen level in nsd_value, E-11/E-12 (bowel) and
+' D-01..D-10 and G-01..G-03 with the chosen level's column + 1 in nsd_value (value 2 is the first level), E-11/E-12 (bowel) and
 ' E-21/E-22 (bladder) control, M with the remark in nsd_value.
 Namespace ComPublic
     Public Class frmNsDRG
@@ -68,7 +68,7 @@ Namespace ComPublic
                     Dim code = Trim(r(0) & ""), v = Trim(r(1) & "")
                     If code = "M" Then txtBigo.Text = v : Continue For
                     Dim i = codes.IndexOf(If(code.StartsWith("E"), Strings.Left(code, 3), code))
-                    Dim level = If(code.StartsWith("E"), CInt(Val(Mid(code, 4, 1))), CInt(Val(v)))
+                    Dim level = If(code.StartsWith("E"), CInt(Val(Mid(code, 4, 1))), CInt(Val(v)) - 1)
                     If i >= 0 AndAlso level >= 1 AndAlso level <= optionCount(i) Then Sheet.Rows(i).Cells(level).Value = "●"
                 Next
             End If
@@ -86,7 +86,7 @@ Namespace ComPublic
             For i = 0 To codes.Count - 1
                 For c = 1 To optionCount(i)
                     If Sheet.Rows(i).Cells(c).Value & "" <> "" Then
-                        If codes(i).StartsWith("E") Then ins(codes(i) & c, "1") Else ins(codes(i), c.ToString())
+                        If codes(i).StartsWith("E") Then ins(codes(i) & c, "1") Else ins(codes(i), (c + 1).ToString())
                     End If
                 Next
             Next
