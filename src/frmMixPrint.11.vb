@@ -115,7 +115,7 @@ Partial Public Class frmMixPrint
         If done Then Msg("첩약바코드 출력을 완료하였습니다.!!", MessageBoxButtons.OK, 1, "")
     End Sub
 
-    Private Sub AddLabelItem(mpR As MixPrintRecord, code As Object, name As Object, ilto As Object, haesu As Object, jyAuto As Object)
+    Private Sub AddLabelItem(ByRef mpR As MixPrintRecord, code As Object, name As Object, ilto As Object, haesu As Object, jyAuto As Object)
         Dim n As Integer = mpR.mixR.Length
         ReDim Preserve mpR.mixR(n)
         ReDim Preserve mpR.codeRecord(n)

@@ -71,7 +71,7 @@ Partial Public Class frmMixPrint
 
         Dim hCodeList = New List(Of String) From {"10"}
         If BaseListR.병동.바코드외용출력 = True Then hCodeList.Add("20")
-        If BaseListR.병동.투약바코드지참약포함 = True Then hCodeList.Add("90")
+        If BaseListData.병동.투약바코드지참약포함 = True Then hCodeList.Add("90")
 
 
         Query = $" 
@@ -93,7 +93,7 @@ $"AND jy_hcode = '03'  "
                 "AND jy_yscode <> ''" & vbCrLf &
                 "AND jy_dc <> '1' "
 
-        If BaseListR.병동.투약바코드지참약포함 = False Then
+        If BaseListData.병동.투약바코드지참약포함 = False Then
             Query += vbCrLf & "AND jy_gu <> '8' "  '자가는 제외  
         End If
 

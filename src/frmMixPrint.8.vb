@@ -218,7 +218,7 @@ Partial Public Class frmMixPrint
         Dim bStrLilto As String
         Dim bLilto As String
 
-        Dim useBarFormula As Boolean = BaseListR.병동.주사바코드계산식오더동일출력
+        Dim useBarFormula As Boolean = BaseListData.병동.주사바코드계산식오더동일출력
 
         Dim jlTimes As List(Of String)
 
@@ -249,7 +249,6 @@ Partial Public Class frmMixPrint
 
         '-------------------------------------
         Dim mRow As Integer
-        Dim isFirst As Boolean = True
 
         mRow = sprList.Sheets(2).GetLastNonEmptyRow(NonEmptyItemFlag.Data) + 1
         '--------------------------------------
@@ -260,7 +259,7 @@ Partial Public Class frmMixPrint
             flMyung = Trim(myList2Row("jy_myung") & "")   'DrugName
             flPalyall = myList2Row("jy_ilto")         'PalNu
             flHaesu = myList2Row("jy_haesu")        'Haesu
-            flHtoyak = Val(myList2Row("jy_htoyak") & "")       'Toyak
+            flHtoyak = myList2Row("jy_htoyak")       'Toyak
             bStrCode = Trim(myList2Row("jy_yongbup") & "") 'Yongbup
             bLilto = myList2Row("jy_lilto")           'Rate
             flMcode = Trim(myList2Row("jy_mcode") & "")
@@ -294,32 +293,34 @@ Partial Public Class frmMixPrint
 
 #Disable Warning BC42016 ' 암시적 변환: 'Integer'에서 'Date'(으)로.
             ' Each call adds one row to sheet 2 and raises Inrow before JusamixRead runs.
-            Dim labels As Integer = If(flPalyall < flHaesu OrElse (flPalyall > flHaesu AndAlso flPalyall <> 2), flHaesu, CInt(flPalyall))
             Dim writeItem = Sub(titleCode As Integer, Dosage As Integer)
-                                Inrow = mRow
+                                Inrow = Inrow + 1
+                                sprList.Sheets(2).RowCount = sprList.Sheets(2).RowCount + 1
+                                ' The new row gets the injection's cells (the patient's on the first one), one dose per label.
                                 With sprList.Sheets(2)
-                                    If Inrow >= .RowCount Then .RowCount = Inrow + 1
-                                    If isFirst Then
-                                        .CellX(Inrow, "병실").Value = If(Trim(tlR.bsCode) = "", "미등록", Mid(tlR.bsCode, 4, 4) & "호")
-                                        .CellX(Inrow, "차트번호").Value = tlR.Chart
-                                        .CellX(Inrow, "수진자").Value = tlR.Suname
-                                        .CellX(Inrow, "성나이").Value = tlR.Sex & "/" & tlR.Age
-                                        isFirst = False
+                                    Dim r As Integer = .RowCount - 1
+                                    If Inrow = 1 Then
+                                        .CellX(r, "병실").Value = If(Trim(tlR.bsCode) = "", "미등록", Mid(tlR.bsCode, 4, 4) & "호")
+                                        .CellX(r, "차트번호").Value = tlR.Chart
+                                        .CellX(r, "수진자").Value = tlR.Suname
+                                        .CellX(r, "성나이").Value = tlR.Sex & "/" & tlR.Age
                                     End If
-                                    .Cells(Inrow, 0).CellType = New CheckBoxCellType
-                                    .Cells(Inrow, 0).Value = True
+                                    .Cells(r, 0).CellType = New CheckBoxCellType
+                                    .Cells(r, 0).Value = True
+                                    Dim labels As Integer = If(flPalyall < flHaesu OrElse (flPalyall > flHaesu AndAlso flPalyall <> 2), flHaesu, CInt(flPalyall))
                                     Dim items() As Object = {flYscode, flMyung, Format(If(titleCode = 2, flPalyall, flPalyall / Math.Max(labels, 1)), "###,##0.##"), Dosage, Nothing, "", "", "",
                                                              dJyAuto, tlR.Saup, tlR.Chart, tlR.Yuhyung, tlR.Jinchal, tlR.Sex, tlR.Age, tlR.bsCode, flYscode, flMyung, "F", Inrow, tlR.Suname,
                                                              [get](Of String)(jlTimes, Dosage - 1)}
                                     For k As Integer = 0 To items.Length - 1
-                                        If k <> 4 Then .Cells(Inrow, k + 5).Value = items(k)
+                                        If k <> 4 Then .Cells(r, k + 5).Value = items(k)
                                     Next
-                                    .Cells(Inrow, .Columns("처리").Index).CellType = New ImageCellType
-                                    .Cells(Inrow, .Columns("처리").Index).Value = If(bLilto = "2" OrElse bPrinted, CheckImage, Nothing)
-                                    .Cells(Inrow, .Columns("처리").Index).Tag = If(bLilto = "2", bLilto, bChk)
+                                    .Cells(r, .Columns("처리").Index).CellType = New ImageCellType
+                                    .Cells(r, .Columns("처리").Index).Value = If(bLilto = "2" OrElse bPrinted, CheckImage, Nothing)
+                                    .Cells(r, .Columns("처리").Index).Tag = If(bLilto = "2", bLilto, bChk)
                                 End With
-                                mRow += 1
-                                Call JusamixRead(DBName, JyTbl, mRow, Ymd, tlR, PrintType, dJyAuto, flYscode, flMyung, bStrCode, Inrow, "", Jin)
+                                '------------------------------------------------------------------
+                                Call JusamixRead(DBName, JyTbl, Inrow, Ymd, tlR, PrintType, dJyAuto, flYscode, flMyung, bStrCode, Inrow, "", Jin)
+                                '------------------------------------------------------------------
                             End Sub
 #Enable Warning BC42016 ' 암시적 변환: 'Integer'에서 'Date'(으)로.
 
@@ -394,7 +395,6 @@ Partial Public Class frmMixPrint
         Sql = Sql & " AND jy_hcode = '04' "
         Sql = Sql & " AND (jy_mcode = '10' or jy_mcode = '20' OR jy_mcode = '30' OR jy_mcode = '40') "
         Sql = Sql & " AND jy_yongbup NOT IN ('A', 'B', 'C') "
-        Sql = Sql & " AND jy_yongbup = '" & MySqlHelper.EscapeString(Yongbup & "") & "' AND jy_yongbup <> '' AND jy_auto <> " & flAuto & " "
         ' The jinchal filter follows the same rule as in JusaBarRead: only "00" skips it.
         If Jin <> "00" Then
             Sql = Sql & " AND jy_jinchal = '" & MySqlHelper.EscapeString(Jin & "") & "' "
@@ -442,22 +442,16 @@ Partial Public Class frmMixPrint
                 Dim Myung = Trim(myList2Row("jy_myung") & "")   'Drugname
                 Dim palyAll As Double = myList2Row("jy_ilto")        'pnu
                 Dim Haesu As Integer = myList2Row("jy_haesu")        'Haesu
-                Dim Toyak As Double = Val(myList2Row("jy_htoyak") & "")       'Toyak
+                Dim Toyak As Double = myList2Row("jy_htoyak")       'Toyak
                 bdLilto = myList2Row("jy_lilto")            'Rate
                 '-------------------------------------------------------------
                 Dim bItems() As String = {"", "", "", "",
                                           Trim(flYcode), Trim(Myung), Format(palyAll, "###,##0.00"), Haesu, If(bdLilto = "2", bdLilto, bChk),
-                                          Trim(Myung), Trim(flYcode), Format(palyAll, "###,##0.00"), dJyAuto, tlR.Saup, tlR.Chart, tlR.Yuhyung, _
+                                          Trim(flYcode), Trim(Myung), Format(palyAll, "###,##0.00"), dJyAuto, tlR.Saup, tlR.Chart, tlR.Yuhyung, _
                                           tlR.Jinchal, tlR.Sex, tlR.Age, tlR.bsCode, Trim(flYscode), Trim(flMyung), "M", Inrow, tlR.Suname}
                 '-------------------------------------------------------------
-                If Row >= .RowCount Then .RowCount = Row + 1
-                For k As Integer = 0 To bItems.Length - 1
-                    If k <> 8 Then .Cells(Row, k + 1).Value = bItems(k)
-                Next
-                .Cells(Row, .Columns("처리").Index).CellType = New ImageCellType
-                .Cells(Row, .Columns("처리").Index).Value = If(bItems(8) = "2" OrElse bPrinted, CheckImage, Nothing)
-                .Cells(Row, .Columns("처리").Index).Tag = bItems(8)
-                Row += 1
+                .RowCount = .RowCount + 1
+
             Next
         End With
 
@@ -526,7 +520,7 @@ Partial Public Class frmMixPrint
                             ' prints again.
                             sKey = sChart & iRow
                             If Trim(kRow) <> Trim(sKey) Then
-                                Dim jcR As New clsJiwon.MixPrintRecord
+                                Dim jcR As clsJiwon.MixPrintRecord = Nothing
                                 ReDim jcR.mixR(0)
                                 ReDim jcR.codeRecord(0)
                                 ' The label date comes from the date picker at print time in

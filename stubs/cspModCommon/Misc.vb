@@ -174,11 +174,11 @@ Namespace cspModCommon
         End Structure
 
         ' One barcode label: the patient, the fluid and its mixed drugs.
-        Public Class MixPrintRecord
+        Public Structure MixPrintRecord
             Public Ymd, Chart, Suname, Jinchal, Sex, Age, bsCode, flCode, flMyung, time As String
             Public flAuto As Double
-            Public mixR() As mixCodeList = {}
-            Public codeRecord() As String = {}
-        End Class
+            Public mixR() As mixCodeList
+            Public codeRecord() As String
+        End Structure
     End Class
 End Namespace

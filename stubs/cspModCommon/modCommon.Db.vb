@@ -11,6 +11,7 @@ Namespace cspModCommon
         Public WSREC As SuRec
         Public WKSREC(9) As KwaSuRec
         Public BaseListR As New BaseListRecord
+        Public BaseListData As BaseListRecord = BaseListR
         Public certR As New CertRecord
         Public COMNAME As String = Environment.MachineName
         Public USERNAME As String = Environment.UserName
