@@ -790,7 +790,7 @@ CREATE TABLE IF NOT EXISTS `nsdrg` (
   `nsd_neyong` TEXT NOT NULL DEFAULT '',
   `nsd_nsauto` BIGINT NOT NULL DEFAULT 0,
   `nsd_value` TEXT NOT NULL DEFAULT '',
-  `nsd_dc` VARCHAR(64) NOT NULL DEFAULT '',
+  `nsd_dc` VARCHAR(64) NOT NULL DEFAULT '0',
   `nsd_indate` VARCHAR(14) NOT NULL DEFAULT '',
   `nsd_update` VARCHAR(14) NOT NULL DEFAULT '',
   `nsd_inuser` VARCHAR(64) NOT NULL DEFAULT '',

@@ -10,7 +10,7 @@ Public Class CtlRepository
     ''' </summary>
     Private Function TeBoolChk(Chart As String, ibYmd As String, ByRef TeYmd As String, Optional Ymd As String = "") As Boolean Implements Ictl.TeBoolChk
 
-        Dim SQL As String = $" SELECT it_teymd FROM it WHERE it_chart = '{EscapeSqlText(Chart)}' AND it_ibymd = '{EscapeSqlText(ibYmd)}'"
+        Dim SQL As String = $" SELECT it_teymd FROM it WHERE it_chart = '{EscapeSqlText(Chart)}' AND it_fymd = '{EscapeSqlText(ibYmd)}'"
         ' The Ymd limits apply only when a Ymd is given.
         If Ymd <> "" Then SQL += $" And it_teymd < '{EscapeSqlText(Ymd)}' and it_etc11 <> '1' "
 
@@ -34,32 +34,64 @@ Public Class CtlRepository
     Public Function TongList(Symd As String, Eymd As String) As List(Of ctlModel) Implements Ictl.TongList
         Dim retV As New List(Of ctlModel)
 
-        ' An empty ctl_removeymd counts as still in place up to today, and no catheter outlasts
-        ' the discharge. Days is the inclusive overlap of [insert, remove] with [Symd, Eymd];
-        ' Totaldays the same overlap of the admission [ibymd, teymd or today].
-        Dim S As String = $"DATE('{EscapeSqlText(Symd)}')", E As String = $"DATE('{EscapeSqlText(Eymd)}')"
+        ' An empty ctl_removeymd counts as still in place up to today. Days is the inclusive
+        ' overlap of [insert, remove] with [Symd, Eymd]: inserted day 10 and removed day 15 within
+        ' days 1–31 gives 15 − 10 + 1 = 6. Totaldays sums this per chart and repeats it on each
+        ' row.
         Dim Sql As String = $" {vbCrLf}WITH date_ranges AS (
-    SELECT
-        ctl_chart, ctl_suname, ctl_bsCode, ctl_Ibymd, ctl_gender, ctl_age, ctl_insertymd, ctl_removeymd,
-        DATE(STR_TO_DATE(ctl_insertymd, '%Y%m%d')) AS ins,
-        DATE(STR_TO_DATE(COALESCE(NULLIF(ctl_removeymd, ''), DATE_FORMAT(CURDATE(), '%Y%m%d')), '%Y%m%d')) AS rem,
-        DATE(STR_TO_DATE(COALESCE(NULLIF(ctl_ibymd, ''), ctl_insertymd), '%Y%m%d')) AS ib,
-        DATE(STR_TO_DATE(COALESCE(NULLIF(it_teymd, ''), DATE_FORMAT(CURDATE(), '%Y%m%d')), '%Y%m%d')) AS te
-    FROM
-        catheterlist LEFT JOIN it ON it_chart = ctl_chart AND it_ibymd = ctl_ibymd
-    WHERE
+    SELECT 
+        ctl_chart,  ctl_suname, ctl_bsCode, ctl_Ibymd, ctl_gender, ctl_age,
+        DATE(STR_TO_DATE(ctl_insertymd, '%Y%m%d')) AS ctl_insertymd,
+        DATE(STR_TO_DATE(COALESCE(NULLIF(ctl_removeymd, ''), DATE_FORMAT(CURDATE(), '%Y%m%d')), '%Y%m%d')) AS ctl_removeymd
+    FROM 
+        catheterlist
+    WHERE 
         ctl_dc <> '1'
+),
+overlapping_periods AS (
+    SELECT
+        ctl_chart, ctl_suname, ctl_bsCode, ctl_Ibymd, ctl_gender, ctl_age,
+        ctl_insertymd,
+        ctl_removeymd,
+        GREATEST(ctl_insertymd, '{EscapeSqlText(Symd)}') AS period_start,
+        LEAST(ctl_removeymd, '{EscapeSqlText(Eymd)}') AS period_end,
+        CASE
+            WHEN LEAST(ctl_removeymd, '{EscapeSqlText(Eymd)}') >= GREATEST(ctl_insertymd, '{EscapeSqlText(Symd)}') THEN
+                DATEDIFF(LEAST(ctl_removeymd, '{EscapeSqlText(Eymd)}'), GREATEST(ctl_insertymd, '{EscapeSqlText(Symd)}')) + 1
+            ELSE
+                0
+        END AS days
+    FROM 
+        date_ranges
+    WHERE 
+        ctl_removeymd >= '{EscapeSqlText(Symd)}' AND ctl_insertymd <= '{EscapeSqlText(Eymd)}'
+),
+total_days AS (
+    SELECT
+        ctl_chart, ctl_suname, ctl_bsCode, ctl_Ibymd, ctl_gender, ctl_age,
+        SUM(days) AS Totaldays
+    FROM 
+        overlapping_periods
+    GROUP BY
+        ctl_chart
 )
 SELECT
-    ctl_chart, ctl_suname, ctl_bsCode, ctl_Ibymd, ctl_gender, ctl_age, ctl_insertymd, ctl_removeymd,
-    GREATEST(DATEDIFF(LEAST(rem, te, {E}), GREATEST(ins, {S})) + 1, 0) AS days,
-    GREATEST(DATEDIFF(LEAST(te, {E}), GREATEST(ib, {S})) + 1, 0) AS Totaldays
+    o.ctl_chart,
+    o.ctl_suname, 
+    o.ctl_bsCode, 
+    o.ctl_Ibymd, 
+    o.ctl_gender, 
+    o.ctl_age,
+    o.ctl_insertymd,
+    o.ctl_removeymd,
+    o.days,
+    t.Totaldays
 FROM
-    date_ranges
-WHERE
-    rem >= {S} AND ins <= {E}
+    overlapping_periods o
+JOIN
+    total_days t ON o.ctl_chart = t.ctl_chart
 ORDER BY
-    ctl_chart, ins; "
+    o.ctl_chart, o.ctl_insertymd; "
 
         Dim SelectLock = My_SELECT(myCon, Sql, WSREC.DBDir)
 

@@ -96,14 +96,13 @@ Public Class frmNtpCode
         XRow = spr_mNtpcode.ActiveSheet.RowCount - 1
 
         If e.KeyCode = Windows.Forms.Keys.Enter Then
-            ' Index 0 searches the name column (1) and index 1 searches the code column (0) of the
-            ' sheet on screen, starting from the active row.
+            ' Index 0 searches the name column (1) and index 1 searches the code column (0),
+            ' starting from the active row.
             If com_SearchGubun.SelectedIndex = 0 Then
-                spr_mNtpcode.Search(spr_mNtpcode.ActiveSheetIndex, txt_SearchCode.Text, False, False, False, False, spr_mNtpcode.ActiveSheet.ActiveRowIndex, 1, XRow, 1, ActRow, ActCol)
+                spr_mNtpcode.Search(0, txt_SearchCode.Text, False, False, False, False, spr_mNtpcode.ActiveSheet.ActiveRowIndex, 1, XRow, 1, ActRow, ActCol)
             Else
                 spr_mNtpcode.Search(spr_mNtpcode.ActiveSheetIndex, txt_SearchCode.Text, False, False, False, False, spr_mNtpcode.ActiveSheet.ActiveRowIndex, 0, XRow, 0, ActRow, ActCol)
             End If
-            If ActRow < 0 Then Exit Sub
             spr_mNtpcode.ActiveSheet.SetActiveCell(ActRow, -1)
             Call spr_mNtpcode.ShowCell(0, 0, spr_mNtpcode.ActiveSheet.ActiveRowIndex, spr_mNtpcode.ActiveSheet.ActiveColumnIndex, FarPoint.Win.Spread.VerticalPosition.Top, FarPoint.Win.Spread.HorizontalPosition.Left)
         End If
@@ -146,8 +145,10 @@ Public Class frmNtpCode
         End If
 
         jcDB = My_SELECT(myCon, query, WSREC.DBDir)
-        spr_mNtpcode.Sheets(0).RowCount = jcDB.Rows.Count
         If jcDB.Rows.Count > 0 Then
+            ' The row count is only reset when rows come back. If nothing matches, the previous
+            ' list stays on screen.
+            spr_mNtpcode.Sheets(0).RowCount = jcDB.Rows.Count
             For i As Integer = 0 To jcDB.Rows.Count - 1
                 spr_mNtpcode.Sheets(0).Cells(i, 0).Value = jcDB.Rows(i).Item("code")
                 spr_mNtpcode.Sheets(0).Cells(i, 1).Value = jcDB.Rows(i).Item("myung")
@@ -238,34 +239,11 @@ Public Class frmNtpCode
             Exit Sub
         End If
 
-        ' Every row is checked before anything is deleted, so a refused save leaves the section as
-        ' it was. Rows whose code cell is blank are skipped without a message.
-        With spr_sNtpcode.Sheets(0)
-            For r As Integer = 0 To .GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data)
-                If .Cells(r, 0).Value <> "" Then
-                    If .Cells(r, 1).Value = "" Then
-                        Msg("시행명칭을 입력하세요!", MessageBoxButtons.OK, 1, "")
-                        .SetActiveCell(r, 1)
-                        spr_sNtpcode.SetViewportTopRow(0, r)
-                        Exit Sub
-                    End If
-                    ' A flagged row must carry a drug or fee code. Unflagged rows may leave it
-                    ' blank.
-                    If .Cells(r, 2).Value = True AndAlso .Cells(r, 3).Value = "" Then
-                        Msg("처방 업그레이드를 위해서는 약수가 코드를 입력해야 합니다.", MessageBoxButtons.OK, 1, "")
-                        .SetActiveCell(r, 3)
-                        spr_sNtpcode.SetViewportTopRow(0, r)
-                        Exit Sub
-                    End If
-                End If
-            Next
-        End With
-
         ' Saving replaces the whole group. Every row of the section is deleted, then the non-blank
         ' grid rows are inserted again, so rows removed from the grid disappear from the table.
         query = " DELETE FROM ntpcode "
         query = query + vbCrLf + " WHERE ntpc_section = '" & SqlText(Trim(txtSection.Text)) & "' "
-        My_EXECUTE(myCon, query, WSREC.DBDir)
+        My_EXECUTE(myCon, query, "")
 
         ' When the grid holds no data, a single row with an empty code and ntpc_dup 1 is written.
         ' This keeps the section listed, because Code_search only excludes an empty ntpc_section,
@@ -276,7 +254,7 @@ Public Class frmNtpCode
             query = query + vbCrLf + " ntpc_etc2, ntpc_etc3, ntpc_etc4, ntpc_etc5 ) "
             query = query + vbCrLf + " VALUES ( "
             query = query + vbCrLf + " '" & SqlText(sec) & "', 1, '" & SqlText(secNm) & "', '', '', '0', '', '', '', '" & SqlText(mUsrR.ID) & "', '', '', '', '', '' ) "
-            My_EXECUTE(myCon, query, WSREC.DBDir)
+            My_EXECUTE(myCon, query, "")
 
             txtSection.Text = ""
             txtSectionMyung.Text = ""
@@ -288,13 +266,32 @@ Public Class frmNtpCode
             Dim kmas As String
             Dim X As Integer = 0
 
+            ' Rows whose code cell is blank are skipped without a message.
             For r As Integer = 0 To .GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data)
 
                 If .Cells(r, 0).Value <> "" Then
 
+                    If .Cells(r, 1).Value = "" Then
+                        Msg("시행명칭을 입력하세요!", MessageBoxButtons.OK, 1, "")
+                        .SetActiveCell(r, 1)
+                        spr_sNtpcode.SetViewportTopRow(0, r)
+                        Exit Sub
+                    End If
                     ' A checked F box is stored as '1' and anything else as '0'. The load query
                     ' maps '1' back to 1 for the checkbox.
                     kmas = IIf(.Cells(r, 2).Value = True, "1", "0")
+
+                    ' A flagged row must carry a drug or fee code. Unflagged rows may leave it
+                    ' blank.
+                    If kmas = "1" Then
+                        If .Cells(r, 3).Value = "" Then
+                            Msg("처방 업그레이드를 위해서는 약수가 코드를 입력해야 합니다.", MessageBoxButtons.OK, 1, "")
+                            .SetActiveCell(r, 3)
+                            spr_sNtpcode.SetViewportTopRow(0, r)
+                            Exit Sub
+                        End If
+
+                    End If
 
                     ' X counts only saved rows, so ntpc_dup stays 1..n in grid order even when
                     ' blank rows sit between them. For example, codes in rows 0, 2 and 3 get dup
@@ -308,7 +305,7 @@ Public Class frmNtpCode
                     ' ntpc_count receives the zero-based index of the last non-empty row, not the
                     ' number of saved rows. With data in rows 0 to 4 it stores 4.
                     query = query + vbCrLf + " '" & SqlText(.Cells(r, 3).Value) & "', '" & SqlText(.Cells(r, 4).Value) & "', " & .GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data) & ", '" & SqlText(mUsrR.ID) & "', '" & SqlText(.Cells(r, 5).Value) & "', ' ', ' ', ' ', ' ' ) "       '약수가코드, 약수가명칭, 건수, 등록자, 용량
-                    My_EXECUTE(myCon, query, WSREC.DBDir)
+                    My_EXECUTE(myCon, query, "")
 
                 End If
 
@@ -355,7 +352,7 @@ Public Class frmNtpCode
 
         query = " DELETE FROM ntpcode "
         query = query + vbCrLf + " WHERE ntpc_section = '" & SqlText(Trim(txtSection.Text)) & "' "
-        My_EXECUTE(myCon, query, WSREC.DBDir)
+        My_EXECUTE(myCon, query, "")
         btn_mCancel_Click(btn_mCancel, Nothing)
         If tabSeek.SelectedTabIndex = 0 Then
             Code_search()
@@ -367,8 +364,6 @@ Public Class frmNtpCode
         ' rows.
         spr_sNtpcode.Sheets(0).RowCount = 0
         spr_sNtpcode.Sheets(0).RowCount = 50
-        txtSection.Text = ""
-        txtSectionMyung.Text = ""
         Call mSearch()
     End Sub
 
@@ -392,7 +387,7 @@ Public Class frmNtpCode
         query = " SELECT jk_kormyung FROM yj "
         query = query & " WHERE ys_code = '" & SqlText(ysCode) & "' "
 
-        jcDB = My_SELECT(myCon, query, WSREC.DBDir)
+        jcDB = My_SELECT(myCon, query, "")
 
         If jcDB.Rows.Count = 0 Then
             seek = False

@@ -14,7 +14,7 @@ Public Class SizeController
     End Sub
 
     Public Sub Save()
-        mySet.Reload()
+
         ' An unlisted form name still writes settings and shows the saved message.
         Select Case form.Name
             Case "frmActing"
@@ -46,7 +46,7 @@ Public Class SizeController
     End Sub
 
     Public Sub Clear()
-        mySet.Reload()
+
         Select Case form.Name
             Case "frmActing"
                 ' Only the stored value is dropped. The open form keeps its current layout, hence

@@ -29,12 +29,22 @@ Partial Public Class WardRecordForm
     End Sub
     Public Sub mNew()
 
-        ' A bound combo that had an item past the first lands on item 0 at the first -1, so each is set twice.
-        For Each c In {com_jinchal, com_Gyungro, com_Bohoja, com_FamilyHis, com_Sanitation, com_Conduct, com_Posture, com_Emotion, com_Friendship,
-                       com_Purpose, com_Delusion, com_Auditory, com_Recognize, com_Actuality, com_Prognosis, com_Protector, com_SkRecognize}
-            c.SelectedIndex = -1
-            c.SelectedIndex = -1
-        Next
+        com_jinchal.SelectedIndex = -1
+        com_Gyungro.SelectedIndex = -1
+        com_FamilyHis.SelectedIndex = -1
+        com_Sanitation.SelectedIndex = -1
+        com_Conduct.SelectedIndex = -1
+        com_Posture.SelectedIndex = -1
+        com_Emotion.SelectedIndex = -1
+        com_Friendship.SelectedIndex = -1
+        com_Purpose.SelectedIndex = -1
+        com_Delusion.SelectedIndex = -1
+        com_Auditory.SelectedIndex = -1
+        com_Recognize.SelectedIndex = -1
+        com_Actuality.SelectedIndex = -1
+        com_Prognosis.SelectedIndex = -1
+        com_Protector.SelectedIndex = -1
+        com_SkRecognize.SelectedIndex = -1
 
         txt_Gyungro.Text = ""
         txt_Bohoja.Text = ""
@@ -133,11 +143,7 @@ Partial Public Class WardRecordForm
     End Sub
 
     Public Sub mSearch()
-        IbwonList()
-    End Sub
 
-    Private Sub RecordDateInput_ValueChanged(sender As Object, e As EventArgs) Handles RecordDateInput.ValueChanged
-        If Created Then mSearch()
     End Sub
 
     Public Sub IbwonList()
@@ -175,8 +181,8 @@ Partial Public Class WardRecordForm
         tSql = tSql & vbLf & "ORDER BY it_bscode ASC, it_chart ASC "
 
         Read_Rs = My_SELECT(myCon, tSql, WSREC.DBDir)
-        spr_IbwonList.Sheets(0).RowCount = 0
         If Read_Rs.Rows.Count > 0 Then
+            spr_IbwonList.Sheets(0).RowCount = 0
             spr_IbwonList.Sheets(0).RowCount = Read_Rs.Rows.Count
             With spr_IbwonList.Sheets(0)
 

@@ -38,9 +38,11 @@ Partial Public Class WardRecordForm
         rs = My_SELECT(modCommon.myCon, strQuery, WSREC.DBDir)
 
         If rs.Rows.Count > 0 Then
-            com_Gyungro.SelectedValue = Trim(rs.Rows(0)("nnh_gyungro") & "")
+            ' The raw column value is assigned here, not a trimmed string as with the later
+            ' combos.
+            com_Gyungro.SelectedValue = rs.Rows(0)("nnh_gyungro")
             txt_Gyungro.Text = Trim(rs.Rows(0)("nnh_gyungrotext") & "")
-            com_Bohoja.SelectedValue = Trim(rs.Rows(0)("nnh_bohoja") & "")
+            com_Bohoja.SelectedValue = rs.Rows(0)("nnh_bohoja")
             txt_Bohoja.Text = Trim(rs.Rows(0)("nnh_bohojatext") & "")
             txt_Occupation.Text = Trim(rs.Rows(0)("nnh_occupation") & "")
             txt_Background.Text = Trim(rs.Rows(0)("nnh_background") & "")
@@ -134,7 +136,9 @@ Partial Public Class WardRecordForm
                 rb_DiathesisMU.Checked = True
             End If
 
-            com_FamilyHis.SelectedValue = Trim(rs.Rows(0)("nnh_familyhis") & "")
+            ' The raw value is assigned here as well. The combos from com_Sanitation on get
+            ' trimmed strings.
+            com_FamilyHis.SelectedValue = rs.Rows(0)("nnh_familyhis")
             txt_FamilyHis.Text = Trim(rs.Rows(0)("nnh_familyhistext") & "")
 
             txt_ForeCharacter.Text = Trim(rs.Rows(0)("nnh_forecharacter") & "")

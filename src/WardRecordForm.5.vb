@@ -25,11 +25,6 @@ Partial Public Class WardRecordForm
         Dim SQL As String
         Dim dt As DataTable
 
-        If Trim(txt_chart.Text) = "" Then
-            Msg("수진자를 선택하세요.")
-            Exit Sub
-        End If
-
         ' Answering No returns before any database call, so nothing is read or written.
         If (Msg(txt_chart.Text + " / " + txt_suName.Text + "님을  저장하시겠습니까?", MessageBoxButtons.YesNo, 1, "") = DialogResult.No) Then
             Exit Sub
@@ -431,13 +426,11 @@ Partial Public Class WardRecordForm
             ' The slash is removed from bscode before it is stored, so "A/B" is saved as "AB". The
             ' jumin, nursesign and etc columns are always written empty on insert.
             My_EXECUTE(myCon, SQL, WSREC.DBDir)
-            txt_chart.Tag = My_SELECT(myCon, "SELECT LAST_INSERT_ID()", WSREC.DBDir).Rows(0)(0)
         End If
 
         ' The confirmation is shown after either branch, so it looks the same for an update and an
         ' insert.
         dt = Nothing
-        IbwonList()
         MsgBox("저장이 완료 되었습니다.!!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "가 람 시 스 템 (주)")
     End Sub
 

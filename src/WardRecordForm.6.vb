@@ -29,7 +29,6 @@ Partial Public Class WardRecordForm
                 SQL = " DELETE FROM nsnh WHERE nnh_auto = '" & Replace(Replace(Trim(txt_chart.Tag), "\", "\\"), "'", "''") & "'"
                 Call My_EXECUTE(myCon, SQL, WSREC.DBDir)
             End If
-            IbwonList()
 
             MsgBox("삭제 되었습니다.!! ", MsgBoxStyle.Information, "가 온 정 보 (주)")
         End If
@@ -205,9 +204,8 @@ Partial Public Class WardRecordForm
         ' column numbers below must match the list layout: 1 chart, 12 record key, 13 doctor,
         ' 14 insurance code, and so on.
         intRow = spr_IbwonList.Sheets(0).ActiveRowIndex
-        mNew()
         txt_chart.Text = spr_IbwonList.Sheets(0).Cells(intRow, 1).Value
-        txt_chart.Tag = spr_IbwonList.Sheets(0).Cells(intRow, 12).Value & ""
+        txt_chart.Tag = spr_IbwonList.Sheets(0).Cells(intRow, 12).Value
         ' A code outside 04 to 09 leaves txt_yuhyung.Text as it was, while the Tag below still
         ' takes the new code.
         Select Case spr_IbwonList.Sheets(0).Cells(intRow, 14).Value

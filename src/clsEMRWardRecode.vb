@@ -271,7 +271,7 @@ Public Class clsEMRWardRecode
             f.CalYmd = CalYmd
         End If
 
-        f.Environment_Setting(onlyList)
+        f.Environment_Setting(False)
         f.Show()
         f = Nothing
     End Sub
@@ -287,7 +287,6 @@ Public Class clsEMRWardRecode
         Dim f As New WardRecordForm
 
         f.CurrentUser = tUsrR
-        If CalYmd <> "" AndAlso SettingsBool.병동_새창당력일자적용 Then f.CalendarDate = CalYmd
 
         f.Environment_Setting()
 
@@ -338,8 +337,10 @@ Public Class clsEMRWardRecode
         modEMRWardRecord.EMRSignAuto = tEMRSignAuto
         modEMRWardRecord.EMRSignFile = tEMRSignFile
 
-        If modCommon.FormActing("frmInsulin", True) = True Then Exit Sub
         Dim tfrmBatchInsulin As New frmInsulin
+        If modCommon.FormActing("frmBatchInsulin") = True Then
+            tfrmBatchInsulin.Close()
+        End If
 
         With tfrmBatchInsulin
             .WRUsrR = tUser
@@ -401,8 +402,10 @@ Public Class clsEMRWardRecode
     End Sub
 
     Public Sub nsStatistics(ByVal wSurec As cspVarSetup.clsVarSetup.SuRec, ByVal tCon As MySqlConnection, Optional ByVal tUser As cspVarSetup.clsVarSetup.userRecord = Nothing, Optional ByVal tappPath As String = "", Optional ByVal Han As Boolean = False, Optional ByVal CalYmd As String = "")
-        If modCommon.FormActing("frmTongNs", True) = True Then Exit Sub
         Dim tfrmTongNs As New frmTongNs
+        If modCommon.FormActing("frmTongNs") = True Then
+            tfrmTongNs.Close()
+        End If
 
         With tfrmTongNs
             .Hanbang = Han

@@ -28,14 +28,12 @@ Partial Public Class frmCatheterMng
     ''' removed between the start and end dates.
     ''' </summary>
     Private Sub ListAllLoad(ByVal gubun As String)
-        If FormLoadChk = False Then Exit Sub
         Dim dt As DataTable, Ymd As String, Index As Integer
         Dim ListYmdS As String, ListYmdE As String
 
         Ymd = dtp_ymd.Value.ToString("yyyyMMdd")
         ListYmdS = dti_Symd.Value.ToString("yyyyMMdd")
         ListYmdE = dti_Eymd.Value.ToString("yyyyMMdd")
-        If gubun = "3" Then Ymd = ListYmdE
 
         Dim sb As New Text.StringBuilder With {.Capacity = 1024}
         '전체
@@ -319,7 +317,6 @@ Partial Public Class frmCatheterMng
 
         dYmd = Microsoft.VisualBasic.Left(Ymd, 6)
         sDir = WSREC.JinryoDir & Saup
-        If Not TableExist(myCon, "", sDir, "jy" & dYmd) Then Return False
 
         SQL = $" SELECT 1 FROM {sDir}.jy{dYmd} WHERE jy_ymd = @Ymd AND jy_chart = @Chart AND jy_yscode = 'M0060' AND jy_dc <> '1' "
         If DpQueryFirst(Of String)(myCon, SQL, New With {.Ymd = Ymd, .Chart = Chart}, "cs2002") <> "" Then
@@ -371,7 +368,7 @@ Partial Public Class frmCatheterMng
         Cmodel.InsertDate = iYmd.ToString("yyyy-MM-dd")
         Cmodel.iTime = iTime
 
-        If iYmd = Nothing Then
+        If Cmodel.InsertDate = "" Then
             Msg("삽입일자를 입력해 주세요!!")
             Exit Sub
         End If
@@ -382,10 +379,6 @@ Partial Public Class frmCatheterMng
 
         If Chart = "" Then
             Msg("환자를 선택하여 저장해주세요!!")
-            Exit Sub
-        End If
-        If auto = 0 AndAlso CatheterlistDataExist(Replace(Cmodel.InsertDate, "-", ""), Chart) Then
-            Msg("같은 삽입일자의 데이터가 이미 있습니다. 리스트에서 선택하여 수정해주세요!!")
             Exit Sub
         End If
         If Not SpecificCodeChk(Replace(Cmodel.InsertDate, "-", ""), Chart) Then

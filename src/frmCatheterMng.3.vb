@@ -99,8 +99,8 @@ Partial Public Class frmCatheterMng
                     CellX(CatheterSheet, i, "나이").Value = TongList(i).Age
                     CellX(CatheterSheet, i, "생년월일").Value = DateDisplay(TongList(i).Birth)
                     CellX(CatheterSheet, i, "진료실").Value = TongList(i).Jinchal
-                    CellX(CatheterSheet, i, "삽입일자").Value = DateDisplay(TongList(i).InsertYmd)
-                    CellX(CatheterSheet, i, "제거일자").Value = DateDisplay(TongList(i).RemoveYmd)
+                    CellX(CatheterSheet, i, "삽입일자").Value = TongList(i).InsertYmd
+                    CellX(CatheterSheet, i, "제거일자").Value = TongList(i).RemoveYmd
                     CellX(CatheterSheet, i, "사용일수").Value = TongList(i).Days
                     CellX(CatheterSheet, i, "총재원일수").Value = TongList(i).TotalDays
 
@@ -108,7 +108,7 @@ Partial Public Class frmCatheterMng
                     CellX(CatheterSheet, i, "사용률").Value = TongList(i).Days / TongList(i).TotalDays
 
                     SumDays += TongList(i).Days
-                    If i = 0 OrElse TongList(i - 1).Chart & TongList(i - 1).IbYmd <> TongList(i).Chart & TongList(i).IbYmd Then SumTotalDays += TongList(i).TotalDays
+                    SumTotalDays += TongList(i).TotalDays
                     .Rows(i).Font = New Font("malgun gothic", 9)
                 Next
 

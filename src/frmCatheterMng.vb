@@ -24,7 +24,6 @@ Partial Public Class frmCatheterMng
     End Property
     Private Cmodel As New CatheterModel
     Private isHandlingInput As Boolean = False
-    Private FormLoadChk As Boolean = False
 
     Sub New()
         InitializeComponent()
@@ -59,7 +58,6 @@ Partial Public Class frmCatheterMng
         Me.txtrTime.Tag = "rTime"
         AddHandler txtiTime.TextChanged, AddressOf textBoxTime_TextChanged
         AddHandler txtrTime.TextChanged, AddressOf textBoxTime_TextChanged
-        FormLoadChk = True
         ListAllLoad("1")
         ListLoad()
 

@@ -530,7 +530,7 @@ Partial Public Class frmCatheterMng
         End If
     End Sub
 
-    Private Sub dti_Symd_TextChanged(sender As Object, e As EventArgs) Handles dti_Symd.TextChanged, dti_Eymd.TextChanged
+    Private Sub dti_Symd_TextChanged(sender As Object, e As EventArgs) Handles dti_Symd.TextChanged
         If chk01.Checked Then
             ListAllLoad("1")
         ElseIf chk02.Checked Then

@@ -38,7 +38,7 @@ Public Class frmTongNs
         MCombox_Bsbase(com_bydong)
         MCombox_Bsbase_sub(com_bydong2, com_bydong.SelectedValue)
 
-        MCombox_Saup(com_saup, lab_saup, Hanbang)
+        MCombox_Saup(com_saup, lab_saup, False)
 
         ' Set last, so the ward box's change handler does not refill the sub-ward box while the
         ' combos are first being filled.
@@ -96,8 +96,9 @@ Public Class frmTongNs
                 stationSql = stationSeek(mBName)
             End If
         Else
-            ' stationSql is pasted as-is between IN ( ), as a quoted, comma-separated list.
-            stationSql = "'" & MySqlHelper.EscapeString(com_bydong2.SelectedValue & "") & "'"
+            ' stationSql is pasted as-is between IN ( ). Both this value and stationSeek's result
+            ' must already be a quoted, comma-separated list.
+            stationSql = com_bydong2.SelectedValue
         End If
 
         ' Dates are fixed-width yyyyMMdd strings, so the text comparisons below order correctly
@@ -125,14 +126,6 @@ Public Class frmTongNs
 
         iDs = My_SELECT(myCon, SqlStr, WSREC.DBDir)
 
-        ' Orders are read from every month table of the period that exists.
-        Dim jyTables As New List(Of String)
-        Dim mon As Date = DateSerial(dt_sYmd.Value.Year, dt_sYmd.Value.Month, 1)
-        Do While Format(mon, "yyyyMM") <= Format(dt_eYmd.Value, "yyyyMM")
-            If TableExists(DBNAME & mJepCode, "jy" & Format(mon, "yyyyMM")) Then jyTables.Add("jy" & Format(mon, "yyyyMM"))
-            mon = mon.AddMonths(1)
-        Loop
-
         If iDs.Rows.Count > 0 Then
 
             For i As Integer = 0 To iDs.Rows.Count - 1
@@ -143,157 +136,158 @@ Public Class frmTongNs
                 ' first row for that chart. That row's name, sex, age and bscode are copied into
                 ' every entry inserted for the patient.
                 If uChart <> mCh Then
-                    For Each JYTABLE As String In jyTables
-                        '투약
+                    '투약
 
-                        ' One row per day and kind, with the day's count summed over its orders.
-                        SqlStr = ""
-                        SqlStr = SqlStr & vbLf & "SELECT  jy_ymd, jy_hcode, jy_mcode, SUM(jy_haesu) AS jy_haesu "
-                        SqlStr = SqlStr & vbLf & "FROM " & JYTABLE
-                        SqlStr = SqlStr & vbLf & "WHERE jy_ymd >= '" & tSdate & "' "
-                        SqlStr = SqlStr & vbLf & "  AND jy_ymd <= '" & tEdate & "' "
-                        SqlStr = SqlStr & vbLf & "  AND jy_weibgu ='1' "
-                        SqlStr = SqlStr & vbLf & "  AND jy_chart ='" & MySqlHelper.EscapeString(mCh) & "' "
-                        ' Only hcode 04 with mcode 10 or 20 is returned, so one of the two branches
-                        ' below always sets mChart and mBigo.
-                        SqlStr = SqlStr & vbLf & "  AND (jy_hcode ='04' AND (jy_mcode ='10' OR jy_mcode ='20')) "
-                        SqlStr = SqlStr & vbLf & "  AND jy_dc ='0' "
-                        SqlStr = SqlStr & vbLf & "GROUP BY jy_ymd, jy_hcode, jy_mcode "
+                    JYTABLE = "jy" & Mid(Trim(iDs.Rows(i).Item("nsd_ymd") & ""), 1, 6)
 
-                        ' The treatment database is the prefix chosen in Environment_Setting followed
-                        ' by the selected business code.
-                        iDs1 = My_SELECT(myCon, SqlStr, DBNAME & mJepCode)
+                    SqlStr = ""
+                    SqlStr = SqlStr & vbLf & "SELECT  jy_ymd, jy_hcode, jy_mcode, jy_haesu "
+                    SqlStr = SqlStr & vbLf & "FROM " & JYTABLE
+                    SqlStr = SqlStr & vbLf & "WHERE jy_ymd >= '" & tSdate & "' "
+                    SqlStr = SqlStr & vbLf & "  AND jy_ymd <= '" & tEdate & "' "
+                    SqlStr = SqlStr & vbLf & "  AND jy_weibgu ='1' "
+                    SqlStr = SqlStr & vbLf & "  AND jy_chart ='" & MySqlHelper.EscapeString(mCh) & "' "
+                    ' Only hcode 04 with mcode 10 or 20 is returned, so one of the two branches
+                    ' below always sets mChart and mBigo.
+                    SqlStr = SqlStr & vbLf & "  AND (jy_hcode ='04' AND (jy_mcode ='10' OR jy_mcode ='20')) "
+                    SqlStr = SqlStr & vbLf & "  AND jy_dc ='0' "
 
-                        If iDs1.Rows.Count > 0 Then
+                    ' The treatment database is the prefix chosen in Environment_Setting followed
+                    ' by the selected business code.
+                    iDs1 = My_SELECT(myCon, SqlStr, DBNAME & mJepCode)
 
-                            For k As Integer = 0 To iDs1.Rows.Count - 1
-                                If Trim(iDs1.Rows(k).Item("Jy_hcode") & "") = "04" And Trim(iDs1.Rows(k).Item("jy_mcode") & "") = "10" Then
-                                    mChart = "J-1"
-                                    mBigo = "주사제 투여 횟수"
-                                ElseIf Trim(iDs1.Rows(k).Item("Jy_hcode") & "") = "04" And Trim(iDs1.Rows(k).Item("jy_mcode") & "") = "20" Then
-                                    mChart = "K-1-a"
-                                    mBigo = "정맥주사에 의한 투약"
-                                End If
+                    If iDs1.Rows.Count > 0 Then
 
-                                ' Looking up an existing non-cancelled entry for the same chart, day
-                                ' and code keeps a repeated search from adding duplicates. When one
-                                ' exists, its count is brought up to date.
-                                SqlStr = ""
-                                SqlStr = SqlStr & vbLf & "SELECT nsd_auto"
-                                SqlStr = SqlStr & vbLf & "FROM nsdrg "
-                                SqlStr = SqlStr & vbLf & "WHERE nsd_chart = '" & MySqlHelper.EscapeString(mCh) & "' "
-                                SqlStr = SqlStr & vbLf & "  AND nsd_ymd = '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_ymd") & "")) & "' "
-                                SqlStr = SqlStr & vbLf & "  AND nsd_code = '" & mChart & "' "
-                                SqlStr = SqlStr & vbLf & "  AND nsd_dc ='0' "
+                        For k As Integer = 0 To iDs1.Rows.Count - 1
+                            If Trim(iDs1.Rows(k).Item("Jy_hcode") & "") = "04" And Trim(iDs1.Rows(k).Item("jy_mcode") & "") = "10" Then
+                                mChart = "J-1"
+                                mBigo = "주사제 투여 횟수"
+                            ElseIf Trim(iDs1.Rows(k).Item("Jy_hcode") & "") = "04" And Trim(iDs1.Rows(k).Item("jy_mcode") & "") = "20" Then
+                                mChart = "K-1-a"
+                                mBigo = "정맥주사에 의한 투약"
+                            End If
 
-                                iDs2 = My_SELECT(myCon, SqlStr, WSREC.DBDir)
+                            ' Looking up an existing non-cancelled entry for the same chart, day
+                            ' and code keeps a repeated search from adding duplicates. When one
+                            ' exists, only the audit columns are touched and its count stays as it
+                            ' was.
+                            SqlStr = ""
+                            SqlStr = SqlStr & vbLf & "SELECT nsd_auto"
+                            SqlStr = SqlStr & vbLf & "FROM nsdrg "
+                            SqlStr = SqlStr & vbLf & "WHERE nsd_chart = '" & MySqlHelper.EscapeString(mCh) & "' "
+                            SqlStr = SqlStr & vbLf & "  AND nsd_ymd = '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_ymd") & "")) & "' "
+                            SqlStr = SqlStr & vbLf & "  AND nsd_code = '" & mChart & "' "
+                            SqlStr = SqlStr & vbLf & "  AND nsd_dc ='0' "
 
-                                If iDs2.Rows.Count > 0 Then
+                            iDs2 = My_SELECT(myCon, SqlStr, WSREC.DBDir)
 
-                                    SqlStr = ""
-                                    SqlStr = SqlStr & vbLf & "UPDATE nsdrg SET "
-                                    ' The timestamp is stored as 14-digit yyyyMMddHHmmss text.
-                                    SqlStr = SqlStr & vbLf & "      nsd_update = DATE_FORMAT(Now(), '%Y%m%d%H%i%s') "
-                                    SqlStr = SqlStr & vbLf & "    , nsd_chk = '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_haesu") & "")) & "' "
-                                    SqlStr = SqlStr & vbLf & "    , nsd_upuser = '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "' "
-                                    SqlStr = SqlStr & vbLf & "    , nsd_comname = '" & MySqlHelper.EscapeString(COMNAME & "") & "' "
-                                    SqlStr = SqlStr & vbLf & "WHERE nsd_auto = " & Trim(iDs2.Rows(0).Item("nsd_auto") & "")
-
-                                    My_EXECUTE(myCon, SqlStr, WSREC.DBDir)
-
-                                Else
-                                    SqlStr = ""
-                                    ' nsd_chk receives jy_haesu, the count that ListLoad sums.
-                                    ' nsd_neyong receives the category text.
-                                    SqlStr = SqlStr & vbLf & "REPLACE INTO nsdrg (  nsd_nsauto, nsd_ymd, nsd_chart, nsd_suname, nsd_sex, nsd_nai, "
-                                    SqlStr = SqlStr & vbLf & " nsd_bscode, nsd_code, nsd_neyong, nsd_chk, nsd_dc, nsd_indate, nsd_inuser, nsd_comname ) VALUES "
-                                    SqlStr = SqlStr & vbLf & " (   0, '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_ymd") & "")) & "', '" & MySqlHelper.EscapeString(mCh) & "', '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_suname") & "")) & "', "
-                                    SqlStr = SqlStr & vbLf & " '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_sex") & "")) & "', '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_nai") & "")) & "',  '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_bscode") & "")) & "', "
-                                    SqlStr = SqlStr & vbLf & " '" & mChart & "', '" & mBigo & "', '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_haesu") & "")) & "', '0', DATE_FORMAT(Now(), '%Y%m%d%H%i%s'), '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "', "
-                                    SqlStr = SqlStr & vbLf & " '" & MySqlHelper.EscapeString(COMNAME & "") & "' ) "
-
-                                    My_EXECUTE(myCon, SqlStr, WSREC.DBDir)
-
-                                End If
-
-                                iDs2 = Nothing
-                            Next
-
-                        End If
-
-                        iDs1 = Nothing
-
-                        '처치
-                        SqlStr = ""
-                        SqlStr = SqlStr & vbLf & "SELECT a.jy_ymd, SUM(a.jy_haesu) AS jy_haesu, GROUP_CONCAT(DISTINCT b.jk_kormyung ORDER BY b.jk_kormyung SEPARATOR ', ') AS jk_kormyung "
-                        SqlStr = SqlStr & vbLf & "FROM " & JYTABLE & " a, " & WSREC.DBDir & ".yj b "
-                        SqlStr = SqlStr & vbLf & "WHERE a.jy_yscode = b.ys_code "
-                        SqlStr = SqlStr & vbLf & "  AND a.jy_ymd >= '" & tSdate & "' "
-                        SqlStr = SqlStr & vbLf & "  AND a.jy_ymd <= '" & tEdate & "' "
-                        SqlStr = SqlStr & vbLf & "  AND a.jy_weibgu ='1' "
-                        SqlStr = SqlStr & vbLf & "  AND a.jy_chart ='" & MySqlHelper.EscapeString(mCh) & "' "
-                        SqlStr = SqlStr & vbLf & "  AND a.jy_hcode ='06' and a.jy_mcode = '11' "
-                        ' Only these rehabilitation item codes become K-2 entries. Other hcode
-                        ' 06/mcode 11 rows are ignored.
-                        SqlStr = SqlStr & vbLf & "  AND b.jk_ycode in ( 'MM102', 'MM103', 'MM105', 'MM047', 'MM048', 'MM111', 'MM112', 'MM113', 'MM114', 'MM120', 'MM131','MM132', 'MM141', 'MM142', 'MM143', 'MM151', 'MM290', 'MM301', 'MM302', 'MX141')  "
-                        SqlStr = SqlStr & vbLf & "  AND a.jy_dc ='0' "
-                        SqlStr = SqlStr & vbLf & "GROUP BY a.jy_ymd "
-
-                        iDs1 = My_SELECT(myCon, SqlStr, DBNAME & mJepCode)
-
-                        If iDs1.Rows.Count > 0 Then
-
-                            For k As Integer = 0 To iDs1.Rows.Count - 1
-                                mChart = "K-2"
-                                mBigo = "전문 재활 치료"
-
-                                ' The treatment name from yj goes into nsd_bigo and appears in the 비고
-                                ' column of the per-patient sheet.
-                                mHaesu = Trim(iDs1.Rows(k).Item("jk_kormyung") & "")
+                            ' Once the first prescription row of a day has inserted an entry,
+                            ' later rows with the same chart, day and code land here. So nsd_chk
+                            ' holds the first row's jy_haesu.
+                            If iDs2.Rows.Count > 0 Then
 
                                 SqlStr = ""
-                                SqlStr = SqlStr & vbLf & "SELECT nsd_auto"
-                                SqlStr = SqlStr & vbLf & " FROM nsdrg "
-                                SqlStr = SqlStr & vbLf & " WHERE nsd_chart = '" & MySqlHelper.EscapeString(mCh) & "' "
-                                SqlStr = SqlStr & vbLf & "   AND nsd_ymd = '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_ymd") & "")) & "' "
-                                SqlStr = SqlStr & vbLf & "   AND nsd_code = '" & mChart & "' "
-                                SqlStr = SqlStr & vbLf & "   AND nsd_dc ='0' "
+                                SqlStr = SqlStr & vbLf & "UPDATE nsdrg SET "
+                                ' The timestamp is stored as 14-digit yyyyMMddHHmmss text.
+                                SqlStr = SqlStr & vbLf & "      nsd_update = DATE_FORMAT(Now(), '%Y%m%d%H%i%s') "
+                                SqlStr = SqlStr & vbLf & "    , nsd_upuser = '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "' "
+                                SqlStr = SqlStr & vbLf & "    , nsd_comname = '" & MySqlHelper.EscapeString(COMNAME & "") & "' "
+                                SqlStr = SqlStr & vbLf & "WHERE nsd_auto = " & Trim(iDs2.Rows(0).Item("nsd_auto") & "")
 
-                                iDs2 = My_SELECT(myCon, SqlStr, WSREC.DBDir)
+                                My_EXECUTE(myCon, SqlStr, WSREC.DBDir)
 
-                                If iDs2.Rows.Count > 0 Then
+                            Else
+                                SqlStr = ""
+                                ' nsd_chk receives jy_haesu, the count that ListLoad sums.
+                                ' nsd_neyong receives the category text.
+                                SqlStr = SqlStr & vbLf & "REPLACE INTO nsdrg (  nsd_nsauto, nsd_ymd, nsd_chart, nsd_suname, nsd_sex, nsd_nai, "
+                                SqlStr = SqlStr & vbLf & " nsd_bscode, nsd_code, nsd_neyong, nsd_chk,  nsd_indate, nsd_inuser, nsd_comname ) VALUES "
+                                SqlStr = SqlStr & vbLf & " (   0, '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_ymd") & "")) & "', '" & MySqlHelper.EscapeString(mCh) & "', '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_suname") & "")) & "', "
+                                SqlStr = SqlStr & vbLf & " '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_sex") & "")) & "', '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_nai") & "")) & "',  '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_bscode") & "")) & "', "
+                                SqlStr = SqlStr & vbLf & " '" & mChart & "', '" & mBigo & "', '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_haesu") & "")) & "', DATE_FORMAT(Now(), '%Y%m%d%H%i%s'), '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "', "
+                                SqlStr = SqlStr & vbLf & " '" & MySqlHelper.EscapeString(COMNAME & "") & "' ) "
 
-                                    SqlStr = ""
-                                    SqlStr = SqlStr & vbLf & "UPDATE nsdrg SET "
-                                    SqlStr = SqlStr & vbLf & "      nsd_update = DATE_FORMAT(Now(), '%Y%m%d%H%i%s') "
-                                    SqlStr = SqlStr & vbLf & "    , nsd_chk = '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_haesu") & "")) & "' "
-                                    SqlStr = SqlStr & vbLf & "    , nsd_bigo = '" & MySqlHelper.EscapeString(mHaesu) & "' "
-                                    SqlStr = SqlStr & vbLf & "    , nsd_upuser = '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "' "
-                                    SqlStr = SqlStr & vbLf & "    , nsd_comname = '" & MySqlHelper.EscapeString(COMNAME & "") & "' "
-                                    SqlStr = SqlStr & vbLf & "WHERE nsd_auto = " & Trim(iDs2.Rows(0).Item("nsd_auto") & "")
+                                My_EXECUTE(myCon, SqlStr, WSREC.DBDir)
 
-                                    My_EXECUTE(myCon, SqlStr, WSREC.DBDir)
+                            End If
 
-                                Else
-                                    SqlStr = ""
-                                    SqlStr = SqlStr & vbLf & "REPLACE INTO nsdrg (  nsd_nsauto, nsd_ymd, nsd_chart, nsd_suname, nsd_sex, nsd_nai, "
-                                    SqlStr = SqlStr & vbLf & " nsd_bscode, nsd_code, nsd_neyong, nsd_chk, nsd_bigo, nsd_dc, nsd_indate, nsd_inuser, nsd_comname ) VALUES "
-                                    SqlStr = SqlStr & vbLf & " (   0, '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_ymd") & "")) & "', '" & MySqlHelper.EscapeString(mCh) & "', '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_suname") & "")) & "', "
-                                    SqlStr = SqlStr & vbLf & " '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_sex") & "")) & "', '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_nai") & "")) & "', '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_bscode") & "")) & "', "
-                                    SqlStr = SqlStr & vbLf & " '" & mChart & "', '" & mBigo & "', '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_haesu") & "")) & "', '" & MySqlHelper.EscapeString(mHaesu) & "', '0', "
-                                    SqlStr = SqlStr & vbLf & " DATE_FORMAT(Now(), '%Y%m%d%H%i%s'), '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "', '" & MySqlHelper.EscapeString(COMNAME & "") & "' ) "
+                            iDs2 = Nothing
+                        Next
 
-                                    My_EXECUTE(myCon, SqlStr, WSREC.DBDir)
+                    End If
 
-                                End If
+                    iDs1 = Nothing
 
-                                iDs2 = Nothing
-                            Next
+                    '처치
+                    SqlStr = ""
+                    SqlStr = SqlStr & vbLf & "SELECT a.jy_ymd,  a.jy_hcode, a.jy_mcode, a.jy_haesu, b.jk_ycode, b.jk_kormyung "
+                    ' JYTABLE is built from the first six characters (yyyyMM) of that first row's
+                    ' nsd_ymd. Treatments are therefore read from that one month's table, still
+                    ' limited to the tSdate–tEdate range.
+                    SqlStr = SqlStr & vbLf & "FROM " & JYTABLE & " a, cs2002.yj b "
+                    SqlStr = SqlStr & vbLf & "WHERE a.jy_yscode = b.ys_code "
+                    SqlStr = SqlStr & vbLf & "  AND a.jy_ymd >= '" & tSdate & "' "
+                    SqlStr = SqlStr & vbLf & "  AND a.jy_ymd <= '" & tEdate & "' "
+                    SqlStr = SqlStr & vbLf & "  AND a.jy_weibgu ='1' "
+                    SqlStr = SqlStr & vbLf & "  AND a.jy_chart ='" & MySqlHelper.EscapeString(mCh) & "' "
+                    SqlStr = SqlStr & vbLf & "  AND a.jy_hcode ='06' and a.jy_mcode = '11' "
+                    ' Only these rehabilitation item codes become K-2 entries. Other hcode
+                    ' 06/mcode 11 rows are ignored.
+                    SqlStr = SqlStr & vbLf & "  AND b.jk_ycode in ( 'MM102', 'MM103', 'MM105', 'MM047', 'MM048', 'MM111', 'MM112', 'MM113', 'MM114', 'MM120', 'MM131','MM132', 'MM141', 'MM142', 'MM143', 'MM151', 'MM290', 'MM301', 'MM302', 'MX141')  "
+                    SqlStr = SqlStr & vbLf & "  AND a.jy_dc ='0' "
 
-                        End If
+                    iDs1 = My_SELECT(myCon, SqlStr, DBNAME & mJepCode)
 
-                        iDs1 = Nothing
-                    Next
+                    If iDs1.Rows.Count > 0 Then
+
+                        For k As Integer = 0 To iDs1.Rows.Count - 1
+                            mChart = "K-2"
+                            mBigo = "전문 재활 치료"
+
+                            ' The treatment name from yj goes into nsd_bigo and appears in the 비고
+                            ' column of the per-patient sheet.
+                            mHaesu = Trim(iDs1.Rows(k).Item("jk_kormyung") & "")
+
+                            SqlStr = ""
+                            SqlStr = SqlStr & vbLf & "SELECT nsd_auto"
+                            SqlStr = SqlStr & vbLf & " FROM nsdrg "
+                            SqlStr = SqlStr & vbLf & " WHERE nsd_chart = '" & MySqlHelper.EscapeString(mCh) & "' "
+                            SqlStr = SqlStr & vbLf & "   AND nsd_ymd = '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_ymd") & "")) & "' "
+                            SqlStr = SqlStr & vbLf & "   AND nsd_code = '" & mChart & "' "
+                            SqlStr = SqlStr & vbLf & "   AND nsd_dc ='0' "
+
+                            iDs2 = My_SELECT(myCon, SqlStr, WSREC.DBDir)
+
+                            If iDs2.Rows.Count > 0 Then
+
+                                SqlStr = ""
+                                SqlStr = SqlStr & vbLf & "UPDATE nsdrg SET "
+                                SqlStr = SqlStr & vbLf & "      nsd_update = DATE_FORMAT(Now(), '%Y%m%d%H%i%s') "
+                                SqlStr = SqlStr & vbLf & "    , nsd_upuser = '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "' "
+                                SqlStr = SqlStr & vbLf & "    , nsd_comname = '" & MySqlHelper.EscapeString(COMNAME & "") & "' "
+                                SqlStr = SqlStr & vbLf & "WHERE nsd_auto = " & Trim(iDs2.Rows(0).Item("nsd_auto") & "")
+
+                                My_EXECUTE(myCon, SqlStr, WSREC.DBDir)
+
+                            Else
+                                SqlStr = ""
+                                SqlStr = SqlStr & vbLf & "REPLACE INTO nsdrg (  nsd_nsauto, nsd_ymd, nsd_chart, nsd_suname, nsd_sex, nsd_nai, "
+                                SqlStr = SqlStr & vbLf & " nsd_bscode, nsd_code, nsd_neyong, nsd_chk, nsd_bigo, nsd_indate, nsd_inuser, nsd_comname ) VALUES "
+                                SqlStr = SqlStr & vbLf & " (   0, '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_ymd") & "")) & "', '" & MySqlHelper.EscapeString(mCh) & "', '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_suname") & "")) & "', "
+                                SqlStr = SqlStr & vbLf & " '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_sex") & "")) & "', '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_nai") & "")) & "', '" & MySqlHelper.EscapeString(Trim(iDs.Rows(i).Item("nsd_bscode") & "")) & "', "
+                                SqlStr = SqlStr & vbLf & " '" & mChart & "', '" & mBigo & "', '" & MySqlHelper.EscapeString(Trim(iDs1.Rows(k).Item("jy_haesu") & "")) & "', '" & MySqlHelper.EscapeString(mHaesu) & "', "
+                                SqlStr = SqlStr & vbLf & " DATE_FORMAT(Now(), '%Y%m%d%H%i%s'), '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "', '" & MySqlHelper.EscapeString(COMNAME & "") & "' ) "
+
+                                My_EXECUTE(myCon, SqlStr, WSREC.DBDir)
+
+                            End If
+
+                            iDs2 = Nothing
+                        Next
+
+                    End If
+
+                    iDs1 = Nothing
                 End If
 
                 uChart = mCh
@@ -368,7 +362,8 @@ Public Class frmTongNs
 
         iDs = My_SELECT(myCon, SqlStr, WSREC.DBDir)
 
-        spr_List.Sheets(vSheet).RowCount = 0
+        ' RowCount is only set when rows are found. With no rows, the sheet keeps its earlier
+        ' rows, and those rows also pass the print check.
         If iDs.Rows.Count > 0 Then
 
             spr_List.Sheets(vSheet).RowCount = iDs.Rows.Count
@@ -569,8 +564,6 @@ Public Class frmTongNs
         dlg.PrinterSettings = PrintSetting
 
         If dlg.ShowDialog = System.Windows.Forms.DialogResult.OK Then         ' If user clicked print
-            PrintSetting = dlg.PrinterSettings
-            spr_List.ActiveSheet.PrintInfo.Printer = PrintSetting.PrinterName
             spr_List.SafePrint(spr_List, spr_List.ActiveSheetIndex)    ' Call the document's print method
             Msg("출력이 완료되었습니다.", MessageBoxButtons.OK, 1, "")
         Else

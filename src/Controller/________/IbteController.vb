@@ -75,9 +75,6 @@ Public Class IbteController
 
         Dim ins As InsModel = view.GetInsModel
         IbteStorage.Save(ins)
-        Dim rec As IbteModel = view.CurrentRecord
-        rec.ins = InsData.GetModel("*", $"AND ins_itauto = {rec.it.auto}")
-        view.CurrentRecord = rec
 
         Msg("저장되었습니다.", MessageBoxButtons.OK, MsgIcon.Information, "")
 
