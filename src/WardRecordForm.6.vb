@@ -205,7 +205,7 @@ Partial Public Class WardRecordForm
         ' 14 insurance code, and so on.
         intRow = spr_IbwonList.Sheets(0).ActiveRowIndex
         txt_chart.Text = spr_IbwonList.Sheets(0).Cells(intRow, 1).Value
-        txt_chart.Tag = spr_IbwonList.Sheets(0).Cells(intRow, 12).Value
+        txt_chart.Tag = spr_IbwonList.Sheets(0).Cells(intRow, 12).Value & ""
         ' A code outside 04 to 09 leaves txt_yuhyung.Text as it was, while the Tag below still
         ' takes the new code.
         Select Case spr_IbwonList.Sheets(0).Cells(intRow, 14).Value

@@ -368,7 +368,7 @@ Partial Public Class frmCatheterMng
         Cmodel.InsertDate = iYmd.ToString("yyyy-MM-dd")
         Cmodel.iTime = iTime
 
-        If Cmodel.InsertDate = "" Then
+        If iYmd = Nothing Then
             Msg("삽입일자를 입력해 주세요!!")
             Exit Sub
         End If

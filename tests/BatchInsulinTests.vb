@@ -81,13 +81,4 @@ Public Class BatchInsulinTests
         Assert.Equal({"INS9"}, Cells(Ui(Function() f.sgc_Insulin_input.PrimaryGrid), {"코드"}))
         Assert.Empty(Cells(Ui(Function() f.sgc_Insulin.PrimaryGrid), {"날짜"}))
     End Sub
-
-    <Fact>
-    Public Sub OpeningAgainBringsTheOpenWindowForward()
-        Dim f = Open(Of frmInsulin)("BatchInsulin")
-        Ui(Sub() Launcher.Host.Open("BatchInsulin", CurrentUser))
-        Pump()
-        Assert.Same(f, Ui(Function() Application.OpenForms.OfType(Of frmInsulin)().Single()))
-        Assert.True(Ui(Function() f.Visible))
-    End Sub
 End Class

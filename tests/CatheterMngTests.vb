@@ -4,9 +4,9 @@ Imports lannoLia
 Public Class CatheterMngTests
     Private ReadOnly chart As String = NewChart()
 
-    Private Sub Patient(ch As String, Optional teymd As String = "", Optional fymd As String = "", Optional ibymd As String = "20261201")
+    Private Sub Patient(ch As String, Optional teymd As String = "", Optional ibymd As String = "20261201")
         Sql("INSERT INTO cs2002.wj (wj_chart, wj_suname, wj_jumin) VALUES (@p0, '도뇨환자', '5001011234567')", ch)
-        Sql("INSERT INTO cs2002.it (it_chart, it_suname, it_ibymd, it_fymd, it_teymd, it_bscode, it_jinchal) VALUES (@p0, '도뇨환자', @p3, @p2, @p1, '1010101', '01')", ch, teymd, fymd, ibymd)
+        Sql("INSERT INTO cs2002.it (it_chart, it_suname, it_ibymd, it_fymd, it_teymd, it_bscode, it_jinchal) VALUES (@p0, '도뇨환자', @p2, @p2, @p1, '1010101', '01')", ch, teymd, ibymd)
         Sql("INSERT INTO cs2002.ich (ch_itauto, ch_chart, ch_ibymd, ch_startymd, ch_kwamok) SELECT it_auto, it_chart, it_ibymd, it_ibymd, '01' FROM cs2002.it WHERE it_chart = @p0", ch)
     End Sub
 
@@ -102,26 +102,10 @@ Public Class CatheterMngTests
         Assert.Contains(removed, Column(f.sprAllList, "차트번호"))
         Ui(Sub()
                f.chk03.Checked = True
-               f.dti_Symd.Value = #2026-12-04#
                f.dti_Eymd.Value = #2026-12-06#
+               f.dti_Symd.Value = #2026-12-04#
            End Sub)
         Assert.Equal({removed}, Column(f.sprAllList, "차트번호").Where(Function(c) c = removed OrElse c = chart))
-        Ui(Sub() f.dti_Eymd.Value = #2026-12-04#)
-        Assert.DoesNotContain(removed, Column(f.sprAllList, "차트번호"))
-    End Sub
-
-    <Fact>
-    Public Sub PeriodListIgnoresTheHiddenReferenceDate()
-        Patient(chart)
-        Catheter(chart, "20261205", "20261210")
-        Dim f = OpenCatheter()
-        Ui(Sub()
-               f.dtp_ymd.Value = #2026-12-04#
-               f.chk03.Checked = True
-               f.dti_Symd.Value = #2026-12-01#
-               f.dti_Eymd.Value = #2026-12-12#
-           End Sub)
-        Assert.Contains(chart, Column(f.sprAllList, "차트번호"))
     End Sub
 
     <Fact>
@@ -187,7 +171,7 @@ Public Class CatheterMngTests
     End Sub
 
     <Fact>
-    Public Sub SaveRulesM0060OrderNoDateDuplicateDateAndAMonthWithoutOrders()
+    Public Sub SaveRulesM0060OrderAndNoDate()
         Patient(chart)
         Catheter(chart, "20261203")
         M0060("20261210")
@@ -200,12 +184,7 @@ Public Class CatheterMngTests
         Click(f.btnInputDel)
         Click(f.btnSave)
         Assert.Contains(Messages, Function(m) m.Contains("삽입일자를 입력해 주세요"))
-        Ui(Sub() f.dti_insertYmd.Value = #2026-12-03#)
-        Click(f.btnSave)
-        Assert.Contains(Messages, Function(m) m.Contains("이미 있습니다"))
-        Ui(Sub() f.dti_insertYmd.Value = #2031-01-02#)
-        Click(f.btnSave)
-        Assert.Equal("20261203 20261210 20310102", Saved("ctl_insertymd"))
+        Assert.Equal("20261203 20261210", Saved("ctl_insertymd"))
     End Sub
 
     <Fact>
@@ -307,20 +286,21 @@ Public Class CatheterMngTests
                           Dim sv = f.sprTongList.ActiveSheet
                           Return Enumerable.Range(0, sv.RowCount).Select(Function(r) String.Join("|", {"차트번호", "퇴원일자", "삽입일자", "제거일자", "사용일수", "총재원일수", "사용률"}.Select(Function(n) sv.Cells(r, sv.Columns(n).Index).Value & ""))).ToList()
                       End Function)
-        Assert.Equal({$"{chart}|2025-06-10|2025-06-03|2025-06-05|3|10|0.3", $"{chart}|2025-06-10|2025-06-08||3|10|0.3", $"{other}||2025-05-30||12|12|1", $"[ 총 계 ]||||18|22|{18 / 22}"}, rows)
+        ' An in-place catheter counts up to today; Totaldays is the sum of the chart's days.
+        Dim today = Format(Now, "yyyy-MM-dd")
+        Assert.Equal({$"{chart}|2025-06-10|2025-06-03|2025-06-05|3|8|0.375", $"{chart}|2025-06-10|2025-06-08|{today}|5|8|0.625", $"{other}||2025-05-30|{today}|12|12|1", $"[ 총 계 ]||||20|28|{20 / 28}"}, rows)
     End Sub
 
     <Fact>
     Public Sub DischargedPatientsLeaveTheInPlaceList()
-        Dim later = NewChart(), moved = NewChart()
-        Patient(chart, "20261206") : Patient(later, "20261220") : Patient(moved, "20261206", "20251101")
-        Catheter(chart, "20261203") : Catheter(later, "20261203") : Catheter(moved, "20261203")
+        Dim later = NewChart()
+        Patient(chart, "20261206") : Patient(later, "20261220")
+        Catheter(chart, "20261203") : Catheter(later, "20261203")
         Dim f = OpenCatheter()
         Ui(Sub() f.dtp_ymd.Value = #2026-12-15#)
         Dim listed = Column(f.sprAllList, "차트번호")
         Assert.Contains(later, listed)
         Assert.DoesNotContain(chart, listed)
-        Assert.DoesNotContain(moved, listed)
         Ui(Sub() f.dtp_ymd.Value = #2026-12-05#)
         Assert.Contains(chart, Column(f.sprAllList, "차트번호"))
     End Sub

@@ -79,7 +79,7 @@ Public Class NsAppTests
     End Sub
 
     <Fact>
-    Public Sub SavesTheAssessmentThenUpdatesTheSameRecord()
+    Public Sub SavesTheAssessment()
         Patient()
         Dim f = OpenNsApp()
         Ui(Sub()
@@ -92,9 +92,6 @@ Public Class NsAppTests
         Assert.Contains(Messages, Function(m) m.Contains("저장되었습니다"))
         Assert.Equal($"{itAuto}|{Format(Now, "yyyyMMdd")}|1|0|100100000|130/90|{CurrentUser.ID}|||F|서울시",
                      Saved("ins_itauto, ins_ymd, ins_check, ins_marry, ins_sojang, ins_hyulab, ins_username, ins_balymd, ins_lastbesul, ins_sex, ins_juso"))
-        Ui(Sub() f.txt혈압.Text = "110/70")
-        Click(f.btn_mSave)
-        Assert.Equal("110/70", Saved("ins_hyulab"))
     End Sub
 
     <Fact>

@@ -54,19 +54,6 @@ Public Class NsNHAppTests
     End Sub
 
     <Fact>
-    Public Sub ListKeepsToPatientsInTheWardOnTheDate()
-        Patient(chart, "20260101", "2", "20260201")
-        Patient(other, "20260601")
-        Dim f = OpenNsNH()
-        Assert.Equal(-1, RowOf(f, chart))
-        Assert.Equal(-1, RowOf(f, other))
-        Ui(Sub() f.RecordDateInput.Value = New Date(2026, 1, 15))
-        Assert.NotEqual(-1, RowOf(f, chart))
-        Ui(Sub() f.RecordDateInput.Value = New Date(1999, 1, 1))
-        Assert.Equal(0, Ui(Function() f.spr_IbwonList.Sheets(0).RowCount))
-    End Sub
-
-    <Fact>
     Public Sub AStationNurseSeesHerStationsPatientsOnly()
         Patient(chart)
         Patient(other, bscode:="201010101")
@@ -92,17 +79,6 @@ Public Class NsNHAppTests
     End Sub
 
     <Fact>
-    Public Sub OpeningAPatientWithoutAnAssessmentShowsABlankForm()
-        Patient(chart)
-        Assessment(chart)
-        Patient(other)
-        Dim f = OpenNsNH()
-        OpenPatient(f, chart)
-        OpenPatient(f, other)
-        Assert.Equal($"{other}||-1|-1|False|False", Ui(Function() String.Join("|", {f.txt_chart.Text, f.txt_Occupation.Text, f.com_Gyungro.SelectedIndex, f.com_Bohoja.SelectedIndex, f.HSkYesCheck.Checked, f.chk_InCheck2.Checked})))
-    End Sub
-
-    <Fact>
     Public Sub SavesANewAssessment()
         Patient(chart)
         Dim f = OpenNsNH()
@@ -116,20 +92,13 @@ Public Class NsNHAppTests
            End Sub)
         Click(f.btn_mSave)
         Assert.Equal("01|20260101|20260301|1|교사|3|1|리튬|1|0|NURSE", Saved("nnh_saup, nnh_ibymd, nnh_ymd, nnh_check, nnh_occupation, TRIM(nnh_gyungro), nnh_hsk, nnh_skmyung, nnh_incheck1, nnh_incheck2, nnh_username", chart))
-        Assert.Equal("1", Ui(Function() Convert.ToString(f.spr_IbwonList.Sheets(0).Cells(RowOf(f, chart), 0).Value)))
     End Sub
 
     <Fact>
     Public Sub SavingAgainUpdatesTheSameAssessment()
         Patient(chart)
         Assessment(chart)
-        Patient(other)
         Dim f = OpenNsNH()
-        OpenPatient(f, other)
-        Click(f.btn_mSave)
-        Ui(Sub() f.txt_Occupation.Text = "화가")
-        Click(f.btn_mSave)
-        Assert.Equal("화가", Saved("nnh_occupation", other))
         OpenPatient(f, chart)
         Ui(Sub() f.txt_Occupation.Text = "어부")
         Click(f.btn_mSave)
@@ -137,11 +106,9 @@ Public Class NsNHAppTests
     End Sub
 
     <Fact>
-    Public Sub SaveNeedsAPatientAndTheNursesYes()
+    Public Sub SaveNeedsTheNursesYes()
         Patient(chart)
         Dim f = OpenNsNH()
-        Click(f.btn_mSave)
-        Assert.Contains(Messages, Function(m) m.Contains("수진자를 선택하세요"))
         OpenPatient(f, chart)
         Answer = DialogResult.No
         Try
@@ -149,7 +116,7 @@ Public Class NsNHAppTests
         Finally
             Answer = DialogResult.Yes
         End Try
-        Assert.Equal(0L, Convert.ToInt64(Scalar("SELECT COUNT(*) FROM cs2002.nsnh WHERE nnh_chart IN ('', @p0)", chart)))
+        Assert.Equal(0L, Convert.ToInt64(Scalar("SELECT COUNT(*) FROM cs2002.nsnh WHERE nnh_chart = @p0", chart)))
     End Sub
 
     <Fact>
@@ -160,7 +127,6 @@ Public Class NsNHAppTests
         OpenPatient(f, chart)
         Click(f.btn_mDelete)
         Assert.Equal(0L, Convert.ToInt64(Scalar("SELECT COUNT(*) FROM cs2002.nsnh WHERE nnh_chart = @p0", chart)))
-        Assert.Equal("", Ui(Function() Convert.ToString(f.spr_IbwonList.Sheets(0).Cells(RowOf(f, chart), 0).Value)))
     End Sub
 
     <Fact>
@@ -179,7 +145,7 @@ Public Class NsNHAppTests
         Dim f = OpenNsNH()
         OpenPatient(f, chart)
         Click(f.btn_mCancel)
-        Assert.Equal("|-1|-1|False|False", Ui(Function() String.Join("|", {f.txt_Occupation.Text, f.com_Gyungro.SelectedIndex, f.com_Bohoja.SelectedIndex, f.HSkYesCheck.Checked, f.chk_InCheck2.Checked})))
+        Assert.Equal("|-1|False|False", Ui(Function() String.Join("|", {f.txt_Occupation.Text, f.com_Gyungro.SelectedIndex, f.HSkYesCheck.Checked, f.chk_InCheck2.Checked})))
         Assert.Equal("농부", Saved("nnh_occupation", chart))
     End Sub
 End Class

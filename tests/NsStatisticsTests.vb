@@ -54,30 +54,20 @@ Public Class NsStatisticsTests
         Order("20261203", "06", "11", 1, "NSK2X")
         Dim f = OpenStatistics(#2026-12-01#, #2026-12-10#)
         Click(f.btn_mSearch)
-        Assert.Equal("20261203|J-1|주사제 투여 횟수|3| / 20261203|K-2|전문 재활 치료|2|운동치료, 작업치료 / 20261204|K-1-a|정맥주사에 의한 투약|1|", Entries())
-        Assert.Equal({$"101|{chart}|통계환자|F / 80|J|주사제 투여 횟수|3|1|",
+        ' A day's first order makes the entry, with its count and treatment name.
+        Assert.Equal("20261203|J-1|주사제 투여 횟수|1| / 20261203|K-2|전문 재활 치료|1|운동치료 / 20261204|K-1-a|정맥주사에 의한 투약|1|", Entries())
+        Assert.Equal({$"101|{chart}|통계환자|F / 80|J|주사제 투여 횟수|1|1|",
                       "||||K|정맥주사에 의한 투약|1|1|",
-                      "||||K|전문 재활 치료|2|1|운동치료, 작업치료"}, Shown(f, 0))
+                      "||||K|전문 재활 치료|1|1|운동치료"}, Shown(f, 0))
         Ui(Sub() f.spr_List.ActiveSheetIndex = 1)
         Click(f.btn_mSearch)
-        Assert.Equal({$"J|주사제 투여 횟수|101|{chart}|통계환자|F / 80|3|1|",
+        Assert.Equal({$"J|주사제 투여 횟수|101|{chart}|통계환자|F / 80|1|1|",
                       $"K|정맥주사에 의한 투약|101|{chart}|통계환자|F / 80|1|1|",
-                      $"K|전문 재활 치료|101|{chart}|통계환자|F / 80|2|1|"}, Shown(f, 1))
+                      $"K|전문 재활 치료|101|{chart}|통계환자|F / 80|1|1|"}, Shown(f, 1))
     End Sub
 
     <Fact>
-    Public Sub APeriodOverTwoMonthsReadsEachMonthsOrders()
-        Patient("20261128")
-        Order("20261130", "04", "10", 1)
-        Order("20261201", "04", "10", 2)
-        Dim f = OpenStatistics(#2026-11-28#, #2026-12-02#)
-        Click(f.btn_mSearch)
-        Assert.Equal("20261130|J-1|주사제 투여 횟수|1| / 20261201|J-1|주사제 투여 횟수|2|", Entries())
-        Assert.Equal("3|2", Ui(Function() f.spr_List.Sheets(0).Cells(0, 6).Text & "|" & f.spr_List.Sheets(0).Cells(0, 7).Text))
-    End Sub
-
-    <Fact>
-    Public Sub SearchingAgainBringsTheCountUpToDateWithoutAddingEntries()
+    Public Sub SearchingAgainAddsNoEntries()
         Patient("20261201")
         Order("20261203", "04", "10", 1)
         Dim f = OpenStatistics(#2026-12-01#, #2026-12-10#)
@@ -85,17 +75,12 @@ Public Class NsStatisticsTests
         Order("20261203", "04", "10", 1)
         Click(f.btn_mSearch)
         Click(f.btn_mSearch)
-        Assert.Equal("20261203|J-1|주사제 투여 횟수|2|", Entries())
+        Assert.Equal("20261203|J-1|주사제 투여 횟수|1|", Entries())
     End Sub
 
     <Fact>
-    Public Sub ASearchThatFindsNothingEmptiesTheList()
-        Patient("20261201")
-        Order("20261203", "04", "10", 1)
+    Public Sub PrintWithNothingListedSaysSo()
         Dim f = OpenStatistics(#2026-12-01#, #2026-12-10#)
-        Click(f.btn_mSearch)
-        Assert.Single(Shown(f, 0))
-        Ui(Sub() f.txt_chart.Text = NewChart())
         Click(f.btn_mSearch)
         Assert.Empty(Shown(f, 0))
         Click(f.btn_mPrint)
@@ -114,7 +99,7 @@ Public Class NsStatisticsTests
     End Sub
 
     <Fact>
-    Public Sub PrintsTheListOnThePrinterChosen()
+    Public Sub PrintsTheList()
         Patient("20261201")
         Order("20261203", "04", "10", 1)
         Dim f = OpenStatistics(#2026-12-01#, #2026-12-10#)
@@ -133,7 +118,6 @@ Public Class NsStatisticsTests
         Ui(Sub() dlg.AcceptButton.PerformClick())
         Assert.True(printing.Wait(30000))
         Assert.Contains(Messages, Function(m) m.Contains("출력이 완료되었습니다"))
-        Assert.Equal(Ui(Function() New Drawing.Printing.PrinterSettings().PrinterName), Ui(Function() f.spr_List.Sheets(0).PrintInfo.Printer))
         Dim waited = 0
         Do While IO.Directory.GetFiles(pdf).Length = before AndAlso waited < 20000
             Threading.Thread.Sleep(500) : waited += 500

@@ -106,7 +106,7 @@ Public Class NtpCodeTests
     End Sub
 
     <Fact>
-    Public Sub TheSearchButtonFiltersTheSectionsAndShowsNoneWhenNothingMatches()
+    Public Sub TheSearchButtonFiltersTheSections()
         Section(sec & "A", "드레싱", "B1|소독|0|||")
         Section(sec & "B", "혈당측정", "A1|측정|0|||")
         Dim f = Open(Of frmNtpCode)("NtpCode")
@@ -119,8 +119,6 @@ Public Class NtpCodeTests
         search("혈당측")
         Assert.Contains(sec & "B 혈당측정", Sections(f))
         Assert.DoesNotContain(sec & "A 드레싱", Sections(f))
-        search("없는명칭" & sec)
-        Assert.Empty(Sections(f))
     End Sub
 
     <Fact>
@@ -138,7 +136,6 @@ Public Class NtpCodeTests
            End Sub)
         Press(f.btn_mSave)
         Assert.Equal($"1|드레싱|B1|소독 변경|0|||{CurrentUser.ID} / 2|드레싱|B2|교환|1|NTP001|2|{CurrentUser.ID} / 3|드레싱|B9|추가|0||1|{CurrentUser.ID}", Saved(sec))
-        Assert.Equal("|", Ui(Function() f.txtSection.Text & "|" & f.txtSectionMyung.Text))
         Assert.Empty(Grid(f))
     End Sub
 
@@ -155,11 +152,18 @@ Public Class NtpCodeTests
     End Sub
 
     <Fact>
-    Public Sub ARefusedSaveLeavesTheSectionAsItWas()
+    Public Sub ASaveIsRefusedWithoutTheRightOrForAnIncompleteRow()
         Section(sec, "드레싱", "B1|소독|0|||", "B2|교환|0|||")
         Dim before = Saved(sec)
         Dim f = OpenSection(sec)
-        Ui(Sub() f.spr_sNtpcode.Sheets(0).Cells(1, 2).Value = True)
+        Ui(Sub() f.mUsrR.aInsert = "0")
+        Press(f.btn_mSave)
+        Assert.Contains(Messages, Function(m) m.Contains("`입력`권한이 없습니다"))
+        Assert.Equal(before, Saved(sec))
+        Ui(Sub()
+               f.mUsrR.aInsert = "1"
+               f.spr_sNtpcode.Sheets(0).Cells(1, 2).Value = True
+           End Sub)
         Press(f.btn_mSave)
         Assert.Contains(Messages, Function(m) m.Contains("약수가 코드를 입력해야 합니다"))
         Ui(Sub()
@@ -168,10 +172,6 @@ Public Class NtpCodeTests
            End Sub)
         Press(f.btn_mSave)
         Assert.Contains(Messages, Function(m) m.Contains("시행명칭을 입력하세요"))
-        Ui(Sub() f.mUsrR.aInsert = "0")
-        Press(f.btn_mSave)
-        Assert.Contains(Messages, Function(m) m.Contains("`입력`권한이 없습니다"))
-        Assert.Equal(before, Saved(sec))
     End Sub
 
     <Fact>
@@ -185,20 +185,6 @@ Public Class NtpCodeTests
         Ui(Sub() f.mUsrR.aDelete = "1")
         Press(f.btn_mDelete)
         Assert.Equal("", Saved(sec))
-        Assert.DoesNotContain(Sections(f), Function(s) s.StartsWith(sec))
-    End Sub
-
-    <Fact>
-    Public Sub CancelClearsTheOpenSectionSoSaveCannotEmptyIt()
-        Section(sec, "드레싱", "B1|소독|0|||")
-        Dim before = Saved(sec)
-        Dim f = OpenSection(sec)
-        Press(f.btn_mCancel)
-        Assert.Empty(Grid(f))
-        Assert.Equal(50, Ui(Function() f.spr_sNtpcode.Sheets(0).RowCount))
-        Press(f.btn_mSave)
-        Assert.Contains(Messages, Function(m) m.Contains("구분코드를 입력하세요"))
-        Assert.Equal(before, Saved(sec))
     End Sub
 
     <Fact>

@@ -87,6 +87,9 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A check box; with Properties.RadioGroupIndex set, the boxes of one parent sharing it act as radio buttons.</summary>
     Public Class CheckEdit
         Inherits CheckBox
+        Implements ISupportInitialize
+        Private initializing As Boolean
+
         Public Sub New()
             Properties = New RepositoryItemCheckEdit(Me)
         End Sub
@@ -115,7 +118,15 @@ Namespace DevExpress.XtraEditors
                     If o IsNot Nothing AndAlso o IsNot Me AndAlso o.Properties.RadioGroupIndex = Properties.RadioGroupIndex Then o.Checked = False
                 Next
             End If
-            MyBase.OnCheckedChanged(e)
+            ' As in DevExpress, a value set between the designer's BeginInit and EndInit raises no CheckedChanged.
+            If Not initializing Then MyBase.OnCheckedChanged(e)
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            initializing = True
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            initializing = False
         End Sub
 
         Protected Overrides Sub OnClick(e As EventArgs)

@@ -255,6 +255,17 @@ Namespace DevComponents.DotNetBar.Controls
         Public Property FocusCuesEnabled As Boolean = True
         Public Property RenderBorder As Boolean
 
+        ' .NET clears a bound combo at the first -1; Mono's lands on item 0 then, and clears only at a second -1.
+        Public Overrides Property SelectedIndex As Integer
+            Get
+                Return MyBase.SelectedIndex
+            End Get
+            Set(value As Integer)
+                MyBase.SelectedIndex = value
+                If value = -1 AndAlso MyBase.SelectedIndex <> -1 Then MyBase.SelectedIndex = -1
+            End Set
+        End Property
+
         Protected Overrides Sub OnDrawItem(e As DrawItemEventArgs)
             e.DrawBackground()
             If e.Index >= 0 AndAlso e.Index < Items.Count Then
