@@ -405,6 +405,7 @@ Public Class clsEMRWardRecode
         Dim tfrmTongNs As New frmTongNs
         If modCommon.FormActing("frmTongNs") = True Then
             tfrmTongNs.Close()
+            Exit Sub
         End If
 
         With tfrmTongNs

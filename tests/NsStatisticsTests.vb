@@ -99,6 +99,14 @@ Public Class NsStatisticsTests
     End Sub
 
     <Fact>
+    Public Sub OpeningAgainKeepsTheOpenWindow()
+        Dim f = Open(Of frmTongNs)("nsStatistics")
+        Ui(Sub() Launcher.Host.Open("nsStatistics", CurrentUser))
+        Pump()
+        Assert.Same(f, Ui(Function() Application.OpenForms.OfType(Of frmTongNs)().Single()))
+    End Sub
+
+    <Fact>
     Public Sub PrintsTheList()
         Patient("20261201")
         Order("20261203", "04", "10", 1)
