@@ -172,12 +172,17 @@ Partial Public Class frmActing
     End Function
 
     ''' <summary>
-    ''' The drug-class filter for jy_yscode IN (...): ys_yakgu 1 = narcotic, 2 = psychotropic.
+    ''' The drug-class filter for jy_yscode IN (...): ys_yakgu 1 = narcotic, 2 = psychotropic (the
+    ''' choices of cmbHyang). The caller splices the text into its query, so the class is a literal.
     ''' </summary>
     Private Function GetHyangSql() As String
         Dim yakgu As String = csCombo.SelectedValue(cmbHyang)
-        If yakgu = "" Then Return ""
-        Return "SELECT ys_code FROM " & WSREC.DBDir & "." & If(Hanbang, "hys", "ys") & " WHERE ys_yakgu = '" & MySqlHelper.EscapeString(yakgu) & "'"
+        Dim ysTable As String = WSREC.DBDir & "." & If(Hanbang, "hys", "ys")
+        Select Case yakgu
+            Case "1" : Return "SELECT ys_code FROM " & ysTable & " WHERE ys_yakgu = '1'"
+            Case "2" : Return "SELECT ys_code FROM " & ysTable & " WHERE ys_yakgu = '2'"
+        End Select
+        Return ""
     End Function
 
     ''' <summary>
@@ -195,8 +200,8 @@ Partial Public Class frmActing
             Dim tbl As String = "jy" & Format(d, "yyyyMM")
             If TableExists(DBName, tbl) Then
                 Dim dt As DataTable = My_SELECT(myCon, "SELECT DISTINCT jy_yscode FROM " & tbl &
-                    " WHERE jy_saup = '" & MySqlHelper.EscapeString(Saup & "") & "' AND jy_ymd >= '" & sYmd & "' AND jy_ymd <= '" & eYmd & "'" &
-                    " AND jy_tewonyak = '1' AND jy_yscode <> '' AND jy_dc <> '1'", DBName)
+                    " WHERE jy_saup = @Saup AND jy_ymd >= @sYmd AND jy_ymd <= @eYmd" &
+                    " AND jy_tewonyak = '1' AND jy_yscode <> '' AND jy_dc <> '1'", DBName, New With {.Saup = Saup & "", sYmd, eYmd})
                 For Each r As DataRow In dt.Rows
                     If Not codes.Contains(Trim(r(0) & "")) Then codes.Add(Trim(r(0) & ""))
                 Next

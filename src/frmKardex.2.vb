@@ -139,32 +139,39 @@ Partial Public Class frmKardex
     Private Sub ibwonList()
         Dim Ymd As String = Format(dtiYmd.Value, "yyyyMMdd")
         Dim bse As String = ""
+        Dim Ward As String = "", Station As String = ""
         If com_bydong2.SelectedValue IsNot Nothing AndAlso com_bydong2.SelectedValue <> "00" Then
-            bse = "'" & MySqlHelper.EscapeString(com_bydong2.SelectedValue) & "'"
+            Ward = com_bydong2.SelectedValue
+            bse = "@Ward"
         ElseIf com_bydong.SelectedValue IsNot Nothing AndAlso com_bydong.SelectedValue <> "00" Then
-            bse = stationSeek(com_bydong.SelectedValue)
+            ' The station's wards (bsbase index 2), or the station code itself when it has none, as stationSeek gives them.
+            Station = Trim(com_bydong.SelectedValue)
+            If Station <> "" AndAlso Station <> "00" Then
+                bse = "SELECT bsb_ward FROM bsbase WHERE bsb_index = '2' AND bsb_station = @Station " &
+                      "UNION SELECT @Station FROM DUAL WHERE NOT EXISTS (SELECT 1 FROM bsbase WHERE bsb_index = '2' AND bsb_station = @Station)"
+            End If
         End If
 
-        Dim Sql As String = String.Format("
+        Dim Sql As String = "
 SELECT * FROM (
 SELECT it_chart, it_ibymd, it_teymd, it_suname, it_sex, it_birthday, ch_saup, ch_yuhyung,
-       IFNULL((SELECT bsh_bscode FROM bsh WHERE bsh_chart = it_chart AND bsh_ibymd = it_ibymd AND bsh_ymd <= '{0}' AND bsh_dc <> '1'
+       IFNULL((SELECT bsh_bscode FROM bsh WHERE bsh_chart = it_chart AND bsh_ibymd = it_ibymd AND bsh_ymd <= @Ymd AND bsh_dc <> '1'
                ORDER BY bsh_ymd DESC LIMIT 1), it_bscode) bscode,
-       IFNULL((SELECT bsh_jinchal FROM bsh WHERE bsh_chart = it_chart AND bsh_ibymd = it_ibymd AND bsh_ymd <= '{0}' AND bsh_dc <> '1'
+       IFNULL((SELECT bsh_jinchal FROM bsh WHERE bsh_chart = it_chart AND bsh_ibymd = it_ibymd AND bsh_ymd <= @Ymd AND bsh_dc <> '1'
                ORDER BY bsh_ymd DESC LIMIT 1), it_jinchal) jinchal
 FROM it, ich
 WHERE it_chart = ch_chart
 AND it_ibymd = ch_ibymd
 AND it_dc <> '1'
 AND ch_dc <> '1'
-AND it_ibymd <= '{0}'
-AND ch_startymd <= '{0}'
-AND ( ch_endymd = '' OR ch_endymd >= '{0}' )
-GROUP BY it_chart, it_ibymd ) x ", Ymd)
+AND it_ibymd <= @Ymd
+AND ch_startymd <= @Ymd
+AND ( ch_endymd = '' OR ch_endymd >= @Ymd )
+GROUP BY it_chart, it_ibymd ) x "
         If bse <> "" Then Sql &= " WHERE LEFT(bscode, 3) IN ( " & bse & " ) "
         Sql &= " ORDER BY bscode ASC, it_chart ASC "
 
-        Dim dt As DataTable = My_SELECT(myCon, Sql, WSREC.DBDir)
+        Dim dt As DataTable = My_SELECT(myCon, Sql, WSREC.DBDir, New With {Ymd, Ward, Station})
 
         With sprIb.Sheets(0)
             .RowCount = 0
@@ -267,20 +274,20 @@ GROUP BY it_chart, it_ibymd ) x ", Ymd)
         InfoSet("입원일자") = Format(Val(kR.Ibymd), "0000-00-00")
         InfoSet("HD") = CStr(DateDiff(DateInterval.Day, getDate(kR.Ibymd, Date.Today), getDate(kR.Ymd, Date.Today)) + 1)
 
-        Dim Sql As String = " SELECT wj_tel, wj_juso FROM wj WHERE wj_chart = '" & MySqlHelper.EscapeString(kR.Chart) & "' "
-        Dim dt As DataTable = My_SELECT(myCon, Sql, WSREC.DBDir)
+        Dim Sql As String = " SELECT wj_tel, wj_juso FROM wj WHERE wj_chart = @Chart "
+        Dim dt As DataTable = My_SELECT(myCon, Sql, WSREC.DBDir, New With {kR.Chart})
         If dt.Rows.Count > 0 Then
             InfoSet("전화번호") = Trim(dt.Rows(0)("wj_tel") & "")
             InfoSet("주소") = Trim(dt.Rows(0)("wj_juso") & "")
         End If
 
         Sql = " SELECT po_ymd, po_memo FROM po "
-        Sql += " WHERE po_chart = '" & MySqlHelper.EscapeString(kR.Chart) & "' "
-        Sql += " AND po_ibymd = '" & MySqlHelper.EscapeString(kR.Ibymd) & "' "
-        Sql += " AND po_ymd <= '" & MySqlHelper.EscapeString(kR.Ymd) & "' "
+        Sql += " WHERE po_chart = @Chart "
+        Sql += " AND po_ibymd = @Ibymd "
+        Sql += " AND po_ymd <= @Ymd "
         Sql += " AND po_dc <> '1' "
         Sql += " ORDER BY po_ymd DESC, po_auto DESC LIMIT 1 "
-        dt = My_SELECT(myCon, Sql, WSREC.DBDir)
+        dt = My_SELECT(myCon, Sql, WSREC.DBDir, New With {kR.Chart, kR.Ibymd, kR.Ymd})
         If dt.Rows.Count > 0 Then
             Dim poYmd As String = Trim(dt.Rows(0)("po_ymd") & "")
             InfoSet("수술일자") = Format(Val(poYmd), "0000-00-00")
@@ -296,11 +303,11 @@ GROUP BY it_chart, it_ibymd ) x ", Ymd)
         Dim Sql As String = " SELECT kar_ymd, kar_ibymd, kar_shift, kar_bigo, kar_bigo2, kar_rtf, kar_rtf2, kar_history, "
         Sql += " IFNULL(user_name, kar_username) username "
         Sql += " FROM kardex LEFT OUTER JOIN member ON user_id = kar_username "
-        Sql += " WHERE kar_chart = '" & MySqlHelper.EscapeString(kR.Chart) & "' "
-        Sql += " AND kar_ibymd = '" & MySqlHelper.EscapeString(kR.Ibymd) & "' "
-        Sql += " AND kar_ymd <= '" & MySqlHelper.EscapeString(kR.Ymd) & "' "
+        Sql += " WHERE kar_chart = @Chart "
+        Sql += " AND kar_ibymd = @Ibymd "
+        Sql += " AND kar_ymd <= @Ymd "
         Sql += " ORDER BY kar_ymd DESC, kar_shift DESC "
-        Dim dt As DataTable = My_SELECT(myCon, Sql, WSREC.DBDir)
+        Dim dt As DataTable = My_SELECT(myCon, Sql, WSREC.DBDir, New With {kR.Chart, kR.Ibymd, kR.Ymd})
 
         Dim list As New List(Of KardexModel)
         For Each dRow As DataRow In dt.Rows

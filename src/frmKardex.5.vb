@@ -316,12 +316,12 @@ Partial Public Class frmKardex
     End Sub
     Private Function KardexExist(Saup As String, Chart As String, Ibymd As String, Ymd As String) As Boolean
         Dim Sql As String = " SELECT kar_auto FROM kardex "
-        Sql += " WHERE kar_saup = '" & MySqlHelper.EscapeString(Saup & "") & "' "
-        Sql += " AND kar_chart = '" & MySqlHelper.EscapeString(Chart & "") & "' "
-        Sql += " AND kar_ibymd = '" & MySqlHelper.EscapeString(Ibymd & "") & "' "
-        Sql += " AND kar_ymd = '" & MySqlHelper.EscapeString(Ymd & "") & "' "
+        Sql += " WHERE kar_saup = @Saup "
+        Sql += " AND kar_chart = @Chart "
+        Sql += " AND kar_ibymd = @Ibymd "
+        Sql += " AND kar_ymd = @Ymd "
         Sql += " LIMIT 1 "
-        Return My_SELECT(myCon, Sql, WSREC.DBDir).Rows.Count > 0
+        Return My_SELECT(myCon, Sql, WSREC.DBDir, New With {.Saup = Saup & "", .Chart = Chart & "", .Ibymd = Ibymd & "", .Ymd = Ymd & ""}).Rows.Count > 0
     End Function
 
     Private Function KardexSave() As Boolean
@@ -340,12 +340,12 @@ Partial Public Class frmKardex
         Dim history As String = RTrim(txtHistory.Text)
         Dim inDate As String = Format(Now, "yyyyMMddHHmmss")
 
-        Dim where As String = " WHERE kar_saup = '" & MySqlHelper.EscapeString(kR.Saup & "") & "' "
-        where += " AND kar_chart = '" & MySqlHelper.EscapeString(kR.Chart) & "' "
-        where += " AND kar_ibymd = '" & MySqlHelper.EscapeString(kR.Ibymd) & "' "
-        where += " AND kar_ymd = '" & Ymd & "' "
-        where += " AND kar_shift = '" & MySqlHelper.EscapeString(nShift) & "' "
-        Dim dt As DataTable = My_SELECT(myCon, " SELECT kar_auto FROM kardex " & where, WSREC.DBDir)
+        Dim where As String = " WHERE kar_saup = @Saup "
+        where += " AND kar_chart = @Chart "
+        where += " AND kar_ibymd = @Ibymd "
+        where += " AND kar_ymd = @Ymd "
+        where += " AND kar_shift = @nShift "
+        Dim dt As DataTable = My_SELECT(myCon, " SELECT kar_auto FROM kardex " & where, WSREC.DBDir, New With {.Saup = kR.Saup & "", kR.Chart, kR.Ibymd, Ymd, nShift})
 
         If dt.Rows.Count = 0 AndAlso bigo = "" AndAlso bigo2 = "" AndAlso history = "" AndAlso
            InfoSet("수술일자") & "|" & InfoSet("수술명") = poLoaded Then
@@ -355,36 +355,27 @@ Partial Public Class frmKardex
 
         Return Transaction(myCon, Function()
                                       Dim Sql As String
+                                      Dim karAuto As Long = 0
                                       If dt.Rows.Count > 0 Then
-                                          Dim karAuto As Long = dt.Rows(0)("kar_auto")
+                                          karAuto = dt.Rows(0)("kar_auto")
                                           KardexLogInsert(karAuto)
                                           Sql = " UPDATE kardex SET "
-                                          Sql += " kar_bigo = '" & MySqlHelper.EscapeString(bigo) & "', "
-                                          Sql += " kar_bigo2 = '" & MySqlHelper.EscapeString(bigo2) & "', "
-                                          Sql += " kar_rtf = '" & MySqlHelper.EscapeString(rtf) & "', "
-                                          Sql += " kar_rtf2 = '" & MySqlHelper.EscapeString(rtf2) & "', "
-                                          Sql += " kar_history = '" & MySqlHelper.EscapeString(history) & "', "
-                                          Sql += " kar_username = '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "', "
-                                          Sql += " kar_indate = '" & inDate & "' "
-                                          Sql += " WHERE kar_auto = " & karAuto
+                                          Sql += " kar_bigo = @bigo, "
+                                          Sql += " kar_bigo2 = @bigo2, "
+                                          Sql += " kar_rtf = @rtf, "
+                                          Sql += " kar_rtf2 = @rtf2, "
+                                          Sql += " kar_history = @history, "
+                                          Sql += " kar_username = @UserID, "
+                                          Sql += " kar_indate = @inDate "
+                                          Sql += " WHERE kar_auto = @karAuto"
                                       Else
                                           Sql = " INSERT INTO kardex (kar_saup, kar_chart, kar_ibymd, kar_ymd, kar_shift, kar_bigo, kar_bigo2, "
                                           Sql += " kar_rtf, kar_rtf2, kar_history, kar_username, kar_dc, kar_indate) VALUES ( "
-                                          Sql += " '" & MySqlHelper.EscapeString(kR.Saup & "") & "', "
-                                          Sql += " '" & MySqlHelper.EscapeString(kR.Chart) & "', "
-                                          Sql += " '" & MySqlHelper.EscapeString(kR.Ibymd) & "', "
-                                          Sql += " '" & Ymd & "', "
-                                          Sql += " '" & MySqlHelper.EscapeString(nShift) & "', "
-                                          Sql += " '" & MySqlHelper.EscapeString(bigo) & "', "
-                                          Sql += " '" & MySqlHelper.EscapeString(bigo2) & "', "
-                                          Sql += " '" & MySqlHelper.EscapeString(rtf) & "', "
-                                          Sql += " '" & MySqlHelper.EscapeString(rtf2) & "', "
-                                          Sql += " '" & MySqlHelper.EscapeString(history) & "', "
-                                          Sql += " '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "', '', "
-                                          Sql += " '" & inDate & "' ) "
+                                          Sql += " @Saup, @Chart, @Ibymd, @Ymd, @nShift, @bigo, @bigo2, @rtf, @rtf2, @history, @UserID, '', @inDate ) "
                                       End If
                                       If bigo <> "" OrElse bigo2 <> "" OrElse history <> "" OrElse dt.Rows.Count > 0 Then
-                                          My_EXECUTE(myCon, Sql, WSREC.DBDir)
+                                          My_EXECUTE(myCon, Sql, WSREC.DBDir, param:=New With {.Saup = kR.Saup & "", kR.Chart, kR.Ibymd, Ymd, nShift,
+                                              bigo, bigo2, rtf, rtf2, history, .UserID = mUsrR.ID & "", inDate, karAuto})
                                       End If
                                       PoSave(kR)
                                       Return True
@@ -408,13 +399,13 @@ Partial Public Class frmKardex
     ''' Copies a kardex row into kardexlog before it is changed or deleted; dc "1" marks a deletion.
     ''' </summary>
     Private Sub KardexLogInsert(karAuto As Long, Optional dc As String = "")
-        Dim logIndex As Long = Val(My_SELECT(myCon, " SELECT COUNT(*) FROM kardexlog WHERE kar_auto = " & karAuto, WSREC.DBDir).Rows(0)(0) & "") + 1
+        Dim logIndex As Long = Val(My_SELECT(myCon, " SELECT COUNT(*) FROM kardexlog WHERE kar_auto = @karAuto", WSREC.DBDir, New With {karAuto}).Rows(0)(0) & "") + 1
         Dim Sql As String = " INSERT INTO kardexlog (kar_saup, kar_chart, kar_ibymd, kar_ymd, kar_auto, kar_bigo, kar_bigo2, kar_rtf, kar_rtf2, kar_history, "
         Sql += " kar_shift, kar_username, kar_dc, kar_indate, kar_logdate, kar_logindex) "
         Sql += " SELECT kar_saup, kar_chart, kar_ibymd, kar_ymd, kar_auto, kar_bigo, kar_bigo2, kar_rtf, kar_rtf2, kar_history, "
-        Sql += " kar_shift, '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "', '" & dc & "', kar_indate, '" & Format(Now, "yyyyMMddHHmmss") & "', " & logIndex
-        Sql += " FROM kardex WHERE kar_auto = " & karAuto
-        My_EXECUTE(myCon, Sql, WSREC.DBDir)
+        Sql += " kar_shift, @UserID, @dc, kar_indate, @logDate, @logIndex "
+        Sql += " FROM kardex WHERE kar_auto = @karAuto "
+        My_EXECUTE(myCon, Sql, WSREC.DBDir, param:=New With {.UserID = mUsrR.ID & "", .dc = dc & "", .logDate = Format(Now, "yyyyMMddHHmmss"), logIndex, karAuto})
     End Sub
 
     ''' <summary>
@@ -425,17 +416,14 @@ Partial Public Class frmKardex
         If InfoSet("수술일자") & "|" & poMemo = poLoaded Then Exit Sub
         Dim poYmd As String = Replace(Replace(InfoSet("수술일자"), "-", ""), ".", "")
 
-        Dim where As String = " WHERE po_chart = '" & MySqlHelper.EscapeString(kR.Chart) & "' "
-        where += " AND po_ibymd = '" & MySqlHelper.EscapeString(kR.Ibymd) & "' AND po_dc <> '1' "
-        My_EXECUTE(myCon, " UPDATE po SET po_dc = '1' " & where, WSREC.DBDir)
+        Dim where As String = " WHERE po_chart = @Chart "
+        where += " AND po_ibymd = @Ibymd AND po_dc <> '1' "
+        My_EXECUTE(myCon, " UPDATE po SET po_dc = '1' " & where, WSREC.DBDir, param:=New With {kR.Chart, kR.Ibymd})
         If poYmd = "" AndAlso poMemo = "" Then Exit Sub
 
         Dim Sql As String = " INSERT INTO po (po_saup, po_chart, po_ibymd, po_ymd, po_memo, po_username, po_dc, po_indate) VALUES ( "
-        Sql += " '" & MySqlHelper.EscapeString(kR.Saup & "") & "', '" & MySqlHelper.EscapeString(kR.Chart) & "', "
-        Sql += " '" & MySqlHelper.EscapeString(kR.Ibymd) & "', '" & MySqlHelper.EscapeString(poYmd) & "', "
-        Sql += " '" & MySqlHelper.EscapeString(poMemo) & "', '" & MySqlHelper.EscapeString(mUsrR.ID & "") & "', '', "
-        Sql += " '" & Format(Now, "yyyyMMddHHmmss") & "' ) "
-        My_EXECUTE(myCon, Sql, WSREC.DBDir)
+        Sql += " @Saup, @Chart, @Ibymd, @poYmd, @poMemo, @UserID, '', @inDate ) "
+        My_EXECUTE(myCon, Sql, WSREC.DBDir, param:=New With {.Saup = kR.Saup & "", kR.Chart, kR.Ibymd, poYmd, poMemo, .UserID = mUsrR.ID & "", .inDate = Format(Now, "yyyyMMddHHmmss")})
     End Sub
 
     ''' <summary>
@@ -444,11 +432,11 @@ Partial Public Class frmKardex
     Private Sub KardexDelete(Ymd As String, Ibymd As String, Optional nShift As String = "")
         If Trim(_kardexRecord.Chart) = "" OrElse Trim(Ymd) = "" Then Exit Sub
 
-        Dim where As String = " WHERE kar_chart = '" & MySqlHelper.EscapeString(_kardexRecord.Chart) & "' "
-        where += " AND kar_ibymd = '" & MySqlHelper.EscapeString(Ibymd & "") & "' "
-        where += " AND kar_ymd = '" & MySqlHelper.EscapeString(Ymd) & "' "
-        If Trim(nShift) <> "" Then where += " AND kar_shift = '" & MySqlHelper.EscapeString(nShift) & "' "
-        Dim dt As DataTable = My_SELECT(myCon, " SELECT kar_auto FROM kardex " & where, WSREC.DBDir)
+        Dim where As String = " WHERE kar_chart = @Chart "
+        where += " AND kar_ibymd = @Ibymd "
+        where += " AND kar_ymd = @Ymd "
+        If Trim(nShift) <> "" Then where += " AND kar_shift = @nShift "
+        Dim dt As DataTable = My_SELECT(myCon, " SELECT kar_auto FROM kardex " & where, WSREC.DBDir, New With {_kardexRecord.Chart, .Ibymd = Ibymd & "", Ymd, nShift})
         If dt.Rows.Count = 0 Then
             Msg("삭제할 비고가 없습니다.", MessageBoxButtons.OK, 1, "")
             Exit Sub
@@ -459,7 +447,7 @@ Partial Public Class frmKardex
         Transaction(myCon, Sub()
                                For Each dRow As DataRow In dt.Rows
                                    KardexLogInsert(dRow("kar_auto"), "1")
-                                   My_EXECUTE(myCon, " DELETE FROM kardex WHERE kar_auto = " & dRow("kar_auto"), WSREC.DBDir)
+                                   My_EXECUTE(myCon, " DELETE FROM kardex WHERE kar_auto = @karAuto", WSREC.DBDir, param:=New With {.karAuto = dRow("kar_auto")})
                                Next
                            End Sub)
 

@@ -106,7 +106,7 @@ Partial Public Class frmMixPrint
                 Dim lines = LabelHead(New MixPrintRecord With {.Ymd = c.Ymd, .Chart = c.Chart, .Suname = c.Suname, .Sex = c.Sex, .Age = c.Age, .bsCode = c.bsCode})
                 lines.Add($"{c.Myung}  {c.ilto}x{c.Haesu} {c.Yongbup}")
                 If Not PrintLabel(CStr(c.Auto), lines, 1) Then Exit For
-                My_EXECUTE(myCon, $"UPDATE jy{Strings.Left(c.Ymd, 6)} SET jy_lilto = 2 WHERE jy_auto = {c.Auto}", DBNAME & saup)
+                My_EXECUTE(myCon, $"UPDATE jy{Strings.Left(c.Ymd, 6)} SET jy_lilto = 2 WHERE jy_auto = @Auto", DBNAME & saup, param:=New With {c.Auto})
                 done = True
             Next
         End With

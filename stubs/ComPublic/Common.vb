@@ -52,13 +52,14 @@ Namespace ComPublic
             Return Replace(Replace(v & "", "\", "\\"), "'", "''")
         End Function
 
-        Friend Function Sel(sql As String, Optional db As String = Nothing) As DataTable
-            Return My_SELECT(myCon, sql, If(db, WSREC.DBDir))
+        ' param: the values of @Name in sql (New With {.chart = …}).
+        Friend Function Sel(sql As String, Optional db As String = Nothing, Optional param As Object = Nothing) As DataTable
+            Return My_SELECT(myCon, sql, If(db, WSREC.DBDir), param)
         End Function
 
-        Friend Function Exec(sql As String, Optional db As String = Nothing) As Long
+        Friend Function Exec(sql As String, Optional db As String = Nothing, Optional param As Object = Nothing) As Long
             Dim id As Long = 0
-            My_EXECUTE(myCon, sql, If(db, WSREC.DBDir), id)
+            My_EXECUTE(myCon, sql, If(db, WSREC.DBDir), id, param)
             Return id
         End Function
 

@@ -33,7 +33,7 @@ Namespace ComPublic
         End Sub
 
         Public Sub InsulinFormDisplay(chart As String, ymd As String, ibymd As String)
-            Dim dt = Sel($"SELECT it_suname, it_sex FROM it WHERE it_chart = '{Q(chart)}' AND it_ibymd = '{Q(ibymd)}' LIMIT 1")
+            Dim dt = Sel("SELECT it_suname, it_sex FROM it WHERE it_chart = @chart AND it_ibymd = @ibymd LIMIT 1", param:=New With {.chart = chart & "", .ibymd = ibymd & ""})
             Using f As New frmInsulinData
                 f.FirstSetting(cspModCommon.modCommon.SignedUser, "", chart, ymd, If(dt.Rows.Count > 0, dt.Rows(0)(0) & "", ""), "", "", ibymd, "", "",
                                If(dt.Rows.Count > 0, dt.Rows(0)(1) & "", ""), 0, "", "")

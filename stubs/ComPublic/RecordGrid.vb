@@ -2,6 +2,7 @@
 ' the grid the hosted record screens share. It lists one table's rows for a patient and
 ' date range, saves new and edited rows, soft-deletes selected ones and prints the list.
 Imports System.Drawing.Printing
+Imports cspModCommon.modCommon
 
 Namespace ComPublic
     Public Class RecordGrid
@@ -70,10 +71,10 @@ Namespace ComPublic
             Clear()
             If p Is Nothing OrElse p.Chart = "" Then Return
             Dim cols = String.Join(", ", Fields.Select(Function(f) Col(f(0))))
-            Dim sql = $"SELECT {Col("auto")}, {cols} FROM {Table} WHERE {Col("chart")} = '{Q(p.Chart)}' " &
-                      $"AND {Col("ymd")} BETWEEN '{Q(fromYmd)}' AND '{Q(toYmd)}' AND {Col("dc")} <> '1' {ExtraWhere} " &
+            Dim sql = $"SELECT {Col("auto")}, {cols} FROM {Table} WHERE {Col("chart")} = @chart " &
+                      $"AND {Col("ymd")} BETWEEN @fromYmd AND @toYmd AND {Col("dc")} <> '1' {ExtraWhere} " &
                       $"ORDER BY {Col("ymd")}" & If(Fields.Any(Function(f) f(0) = "time"), $", {Col("time")}", "") & $", {Col("auto")}"
-            Dim dt = Sel(sql, Db)
+            Dim dt = Sel(sql, Db, New With {.chart = p.Chart, .fromYmd = fromYmd & "", .toYmd = toYmd & ""})
             loading = True
             For Each r As DataRow In dt.Rows
                 Dim vals = Fields.Select(Function(f) CObj(r(Col(f(0))) & "")).ToArray()
@@ -99,10 +100,10 @@ Namespace ComPublic
                 Dim tg = TryCast(row.Tag, Object())
                 If tg Is Nothing Then
                     If vals.All(Function(v) v = "") Then Continue For
-                    Dim names As New List(Of String), values As New List(Of String)
+                    Dim names As New List(Of String), values As New List(Of String), prm As New Dictionary(Of String, Object)
                     Dim add = Sub(c As String, v As String)
                                   If names.Contains(Col(c)) Then Return
-                                  names.Add(Col(c)) : values.Add("'" & Q(v) & "'")
+                                  names.Add(Col(c)) : values.Add("@" & c) : prm(c) = v & ""
                               End Sub
                     For i = 0 To Fields.Count - 1
                         If Not ReadOnlyFields.Contains(Fields(i)(0)) Then add(Fields(i)(0), vals(i))
@@ -112,21 +113,22 @@ Namespace ComPublic
                     add("suname", p.Suname) : add("yuhyung", p.Yuhyung) : add("jinchal", p.Jinchal)
                     add("bscode", p.bsCode) : add("username", p.UserID) : add("dc", "0")
                     names.Add(Col("indate")) : values.Add(NowSql)
-                    Dim id = Exec($"INSERT INTO {Table} ({String.Join(", ", names)}) VALUES ({String.Join(", ", values)})", Db)
+                    Dim id = DpQueryFirst(Of Long)(myCon, $"INSERT INTO {Table} ({String.Join(", ", names)}) VALUES ({String.Join(", ", values)}); SELECT LAST_INSERT_ID()", prm, Db)
                     row.Tag = New Object() {id, vals}
                     n += 1
                 Else
                     Dim old = CType(tg(1), Object())
-                    Dim sets As New List(Of String)
+                    Dim sets As New List(Of String), prm As New Dictionary(Of String, Object)
                     For i = 0 To Fields.Count - 1
                         If Not ReadOnlyFields.Contains(Fields(i)(0)) AndAlso vals(i) <> Trim(old(i) & "") Then
-                            sets.Add($"{Col(Fields(i)(0))} = '{Q(vals(i))}'")
+                            sets.Add($"{Col(Fields(i)(0))} = @{Fields(i)(0)}") : prm(Fields(i)(0)) = vals(i)
                         End If
                     Next
                     If sets.Count = 0 Then Continue For
-                    If Audit Then sets.Add($"{Col("upuser")} = '{Q(p.UserID)}'")
+                    If Audit Then sets.Add($"{Col("upuser")} = @upuser") : prm("upuser") = p.UserID
                     If Audit Then sets.Add($"{Col("update")} = {NowSql}")
-                    Exec($"UPDATE {Table} SET {String.Join(", ", sets)} WHERE {Col("auto")} = {CLng(tg(0))}", Db)
+                    prm("rowAuto") = CLng(tg(0))
+                    DpExecute(myCon, $"UPDATE {Table} SET {String.Join(", ", sets)} WHERE {Col("auto")} = @rowAuto", prm, Db)
                     row.Tag = New Object() {tg(0), vals}
                     n += 1
                 End If
@@ -137,17 +139,18 @@ Namespace ComPublic
 
         ' Marks the selected stored rows deleted (dc = '1'); returns how many.
         Public Function DeleteSelected() As Integer
-            Dim ids As New List(Of String)
+            Dim ids As New List(Of Long)
             For Each row As DataGridViewRow In Grid.SelectedRows
                 Dim tg = TryCast(row.Tag, Object())
-                If tg IsNot Nothing Then ids.Add(CLng(tg(0)).ToString())
+                If tg IsNot Nothing Then ids.Add(CLng(tg(0)))
             Next
             If ids.Count = 0 AndAlso Grid.CurrentRow IsNot Nothing AndAlso TypeOf Grid.CurrentRow.Tag Is Object() Then
-                ids.Add(CLng(CType(Grid.CurrentRow.Tag, Object())(0)).ToString())
+                ids.Add(CLng(CType(Grid.CurrentRow.Tag, Object())(0)))
             End If
             If ids.Count = 0 Then Return 0
-            Exec($"UPDATE {Table} SET {Col("dc")} = '1'" & If(Audit, $", {Col("dcuser")} = '{Q(Patient.UserID)}', {Col("dcdate")} = {NowSql}", "") &
-                 $"WHERE {Col("auto")} IN ({String.Join(", ", ids)})", Db)
+            ' Dapper gives each id of the list its own parameter (IN @ids).
+            DpExecute(myCon, $"UPDATE {Table} SET {Col("dc")} = '1'" & If(Audit, $", {Col("dcuser")} = @dcuser, {Col("dcdate")} = {NowSql}", "") &
+                 $" WHERE {Col("auto")} IN @ids", New With {.dcuser = Patient.UserID, ids}, Db)
             Return ids.Count
         End Function
 

@@ -36,15 +36,15 @@ Namespace ComPublic
         Public Sub mSearch(Chart As String, Station As String, Ward As String)
             ymd = HostDate()
             Dim sql = "SELECT it_chart, it_ibymd, it_suname, it_jinchal, it_teymd, it_sex, it_birthday, ch_yuhyung, ch_saup, " &
-                $"IFNULL((SELECT bsh_bscode FROM bsh WHERE bsh_chart = it_chart AND bsh_ibymd = it_ibymd AND bsh_ymd <= '{ymd}' ORDER BY bsh_ymd DESC LIMIT 1), it_bscode) AS bscode " &
+                "IFNULL((SELECT bsh_bscode FROM bsh WHERE bsh_chart = it_chart AND bsh_ibymd = it_ibymd AND bsh_ymd <= @ymd ORDER BY bsh_ymd DESC LIMIT 1), it_bscode) AS bscode " &
                 "FROM it INNER JOIN ich ON ch_itauto = it_auto " &
-                $"WHERE it_dc <> '1' AND it_ibymd <= '{ymd}' AND (it_teymd = '' OR it_teymd >= '{ymd}') " &
-                $"AND ch_startymd <= '{ymd}' AND (ch_endymd = '' OR ch_endymd >= '{ymd}') HAVING 1 = 1"
+                "WHERE it_dc <> '1' AND it_ibymd <= @ymd AND (it_teymd = '' OR it_teymd >= @ymd) " &
+                "AND ch_startymd <= @ymd AND (ch_endymd = '' OR ch_endymd >= @ymd) HAVING 1 = 1"
             ' bscode = ward (3) + room; a station owns wards (bsbase index 2).
-            If Station <> "" AndAlso Station <> "00" Then sql &= $" AND LEFT(bscode, 3) IN (SELECT bsb_ward FROM bsbase WHERE bsb_index = '2' AND bsb_station = '{Q(Station)}')"
-            If Ward <> "" AndAlso Ward <> "00" Then sql &= $" AND LEFT(bscode, 3) = '{Q(Ward)}'"
+            If Station <> "" AndAlso Station <> "00" Then sql &= " AND LEFT(bscode, 3) IN (SELECT bsb_ward FROM bsbase WHERE bsb_index = '2' AND bsb_station = @Station)"
+            If Ward <> "" AndAlso Ward <> "00" Then sql &= " AND LEFT(bscode, 3) = @Ward"
             sql &= " ORDER BY bscode, it_chart"
-            Dim dt = Sel(sql)
+            Dim dt = Sel(sql, param:=New With {ymd, .Station = Station & "", .Ward = Ward & ""})
             Grid.Rows.Clear()
             For Each r As DataRow In dt.Rows
                 Dim jd As New JdIbRecord With {.Chart = r("it_chart") & "", .Ibymd = r("it_ibymd") & "", .suName = r("it_suname") & "",
@@ -77,7 +77,7 @@ Namespace ComPublic
         ' Marks the patients that already have nursing notes (ns) on ymd.
         Public Sub SetColor_BsDataExists(ymd As String)
             If Grid.Rows.Count = 0 Then Return
-            Dim dt = Sel($"SELECT DISTINCT ns_chart FROM ns WHERE ns_ymd = '{Q(ymd)}' AND ns_dc <> '1'")
+            Dim dt = Sel("SELECT DISTINCT ns_chart FROM ns WHERE ns_ymd = @ymd AND ns_dc <> '1'", param:=New With {.ymd = ymd & ""})
             Dim done = dt.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0) & "")).ToList()
             For Each row As DataGridViewRow In Grid.Rows
                 Dim jd = CType(row.Tag, JdIbRecord)

@@ -63,7 +63,7 @@ Namespace ComPublic
         Protected Overrides Sub DoLoad(p As PatientCtx, fromYmd As String, toYmd As String)
             ClearSheet()
             If p.Chart <> "" Then
-                Dim dt = Sel($"SELECT nsd_code, nsd_value FROM nsdrg WHERE nsd_nsauto = 0 AND nsd_chart = '{Q(p.Chart)}' AND nsd_ymd = '{BaseYmd}' AND nsd_dc <> '1' ORDER BY nsd_auto")
+                Dim dt = Sel("SELECT nsd_code, nsd_value FROM nsdrg WHERE nsd_nsauto = 0 AND nsd_chart = @Chart AND nsd_ymd = @BaseYmd AND nsd_dc <> '1' ORDER BY nsd_auto", param:=New With {p.Chart, BaseYmd})
                 For Each r As DataRow In dt.Rows
                     Dim code = Trim(r(0) & ""), v = Trim(r(1) & "")
                     If code = "M" Then txtBigo.Text = v : Continue For
@@ -80,9 +80,11 @@ Namespace ComPublic
             Dim p = Patient
             Dim ins = Sub(code As String, value As String)
                           Exec("INSERT INTO nsdrg (nsd_nsauto, nsd_ymd, nsd_chart, nsd_suname, nsd_sex, nsd_nai, nsd_bscode, nsd_code, nsd_value, nsd_chk, nsd_dc, nsd_inuser, nsd_indate, nsd_comname) " &
-                               $"VALUES (0, '{BaseYmd}', '{Q(p.Chart)}', '{Q(p.Suname)}', '{Q(p.Sex)}', '{Q(p.Nai)}', '{Q(p.bsCode)}', '{Q(code)}', '{Q(value)}', '1', '0', '{Q(p.UserID)}', {NowSql}, '{Q(Environment.MachineName)}')")
+                               $"VALUES (0, @BaseYmd, @Chart, @Suname, @Sex, @Nai, @bsCode, @code, @value, '1', '0', @UserID, {NowSql}, @MachineName)",
+                               param:=New With {BaseYmd, p.Chart, p.Suname, p.Sex, p.Nai, p.bsCode, code, value, p.UserID, Environment.MachineName})
                       End Sub
-            Exec($"UPDATE nsdrg SET nsd_dc = '1', nsd_upuser = '{Q(p.UserID)}', nsd_update = {NowSql} WHERE nsd_nsauto = 0 AND nsd_chart = '{Q(p.Chart)}' AND nsd_ymd = '{BaseYmd}' AND nsd_dc <> '1'")
+            Exec($"UPDATE nsdrg SET nsd_dc = '1', nsd_upuser = @UserID, nsd_update = {NowSql} WHERE nsd_nsauto = 0 AND nsd_chart = @Chart AND nsd_ymd = @BaseYmd AND nsd_dc <> '1'",
+                 param:=New With {p.UserID, p.Chart, BaseYmd})
             For i = 0 To codes.Count - 1
                 For c = 1 To optionCount(i)
                     If Sheet.Rows(i).Cells(c).Value & "" <> "" Then

@@ -27,9 +27,9 @@ Namespace ComPublic
         ' Fills the tree; bunryu limits it to one group and find to phrases containing the text.
         Public Sub nurseSoLoad(expandAll As Boolean, bunryu As String, find As String)
             Dim sql = "SELECT cc_bunryu, cc_code, cc_myung, cc_etc1 FROM cc WHERE cc_gubun = '07'"
-            If bunryu <> "" Then sql &= $" AND cc_bunryu = '{Q(bunryu)}'"
-            If find <> "" Then sql &= $" AND (cc_myung LIKE '%{Q(find)}%' OR cc_code = '{Q(find)}')"
-            Dim dt = Sel(sql & " ORDER BY cc_bunryu, cc_code")
+            If bunryu <> "" Then sql &= " AND cc_bunryu = @bunryu"
+            If find <> "" Then sql &= " AND (cc_myung LIKE CONCAT('%', @find, '%') OR cc_code = @find)"
+            Dim dt = Sel(sql & " ORDER BY cc_bunryu, cc_code", param:=New With {bunryu, find})
             tree.BeginUpdate()
             tree.Nodes.Clear()
             For Each r As DataRow In dt.Rows

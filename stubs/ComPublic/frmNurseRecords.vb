@@ -96,14 +96,17 @@ Namespace ComPublic
             If Trim(n1) = "" AndAlso Trim(n2) = "" Then Return False
             Dim sh = CurrentShift()
             If editAuto > 0 Then
-                Exec($"UPDATE ns SET ns_time = '{Q(txtTime.Text)}', ns_shift = '{Q(sh)}', ns_neyong1 = '{Q(n1)}', ns_neyong2 = '{Q(n2)}', " &
-                     $"ns_upuser = '{Q(p.UserID)}', ns_update = {NowSql} WHERE ns_auto = {editAuto}")
+                Exec("UPDATE ns SET ns_time = @time, ns_shift = @sh, ns_neyong1 = @n1, ns_neyong2 = @n2, " &
+                     $"ns_upuser = @UserID, ns_update = {NowSql} WHERE ns_auto = @editAuto",
+                     param:=New With {.time = txtTime.Text, sh, n1, n2, p.UserID, editAuto})
             Else
                 editAuto = Exec("INSERT INTO ns (ns_saup, ns_chart, ns_ibymd, ns_ymd, ns_time, ns_teymd, ns_yuhyung, ns_bscode, ns_jinchal, " &
                     "ns_suname, ns_jumin, ns_nurse, ns_neyong1, ns_neyong2, ns_username, ns_dc, ns_indate, ns_shift) VALUES (" &
-                    $"'{Q(p.Saup)}', '{Q(p.Chart)}', '{Q(p.Ibymd)}', '{Q(p.Ymd)}', '{Q(txtTime.Text)}', '{Q(p.Teymd)}', '{Q(p.Yuhyung)}', " &
-                    $"'{Q(p.bsCode)}', '{Q(p.Jinchal)}', '{Q(p.Suname)}', '{Q(p.Jumin)}', '{Q(p.UserName)}', '{Q(n1)}', '{Q(n2)}', " &
-                    $"'{Q(p.UserID)}', '0', {NowSql}, '{Q(sh)}')")
+                    "@Saup, @Chart, @Ibymd, @Ymd, @time, @Teymd, @Yuhyung, " &
+                    "@bsCode, @Jinchal, @Suname, @Jumin, @UserName, @n1, @n2, " &
+                    $"@UserID, '0', {NowSql}, @sh)",
+                    param:=New With {p.Saup, p.Chart, p.Ibymd, p.Ymd, .time = txtTime.Text, p.Teymd, p.Yuhyung, p.bsCode, p.Jinchal,
+                                     p.Suname, p.Jumin, p.UserName, n1, n2, p.UserID, sh})
             End If
             If jdIb IsNot Nothing Then jdIb.SetColor_BsDataExists(p.Ymd)
             Return True
@@ -111,7 +114,7 @@ Namespace ComPublic
 
         Protected Overrides Sub DoDelete()
             If editAuto > 0 Then
-                Exec($"UPDATE ns SET ns_dc = '1', ns_dcuser = '{Q(Patient.UserID)}', ns_dcdate = {NowSql} WHERE ns_auto = {editAuto}")
+                Exec($"UPDATE ns SET ns_dc = '1', ns_dcuser = @UserID, ns_dcdate = {NowSql} WHERE ns_auto = @editAuto", param:=New With {Patient.UserID, editAuto})
             Else
                 MyBase.DoDelete()
             End If

@@ -36,7 +36,7 @@ Namespace ComPublic
             rowAuto = 0
             For Each t In Slots() : Sheet.Rows(t.Item1).Cells(t.Item2).Value = "" : Next
             If p.Chart <> "" Then
-                Dim dt = Sel($"SELECT * FROM nstpr WHERE ntpr_chart = '{Q(p.Chart)}' AND ntpr_ymd = '{Q(toYmd)}' ORDER BY ntpr_auto LIMIT 1")
+                Dim dt = Sel("SELECT * FROM nstpr WHERE ntpr_chart = @Chart AND ntpr_ymd = @toYmd ORDER BY ntpr_auto LIMIT 1", param:=New With {p.Chart, .toYmd = toYmd & ""})
                 If dt.Rows.Count > 0 Then
                     rowAuto = CLng(dt.Rows(0)("ntpr_auto"))
                     For Each t In Slots() : Sheet.Rows(t.Item1).Cells(t.Item2).Value = dt.Rows(0)(t.Item3) & "" : Next
@@ -57,7 +57,7 @@ Namespace ComPublic
         End Function
 
         Protected Overrides Sub DoDelete()
-            If rowAuto > 0 Then Exec($"DELETE FROM nstpr WHERE ntpr_auto = {rowAuto}")
+            If rowAuto > 0 Then Exec("DELETE FROM nstpr WHERE ntpr_auto = @rowAuto", param:=New With {rowAuto})
         End Sub
 
         Public Overrides Sub mPrint()

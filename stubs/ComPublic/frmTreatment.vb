@@ -20,7 +20,7 @@ Namespace ComPublic
             gubun = If(hanbang, "2", "1")
             ScreenTitle = If(hanbang, "한방간호및처치", "간호및처치")
             UseGrid("ntps", "ntps", "time", "시간", "code", "처치코드", "myung", "처치명", "neyong", "내용", "nurse", "간호사")
-            Rec.ExtraWhere = $"AND ntps_gubun = '{gubun}'"
+            Rec.ExtraWhere = If(hanbang, "AND ntps_gubun = '2'", "AND ntps_gubun = '1'")
             Rec.ExtraInsert("gubun") = gubun
             btnOrders = NewButton("처방", Panel1)
             AddHandler Rec.Grid.CellEndEdit, AddressOf CodeEntered
@@ -31,7 +31,7 @@ Namespace ComPublic
             If g.Columns(e.ColumnIndex).Name <> "code" Then Return
             Dim code = Trim(g.Rows(e.RowIndex).Cells("code").Value & "")
             If code = "" Then Return
-            Dim dt = Sel($"SELECT ntpc_myung FROM ntpcode WHERE ntpc_code = '{Q(code)}' LIMIT 1")
+            Dim dt = Sel("SELECT ntpc_myung FROM ntpcode WHERE ntpc_code = @code LIMIT 1", param:=New With {code})
             If dt.Rows.Count > 0 Then g.Rows(e.RowIndex).Cells("myung").Value = dt.Rows(0)(0) & ""
         End Sub
 
@@ -42,7 +42,7 @@ Namespace ComPublic
             Dim db = If(DBNAME <> "", DBNAME, If(gubun = "2", WSREC.MisDir, WSREC.JinryoDir)) & p.Saup
             Dim dt As DataTable
             Try
-                dt = Sel($"SELECT jy_yscode, jy_myung FROM jy{Strings.Left(p.Ymd, 6)} WHERE jy_chart = '{Q(p.Chart)}' AND jy_ymd = '{Q(p.Ymd)}' AND jy_dc <> '1' ORDER BY jy_auto", db)
+                dt = Sel($"SELECT jy_yscode, jy_myung FROM jy{Strings.Left(p.Ymd, 6)} WHERE jy_chart = @Chart AND jy_ymd = @Ymd AND jy_dc <> '1' ORDER BY jy_auto", db, New With {p.Chart, p.Ymd})
             Catch ex As Exception
                 Msg("처방을 읽지 못했습니다: " & ex.Message) : Return
             End Try

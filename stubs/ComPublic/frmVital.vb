@@ -1,5 +1,7 @@
 ' Replacement for the maker's library ComPublic, written from its callers in lannoLia:
 ' the vital-sign screen (table vs) and its shared helpers VsTableInsert / nstprAddFromVs.
+Imports cspModCommon.modCommon
+
 Namespace ComPublic
     Public Class frmVital
         Inherits RecordScreen
@@ -65,19 +67,23 @@ Namespace ComPublic
                     .Etc4, .Etc5, .Etc6, .Etc7, .Etc8, .Etc9, .Etc10, If(.Dc & "" = "", "0", .Dc),
                     If(.inDate & "" = "", Now.ToString("yyyyMMddHHmmss"), .inDate), .Update, .dcDate, .upUser, .dcUser,
                     If(.Auto = 0, EMRSignAuto, .inSign), If(.Auto = 0, .upSign, EMRSignAuto), .dcSign, .inCert, .upCert, .dcCert, .Shift}
+                ' One parameter per column, named as the column without its prefix (@saup, @chart, …).
+                Dim prm As New Dictionary(Of String, Object)
+                For i = 0 To VsCols.Length - 1 : prm(VsCols(i)) = v(i) & "" : Next
                 If .Auto > 0 Then
-                    Dim sets = VsCols.Select(Function(c, i) $"vs_{c} = '{Q(v(i))}'")
-                    Exec($"UPDATE vs SET {String.Join(", ", sets)} WHERE vs_auto = { .Auto}")
+                    prm("rowAuto") = .Auto
+                    DpExecute(myCon, $"UPDATE vs SET {String.Join(", ", VsCols.Select(Function(c) $"vs_{c} = @{c}"))} WHERE vs_auto = @rowAuto", prm)
                     Return .Auto
                 End If
-                Return Exec($"INSERT INTO vs (vs_{String.Join(", vs_", VsCols)}) VALUES ('{String.Join("', '", v.Select(Function(x) Q(x)))}')")
+                Return DpQueryFirst(Of Long)(myCon, $"INSERT INTO vs (vs_{String.Join(", vs_", VsCols)}) VALUES (@{String.Join(", @", VsCols)}); SELECT LAST_INSERT_ID()", prm)
             End With
         End Function
 
         ' Copies the day's first four vital and glucose readings from vs into the clinical
         ' observation row (nstpr) of that patient and day.
         Public Shared Sub nstprAddFromVs(ovsR As vitalSignRecord, USERNAME As String)
-            Dim dt = Sel($"SELECT * FROM vs WHERE vs_chart = '{Q(ovsR.Chart)}' AND vs_ymd = '{Q(ovsR.Ymd)}' AND vs_dc <> '1' ORDER BY vs_time, vs_auto")
+            Dim dt = Sel("SELECT * FROM vs WHERE vs_chart = @Chart AND vs_ymd = @Ymd AND vs_dc <> '1' ORDER BY vs_time, vs_auto",
+                         param:=New With {.Chart = ovsR.Chart & "", .Ymd = ovsR.Ymd & ""})
             Dim vals As New Dictionary(Of String, String)
             Dim nv = 0, ng = 0
             For Each r As DataRow In dt.Rows
@@ -106,16 +112,21 @@ Namespace ComPublic
         ' Updates the nstpr row of chart/ymd with vals, or inserts it with vals and the patient columns.
         Friend Shared Function NstprWrite(chart As String, ymd As String, vals As Dictionary(Of String, String),
                                           patientCols As Dictionary(Of String, String)) As Long
-            Dim dt = Sel($"SELECT ntpr_auto FROM nstpr WHERE ntpr_chart = '{Q(chart)}' AND ntpr_ymd = '{Q(ymd)}' ORDER BY ntpr_auto LIMIT 1")
+            Dim dt = Sel("SELECT ntpr_auto FROM nstpr WHERE ntpr_chart = @chart AND ntpr_ymd = @ymd ORDER BY ntpr_auto LIMIT 1",
+                         param:=New With {.chart = chart & "", .ymd = ymd & ""})
+            ' One parameter per column, named as the column without its prefix (@vstime1, …).
             If dt.Rows.Count > 0 Then
                 Dim auto = CLng(dt.Rows(0)(0))
-                Exec($"UPDATE nstpr SET {String.Join(", ", vals.Select(Function(kv) $"ntpr_{kv.Key} = '{Q(kv.Value)}'"))} WHERE ntpr_auto = {auto}")
+                Dim prm = vals.ToDictionary(Function(kv) kv.Key, Function(kv) CObj(kv.Value & ""))
+                prm("rowAuto") = auto
+                DpExecute(myCon, $"UPDATE nstpr SET {String.Join(", ", vals.Keys.Select(Function(k) $"ntpr_{k} = @{k}"))} WHERE ntpr_auto = @rowAuto", prm)
                 Return auto
             End If
             Dim all As New Dictionary(Of String, String)(vals)
             all("chart") = chart : all("ymd") = ymd
             For Each kv In patientCols : all(kv.Key) = kv.Value & "" : Next
-            Return Exec($"INSERT INTO nstpr (ntpr_{String.Join(", ntpr_", all.Keys)}) VALUES ('{String.Join("', '", all.Values.Select(Function(x) Q(x)))}')")
+            Return DpQueryFirst(Of Long)(myCon, $"INSERT INTO nstpr (ntpr_{String.Join(", ntpr_", all.Keys)}) VALUES (@{String.Join(", @", all.Keys)}); SELECT LAST_INSERT_ID()",
+                                         all.ToDictionary(Function(kv) kv.Key, Function(kv) CObj(kv.Value & "")))
         End Function
     End Class
 End Namespace

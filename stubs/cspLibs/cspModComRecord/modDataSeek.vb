@@ -38,8 +38,8 @@ Namespace cspModComRecord
             Return If(hanbang, "hmd", "md")
         End Function
 
-        Private Function Scalar(sql As String, db As String) As Object
-            Dim dt As DataTable = My_SELECT(myCon, sql, db)
+        Private Function Scalar(sql As String, db As String, param As Object) As Object
+            Dim dt As DataTable = My_SELECT(myCon, sql, db, param)
             If dt Is Nothing OrElse dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)(0)) Then Return Nothing
             Return dt.Rows(0)(0)
         End Function
@@ -51,15 +51,17 @@ Namespace cspModComRecord
         ''' <summary>Next md_dup (case number) for this business, chart and day.</summary>
         Public Function mdMaxDupSeek(Saup As String, Chart As String, Ymd As String, Optional Hanbang As Boolean = False) As Long
             Dim v = Scalar("SELECT IFNULL(MAX(md_dup), 0) FROM " & MdTable(Hanbang) &
-                           " WHERE md_saup = " & Q(Saup) & " AND md_chart = " & Q(Chart) & " AND md_ymd = " & Q(Ymd), WSREC.DBDir)
+                           " WHERE md_saup = @Saup AND md_chart = @Chart AND md_ymd = @Ymd", WSREC.DBDir,
+                           New With {.Saup = Saup & "", .Chart = Chart & "", .Ymd = Ymd & ""})
             Return If(v Is Nothing, 0, CLng(v)) + 1
         End Function
 
         ''' <summary>md_auto of the acting row of this order (md_jyauto) on this day; 0 when there is none.</summary>
         Public Function mdAutoSeek(Saup As String, Chart As String, Ymd As String, jyAuto As Object, Optional Hanbang As Boolean = False) As Long
             Dim v = Scalar("SELECT md_auto FROM " & MdTable(Hanbang) &
-                           " WHERE md_saup = " & Q(Saup) & " AND md_chart = " & Q(Chart) & " AND md_ymd = " & Q(Ymd) &
-                           " AND md_jyauto = " & Val(jyAuto) & " ORDER BY md_auto DESC LIMIT 1", WSREC.DBDir)
+                           " WHERE md_saup = @Saup AND md_chart = @Chart AND md_ymd = @Ymd" &
+                           " AND md_jyauto = @jyAuto ORDER BY md_auto DESC LIMIT 1", WSREC.DBDir,
+                           New With {.Saup = Saup & "", .Chart = Chart & "", .Ymd = Ymd & "", .jyAuto = Val(jyAuto)})
             Return If(v Is Nothing, 0, CLng(v))
         End Function
 
@@ -69,9 +71,10 @@ Namespace cspModComRecord
                                    ysCode As String, jyAuto As Object, Optional etc As String = "") As Long
             Dim db = DBNAME & Saup
             If Not TableExists(db, jiTbl) Then Return 0
-            Dim v = Scalar("SELECT jy_auto FROM " & jiTbl & " WHERE jy_jrauto = " & Val(jrAuto) & " AND jy_ymd = " & Q(Ymd) &
-                           " AND (jy_jyauto = " & Val(jyAuto) & " OR jy_yscode = " & Q(ysCode) & ") AND jy_dc <> '1'" &
-                           " ORDER BY jy_jyauto = " & Val(jyAuto) & " DESC, jy_auto LIMIT 1", db)
+            Dim v = Scalar("SELECT jy_auto FROM " & jiTbl & " WHERE jy_jrauto = @jrAuto AND jy_ymd = @Ymd" &
+                           " AND (jy_jyauto = @jyAuto OR jy_yscode = @ysCode) AND jy_dc <> '1'" &
+                           " ORDER BY jy_jyauto = @jyAuto DESC, jy_auto LIMIT 1", db,
+                           New With {.jrAuto = Val(jrAuto), .Ymd = Ymd & "", .jyAuto = Val(jyAuto), .ysCode = ysCode & ""})
             Return If(v Is Nothing, 0, CLng(v))
         End Function
 
