@@ -15,10 +15,10 @@ Public Module Host
     Private ReadOnly Defaults As New Dictionary(Of String, String) From {
         {"Server", "127.0.0.1"}, {"Port", "3306"}, {"User", "lannolia"}, {"Password", "lannolia"},
         {"DBDir", "cs2002"}, {"JinryoDir", "jinryo"}, {"MisDir", "mis"}, {"Saup", "01"}, {"HanbangSaup", ""},
-        {"UserId", "NURSE"}, {"WSREC.GanhoGubun", "0"}, {"WSREC.NewByEntry", "Y"}}
+        {"UserId", "NURSE"}, {"WSREC.GanhoGubun", "0"}, {"WSREC.NewByEntry", "Y"}, {"Hanbang", "False"}, {"MixPrintPgName", ""}}
 
-    ' The business code the entry points are opened for.
-    Public Saup As String
+    ' The business code the entry points are opened for, their 한방 side and MixPrint's program name (첩약/표지 tabs).
+    Public Saup As String, Hanbang As Boolean, MixPrintPgName As String
 
     Public Function Setting(key As String) As String
         Dim v As String = ConfigurationManager.AppSettings(key)
@@ -41,6 +41,8 @@ Public Module Host
         modCommon.WSREC = DirectCast(ws, SuRec)
 
         Saup = Setting("Saup")
+        Hanbang = CBool(Setting("Hanbang"))
+        MixPrintPgName = Setting("MixPrintPgName")
         Dim han = Split(Setting("HanbangSaup"), ",").Select(Function(s) Trim(s)).ToArray()
         For i As Integer = 1 To 4
             modCommon.WKSREC(i).Saup = Format(i, "00")
@@ -76,7 +78,7 @@ Public Module Host
         Return p
     End Function
 
-    ' Calls the entry point with the arguments a host passes (Hanbang False, CalYmd empty).
+    ' Calls the entry point with the arguments a host passes (Hanbang and MixPrint's pgName from App.config, CalYmd empty).
     Public Sub Open(entryPoint As String, user As userRecord, Optional chart As String = "")
         Dim entry = EntryPoints.FirstOrDefault(Function(n) String.Equals(n, entryPoint, StringComparison.OrdinalIgnoreCase))
         If entry Is Nothing Then Throw New ArgumentException("Unknown entry point '" & entryPoint & "'. Use one of: " & String.Join(", ", EntryPoints))
@@ -86,25 +88,25 @@ Public Module Host
         Dim p = Patient(chart)
         Select Case entry
             Case "GanhoApp" : e.GanhoApp(Saup, chart, p("it_suname"), "", p("it_jinchal"), Format(Now, "yyyyMMdd"), p("it_ibymd"),
-                                         p("it_bscode"), p("it_teymd"), p("it_sex"), "", "", user, False, CalYmd:="")
-            Case "WorkList" : e.WorkList(ws, con, "", Saup, user.Jinchal, user, app, False, CalYmd:="")
-            Case "EMRKardex" : e.EMRKardex(ws, con, Saup, user, app, False, chart:=If(chart = "", Nothing, chart), CalYmd:="")
-            Case "BatchBST" : e.BatchBST(ws, con, Saup, user, user.Bu, user.SeBu, False, app, CalYmd:="")
-            Case "Acting" : e.Acting(user, False, Saup, chart, CalYmd:="")
-            Case "Pickup" : e.Pickup(user, False, Saup, chart, CalYmd:="")
-            Case "BatchPickup" : e.BatchPickup(ws, con, Saup, chart, user.Jinchal, "", user, False, CalYmd:="")
-            Case "BatchActing" : e.BatchActing(ws, con, Saup, chart, user.Jinchal, "", user, False, CalYmd:="")
-            Case "dementiaResultList" : e.dementiaResultList(ws, con, "1", user, app, False, False, CalYmd:="")
-            Case "NsNHApp" : e.NsNHApp(ws, con, user, app, False, CalYmd:="")
-            Case "NsApp" : e.NsApp(ws, con, user, app, False, Chart:=chart, CalYmd:="")
+                                         p("it_bscode"), p("it_teymd"), p("it_sex"), "", "", user, Hanbang, CalYmd:="")
+            Case "WorkList" : e.WorkList(ws, con, "", Saup, user.Jinchal, user, app, Hanbang, CalYmd:="")
+            Case "EMRKardex" : e.EMRKardex(ws, con, Saup, user, app, Hanbang, chart:=If(chart = "", Nothing, chart), CalYmd:="")
+            Case "BatchBST" : e.BatchBST(ws, con, Saup, user, user.Bu, user.SeBu, Hanbang, app, CalYmd:="")
+            Case "Acting" : e.Acting(user, Hanbang, Saup, chart, CalYmd:="")
+            Case "Pickup" : e.Pickup(user, Hanbang, Saup, chart, CalYmd:="")
+            Case "BatchPickup" : e.BatchPickup(ws, con, Saup, chart, user.Jinchal, "", user, Hanbang, CalYmd:="")
+            Case "BatchActing" : e.BatchActing(ws, con, Saup, chart, user.Jinchal, "", user, Hanbang, CalYmd:="")
+            Case "dementiaResultList" : e.dementiaResultList(ws, con, "1", user, app, False, Hanbang, CalYmd:="")
+            Case "NsNHApp" : e.NsNHApp(ws, con, user, app, Hanbang, CalYmd:="")
+            Case "NsApp" : e.NsApp(ws, con, user, app, Hanbang, Chart:=chart, CalYmd:="")
             Case "PainList" : e.PainList(ws, con, Saup, chart, p("it_suname"), p("it_ibymd"), p("it_bscode"), user, app, CalYmd:="")
-            Case "BatchInsulin" : e.BatchInsulin(con, ws, modCommon.WKSREC, user, app, False, CalYmd:="")
-            Case "BatchNursingRecord" : e.BatchNursingRecord(con, ws, modCommon.WKSREC, user, app, False, CalYmd:="")
-            Case "BatchVitalSign" : e.BatchVitalSign(con, ws, modCommon.WKSREC, user, app, False, CalYmd:="")
-            Case "nsStatistics" : e.nsStatistics(ws, con, user, app, False, CalYmd:="")
+            Case "BatchInsulin" : e.BatchInsulin(con, ws, modCommon.WKSREC, user, app, Hanbang, CalYmd:="")
+            Case "BatchNursingRecord" : e.BatchNursingRecord(con, ws, modCommon.WKSREC, user, app, Hanbang, CalYmd:="")
+            Case "BatchVitalSign" : e.BatchVitalSign(con, ws, modCommon.WKSREC, user, app, Hanbang, CalYmd:="")
+            Case "nsStatistics" : e.nsStatistics(ws, con, user, app, Hanbang, CalYmd:="")
             Case "NtpCode" : e.NtpCode(ws, con, user, app, CalYmd:="")
             Case "CatheterMng" : e.CatheterMng(con, user, chart, p("it_ibymd"), p("it_bscode"), Saup, "1", "", p("it_jinchal"))
-            Case "MixPrint" : e.MixPrint(ws, con, user, chart, "1", "", False)
+            Case "MixPrint" : e.MixPrint(ws, con, user, chart, "1", MixPrintPgName, Hanbang)
             Case "NsPsyShow" : e.NsPsyShow(user, CalYmd:="")
             Case "NsDRGShow" : e.NsDRGShow(chart, user)
             Case "GumsaResultReadLoad" : e.GumsaResultReadLoad(user, CalYmd:="")
