@@ -207,13 +207,14 @@ Public Class MixPrintTests
         Assert.Equal("", Printed(fl))
     End Sub
 
-    ' Opens MixPrint through clsEMRWardRecode with the program name and 한방 flag the launcher does not pass.
+    ' Opens MixPrint from the launcher with the program name and 한방 flag its App.config would give.
     Private Function OpenAs(pgName As String, han As Boolean) As frmMixPrint
-        CloseAll()
-        Messages.Clear()
-        Ui(Sub() Call New clsEMRWardRecode().MixPrint(modCommon.WSREC, modCommon.myCon, CurrentUser, chart, "1", pgName, han))
-        Pump()
-        Return Ui(Function() Application.OpenForms.OfType(Of frmMixPrint)().LastOrDefault())
+        Launcher.Host.MixPrintPgName = pgName : Launcher.Host.Hanbang = han
+        Try
+            Return Open(Of frmMixPrint)("MixPrint", chart)
+        Finally
+            Launcher.Host.MixPrintPgName = "" : Launcher.Host.Hanbang = False
+        End Try
     End Function
 
     <Fact>
