@@ -48,10 +48,6 @@ Namespace ComPublic
     End Class
 
     Friend Module ComDb
-        Friend Function Q(v As Object) As String
-            Return Replace(Replace(v & "", "\", "\\"), "'", "''")
-        End Function
-
         ' param: the values of @Name in sql (New With {.chart = …}).
         Friend Function Sel(sql As String, Optional db As String = Nothing, Optional param As Object = Nothing) As DataTable
             Return My_SELECT(myCon, sql, If(db, WSREC.DBDir), param)

@@ -44,10 +44,6 @@ Namespace cspModComRecord
             Return dt.Rows(0)(0)
         End Function
 
-        Private Function Q(s As String) As String
-            Return "'" & Replace(Replace(If(s, ""), "\", "\\"), "'", "''") & "'"
-        End Function
-
         ''' <summary>Next md_dup (case number) for this business, chart and day.</summary>
         Public Function mdMaxDupSeek(Saup As String, Chart As String, Ymd As String, Optional Hanbang As Boolean = False) As Long
             Dim v = Scalar("SELECT IFNULL(MAX(md_dup), 0) FROM " & MdTable(Hanbang) &
