@@ -203,16 +203,44 @@ Partial Public Class frmBatchActing
         Dim handling = ""
         Dim result = False
 
-        ' A usage code is "1" plus the order type (13 internal, 14 injection, ... 1A-1C radiology), so each
-        ' chosen type keeps the usages of its prefix.
         If chk_Type0.Checked = True Then
             result = True
         Else
-            Dim prefixes() As String = {"", "'13'", "'14'", "'18'", "'19'", "'1A','1B','1C'", "'16'"}
             For i = 1 To 6
                 If CType(FindControlByName("chk_Type" + i.ToString, Me), DevComponents.DotNetBar.Controls.CheckBoxX).Checked = True Then
                     result = True
-                    handling &= If(handling = "", "", ",") & prefixes(i)
+                    Select Case i
+                        Case 1
+                            If Trim(handling) = "" Then
+                                handling = " ( jy_hcode = '03' AND jy_wecode <> '' ) "
+                            End If
+                            handling = handling & " OR ( jy_hcode = '03' AND jy_wecode <> '' ) "
+                        Case 2
+                            If Trim(handling) = "" Then
+                                handling = " ( jy_hcode = '04' AND jy_wecode <> '' ) "
+                            End If
+                            handling = handling & " OR ( jy_hcode = '04' AND jy_wecode <> '' ) "
+                        Case 3
+                            If Trim(handling) = "" Then
+                                handling = " jy_hcode = '08' "
+                            End If
+                            handling = handling & " OR jy_hcode = '08' "
+                        Case 4
+                            If Trim(handling) = "" Then
+                                handling = " jy_hcode = '09' "
+                            End If
+                            handling = handling & " OR jy_hcode = '09' "
+                        Case 5
+                            If Trim(handling) = "" Then
+                                handling = " jy_hcode = '10' OR jy_hcode = '11' OR jy_hcode = '12' "
+                            End If
+                            handling = handling & " OR jy_hcode = '10' OR jy_hcode = '11' OR jy_hcode = '12' "
+                        Case 6
+                            If Trim(handling) = "" Then
+                                handling = " jy_hcode = '06' "
+                            End If
+                            handling = handling & " OR jy_hcode = '06' "
+                    End Select
                 End If
             Next
         End If
@@ -232,7 +260,7 @@ Partial Public Class frmBatchActing
         SQL += vbLf & "  AND LEFT(br_code, 2) <= '1C' "
 
         If Trim(handling) <> "" Then
-            SQL += vbLf & " AND LEFT(br_code, 2) IN ( " & handling & " ) "
+            SQL += vbLf & " AND ( " & handling & " ) "
         End If
 
         SQL += vbLf & " ORDER BY br_code ASC "
@@ -459,10 +487,9 @@ Partial Public Class frmBatchActing
         Dim jyR() As Object = Nothing
         Dim mdR() As Object = Nothing
 
-        ' Clears both sheets first, so a search with no matching patients leaves them empty
-        ' instead of showing (and saving to the new day) the previous results.
+        ' Clears the output sheet first, so a search with no matching patients leaves it empty
+        ' instead of showing the previous results.
         spr_ActingList.Sheets("출력").RowCount = 0
-        spr_ActingList.Sheets("조회").RowCount = 0
 
         '-- jr table 에서 해당되는 차트번호를 읽어 드린다.
         SQL = ""

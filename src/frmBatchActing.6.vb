@@ -22,7 +22,6 @@ Partial Public Class frmBatchActing
 
         sQry = ""
         spr_ActingList.Sheets("조회").RowCount = 0
-        If dTJy Is Nothing Then Exit Sub
 
         ' Both lookup tables are read once before the loop and passed to timeStamp, instead of
         ' being queried per row.
@@ -335,41 +334,6 @@ Partial Public Class frmBatchActing
     End Sub
 
     ''' <summary>
-    ''' Copies the list as it stands on screen to the print sheet: patient, order, the six doses (tick, nurse,
-    ''' time) and the order's codes in the columns 항/목/횟수/User.
-    ''' </summary>
-    Private Sub PrintSheetFill()
-        Dim sv = spr_ActingList.Sheets("조회")
-        Dim pv = spr_ActingList.Sheets("출력")
-        Dim n As Integer = sv.GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data) + 1
-        pv.RowCount = 0
-        pv.RowCount = n
-        For r As Integer = 0 To n - 1
-            If Not TypeOf sv.Rows(r).Tag Is SprTag Then Continue For
-            Dim Tg As SprTag = sv.Rows(r).Tag
-            pv.Cells(r, 0).Value = sv.Cells(r, sv.Columns("병실").Index).Text
-            pv.Cells(r, 1).Value = Tg.Chart
-            pv.Cells(r, 2).Value = Tg.Suname
-            pv.Cells(r, 3).Value = Tg.Sex & " / " & Tg.Nai
-            pv.Cells(r, 4).Value = sv.Cells(r, sv.Columns("코드").Index).Text
-            pv.Cells(r, 5).Value = sv.Cells(r, sv.Columns("명칭").Index).Text
-            pv.Cells(r, 6).Value = sv.Cells(r, sv.Columns("용법").Index).Text
-            pv.Cells(r, 7).Value = sv.Cells(r, sv.Columns("참고사항").Index).Text
-            pv.Cells(r, 8).Value = sv.Cells(r, sv.Columns("일투").Index).Text
-            For k As Integer = 0 To 5
-                Dim chk As Integer = Val(sv.Cells(r, sv.Columns("C" & k + 1).Index).Value)
-                pv.Cells(r, 9 + k * 3).Value = chk
-                pv.Cells(r, 10 + k * 3).Value = If(chk >= 1, sv.Cells(r, sv.Columns("간호사" & k + 1).Index).Text, "")
-                pv.Cells(r, 11 + k * 3).Value = sv.Cells(r, sv.Columns("시간" & k + 1).Index).Text
-            Next
-            pv.Cells(r, 55).Value = Tg.Hcode
-            pv.Cells(r, 56).Value = Tg.Mcode
-            pv.Cells(r, 57).Value = Tg.Haesu
-            pv.Cells(r, 58).Value = Tg.User
-        Next
-    End Sub
-
-    ''' <summary>
     ''' The lookup fills sChart with fixed-width text. Characters 1-8 are the chart number and 11-18
     ''' the name. A blank result leaves both boxes unchanged.
     ''' </summary>
@@ -456,7 +420,6 @@ Partial Public Class frmBatchActing
         ' Printing needs aPrint = "1".
         If Trim(CurrentUser.aPrint) <> "1" Then MsgBox(CurrentUser.Name & "님은 `인쇄`권한이 없습니다.!!" & vbCrLf & vbCrLf & "권한관리자에게 문의하세요.!!", vbInformation, "누 리 시 스 템 (주)") : Exit Sub
 
-        PrintSheetFill()
         With spr_ActingList.Sheets(1)
             ' Merges equal adjacent values in column 0 on the printed sheet.
             Call .SetColumnMerge(0, FarPoint.Win.Spread.Model.MergePolicy.Always)
@@ -480,9 +443,7 @@ Partial Public Class frmBatchActing
             strYongbup = "전체"
         ElseIf rb_handling2.Checked = True Then
             strYongbup = "처리"
-        ElseIf rb_handling3.Checked = True Then
-            strYongbup = "부분"
-        ElseIf rb_handling4.Checked = True Then
+        ElseIf rb_handling4.Checked = True Or rb_handling4.Checked Then
             strYongbup = "미처리"
         End If
 

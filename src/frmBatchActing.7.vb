@@ -124,26 +124,26 @@ Partial Public Class frmBatchActing
         Dim mRow As Integer = spr_ActingList.Sheets("조회").ActiveRowIndex
         If e.KeyCode = Keys.Enter Then
             With spr_ActingList.Sheets("조회")
-                ' Enter in a time column ticks that slot and records the current user's name as the
-                ' nurse, as a click on the tick does.
+                ' Enter in a time column ticks that slot and records the current user's ID as the
+                ' nurse.
                 If .ActiveColumnIndex = .Columns("시간1").Index Then
                     .Cells(mRow, .Columns("C1").Index).Value = 1
-                    .Cells(mRow, .Columns("간호사1").Index).Value = CurrentUser.Name
+                    .Cells(mRow, .Columns("간호사1").Index).Value = CurrentUser.ID
                 ElseIf .ActiveColumnIndex = .Columns("시간2").Index Then
                     .Cells(mRow, .Columns("C2").Index).Value = 1
-                    .Cells(mRow, .Columns("간호사2").Index).Value = CurrentUser.Name
+                    .Cells(mRow, .Columns("간호사2").Index).Value = CurrentUser.ID
                 ElseIf .ActiveColumnIndex = .Columns("시간3").Index Then
                     .Cells(mRow, .Columns("C3").Index).Value = 1
-                    .Cells(mRow, .Columns("간호사3").Index).Value = CurrentUser.Name
+                    .Cells(mRow, .Columns("간호사3").Index).Value = CurrentUser.ID
                 ElseIf .ActiveColumnIndex = .Columns("시간4").Index Then
                     .Cells(mRow, .Columns("C4").Index).Value = 1
-                    .Cells(mRow, .Columns("간호사4").Index).Value = CurrentUser.Name
+                    .Cells(mRow, .Columns("간호사4").Index).Value = CurrentUser.ID
                 ElseIf .ActiveColumnIndex = .Columns("시간5").Index Then
                     .Cells(mRow, .Columns("C5").Index).Value = 1
-                    .Cells(mRow, .Columns("간호사5").Index).Value = CurrentUser.Name
+                    .Cells(mRow, .Columns("간호사5").Index).Value = CurrentUser.ID
                 ElseIf .ActiveColumnIndex = .Columns("시간6").Index Then
                     .Cells(mRow, .Columns("C6").Index).Value = 1
-                    .Cells(mRow, .Columns("간호사6").Index).Value = CurrentUser.Name
+                    .Cells(mRow, .Columns("간호사6").Index).Value = CurrentUser.ID
                 End If
             End With
         End If
@@ -251,7 +251,6 @@ Partial Public Class frmBatchActing
 
             Else
                 ' This branch runs for any mouse button other than the left one.
-                sRow = -1
                 If e.ColumnHeader Then
                     With spr_ActingList.Sheets("조회")
                         Select Case e.Column
@@ -278,8 +277,8 @@ Partial Public Class frmBatchActing
                         End Select
                     End With
                 Else
-                    sRow = e.Row
-                    sCol = e.Column
+                    With spr_ActingList.Sheets("조회")
+                    End With
                 End If
             End If
         End If
@@ -369,6 +368,7 @@ Partial Public Class frmBatchActing
 
     Private Sub mnuAct_Click(sender As Object, e As EventArgs) Handles mnuAct.Click, mnuActcancel.Click, mnuRefuse.Click
         Dim nActing As String = 0
+        Dim sRow As Integer
         Dim oCol As Integer
         Dim Rct As String = sender.Name.ToString
 
@@ -381,16 +381,13 @@ Partial Public Class frmBatchActing
         End If
 
         oCol = 0
-        blockActing(sCol, nActing, oCol)
+        blockActing(sRow, nActing, oCol)
 
     End Sub
 
-    Private sRow As Integer = -1
-    Private sCol As Integer = -1
-
     ''' <summary>
-    ''' Sets the doses of the selected rows to nActing (0 cancel, 1 given, 2 refused): those of the slot of the
-    ''' right-clicked column Col, or of every slot the selection covers. Given or refused needs a dose time.
+    ''' Sets the selected doses to nActing (0 cancel, 1 given, 2 refused); a slot counts when the selection covers
+    ''' one of its three columns. Given or refused needs a dose time.
     ''' </summary>
     Private Sub blockActing(ByVal Col As Long, ByVal nActing As String, Optional ByVal oCol As Integer = 0)
         Dim i As Long
@@ -399,15 +396,15 @@ Partial Public Class frmBatchActing
 
         Dim a() As Integer
         ReDim Preserve a(0)
-        a(0) = sRow
         Dim ra As Integer = 0
 
         kk = 0
         With spr_ActingList.Sheets("조회")
             If .SelectionCount > 0 Then
                 ' Row numbers are collected only for several ranges or for one range over more
-                ' than one row. Otherwise a holds just the right-clicked row, and overlapping
+                ' than one row. A single-row selection gives a its own row, and overlapping
                 ' ranges add the same row more than once.
+                a(0) = .GetSelection(0).Row
                 If .SelectionCount > 1 Or .GetSelection(0).RowCount > 1 Then
                     Dim r As CellRange
                     For j = 0 To .SelectionCount - 1
@@ -423,19 +420,14 @@ Partial Public Class frmBatchActing
             kk = UBound(a)
 
             For j = kk To 0 Step -1
-                If a(j) < 0 OrElse a(j) >= .RowCount OrElse Not TypeOf .Rows(a(j)).Tag Is SprTag Then Continue For
+                If a(j) < 0 OrElse .Rows(a(j)).Tag Is Nothing Then Continue For
                 For k As Integer = 1 To 6
-                    Dim cC As Integer = .Columns("C" & k).Index, cT As Integer = .Columns("시간" & k).Index
-                    Dim hit As Boolean = (Col >= cC And Col <= cT)
-                    For s As Integer = 0 To .SelectionCount - 1
-                        Dim r As CellRange = .GetSelection(s)
-                        If r.Column >= 0 AndAlso r.Column <= cT AndAlso r.Column + r.ColumnCount - 1 >= cC AndAlso r.Row <= a(j) AndAlso a(j) < r.Row + r.RowCount Then hit = True
-                    Next
-                    If Not hit Then Continue For
+                    Dim cC As Integer = .Columns("C" & k).Index
+                    If Not (.IsSelected(a(j), cC) Or .IsSelected(a(j), cC + 1) Or .IsSelected(a(j), cC + 2)) Then Continue For
                     If Val(nActing) = 0 Then
                         .Cells(a(j), cC).Value = 0
                         .Cells(a(j), cC + 1).Value = ""
-                    ElseIf Trim(Replace(.Cells(a(j), cT).Text, ":", "")) <> "" Then
+                    ElseIf Replace(.Cells(a(j), cC + 2).Text, ":", "") <> "" Then
                         .Cells(a(j), cC).Value = Val(nActing)
                         If Trim(.Cells(a(j), cC + 1).Text) = "" Then .Cells(a(j), cC + 1).Value = CurrentUser.Name
                     End If

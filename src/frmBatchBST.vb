@@ -219,7 +219,7 @@ WHERE vs_auto = {auto}"
 
     Public Sub mPrint()
         Dim sHeadFont, sInfoFont, sTitleLine, sInfoLine, sPrintYmd, sRegYmd, sTitle, sSaup As String
-        Dim sBydong As String = Trim(com_bydong.Text)
+        Dim sBydong As String = ""
 
         If Trim(mUsrR.aPrint) <> "1" Then
             MsgBox(mUsrR.Name & "님은 `인쇄`권한이 없습니다.!!" & vbCrLf & vbCrLf & "권한관리자에게 문의하세요.!!", MsgBoxStyle.Information, "가 나 시 스 템 (주)")

@@ -296,7 +296,6 @@ Partial Public Class frmBatchDementiaResult
         End Select
 
         RS = My_SELECT(myCon, Sql, WSREC.DBDir)
-        spr_List.Sheets(0).RowCount = RS.Rows.Count
         If RS.Rows.Count > 0 Then
             I = 0
             J = 0

@@ -216,7 +216,7 @@ Partial Public Class frmBatchDementiaResult
 
                 oldRowKey = drlR.Saup & drlR.Weibgu & drlR.Chart & drlR.Yuhyung & drlR.Jinchal & drlR.Symd
 
-                If BaseListR.수납마감.사용 AndAlso _currentUser.Part = "8" AndAlso PStatusData.GetCheckMsg(_currentUser, drlR.Saup, drlR.Chart, "1", Ymd, drlR.Ibymd) <> "" Then
+                If BaseListR.수납마감.사용 AndAlso _currentUser.Part = "8" AndAlso PStatusData.GetCheckMsg(_currentUser, drlR.Saup, drlR.Chart, "1", Ymd, NursingState.Ibymd) <> "" Then
                     '// 수납담닥업무에서 사용 && 수납마감 함 자료는 조회않함
                 Else
                     If Trim(newRowKey) <> Trim(oldRowKey) Then

@@ -12,7 +12,7 @@ Public Class frmBatchNsPsy
     Private Sub frmBatchNsPsy_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         SpreadSetCursor(Me)
 
-        If Not FormLoad Then Call Environment_Setting()
+        Call Environment_Setting()
 
         FormLoad = True
     End Sub
@@ -52,9 +52,6 @@ Public Class frmBatchNsPsy
     End Sub
 
     Public Sub firstSetting()
-        Call Environment_Setting()
-        FormLoad = True
-
         If Trim(WRUsrR.Bu) = "11" And Trim(WRUsrR.SeBu) <> "00" Then
             With cmbDong
                 .Text = WRUsrR.SeBu & " " & bsBaseNameSeek("1", WRUsrR.SeBu)

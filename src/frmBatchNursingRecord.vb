@@ -570,8 +570,7 @@ AND ( ch_endymd = '' OR ( ch_endymd <> '' AND ch_endymd >= '{3}' )) ",
 
         '-----------------------------------------------------------------------------------------------------------------------
         '2018-04-16 직원이 입력한 경우 관리자환경설정 사용을보류 체크 하면 다른 직원 입력한 경우 수정 / 삭제 되지 않도록 조치
-        Dim OtherUsers = Function(r As Integer) WSREC.PassYn And Trim(mUsrR.Part) <> "9" And Trim(spr_RecordList.Sheets(0).Cells(r, 8).Value) <> "" And UCase(mUsrR.ID) <> UCase(spr_RecordList.Sheets(0).Cells(r, 8).Value)
-        If OtherUsers(Row) Then
+        If WSREC.PassYn And Trim(mUsrR.Part) <> "9" And Trim(spr_RecordList.Sheets(0).Cells(Row, 8).Value) <> "" And UCase(mUsrR.ID) <> UCase(spr_RecordList.Sheets(0).Cells(Row, 8).Value) Then
             Msg("다른사용자가 등록한 간호기록은 삭제할 수 없습니다.!!", MessageBoxButtons.OK, 1, "")
             Return False
         End If
@@ -606,7 +605,7 @@ AND ( ch_endymd = '' OR ( ch_endymd <> '' AND ch_endymd >= '{3}' )) ",
                 AndAlso .SelectionCount > 0 AndAlso (.SelectionCount > 1 Or .GetSelection(0).RowCount > 1) Then
 
                 For Row = 0 To .RowCount - 1
-                    If .IsSelected(Row, .ActiveColumnIndex) AndAlso Not OtherUsers(Row) Then
+                    If .IsSelected(Row, .ActiveColumnIndex) Then
                         DeleteRecordRow.Invoke(Row)
                     End If
                 Next

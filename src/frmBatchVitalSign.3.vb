@@ -198,7 +198,7 @@ Partial Public Class frmBatchVitalSign
                 ' is "8".
                 If BaseListR.수납마감.사용 = True Then
                     If mUsrR.Part = "8" Then
-                        If cspModCommon.PStatusData.GetCheckMsg(mUsrR, iVsR.Saup, iVsR.Chart, "1", sYmd, iVsR.ibYmd) <> "" Then
+                        If cspModCommon.PStatusData.GetCheckMsg(mUsrR, iVsR.Saup, iVsR.Chart, "1", sYmd, NursingState.Ibymd) <> "" Then
                             ' Jumping to nextRow skips the nRow increment, so the next patient is
                             ' written into the row this one would have used.
                             GoTo nextRow
@@ -310,7 +310,6 @@ Partial Public Class frmBatchVitalSign
 
 nextRow:
             Next
-            sh.RowCount = nRow
 
             sh = Nothing
             dt = Nothing
