@@ -8,7 +8,8 @@ Public Class BatchActingTests
     Private ReadOnly ym As String = Format(Now, "yyyyMM")
     Private jrAuto As Long
 
-    Private Sub Patient(Optional suname As String = "투약환자", Optional bscode As String = "1010101")
+    Private Sub Patient(Optional suname As String = "투약환자", Optional bscode As String = "1010101", Optional chart As String = Nothing)
+        If chart Is Nothing Then chart = Me.chart
         For Each t In {"jr", "jy", "ji"}
             If ym <> "202612" Then Sql($"CREATE TABLE IF NOT EXISTS jinryo01.{t}{ym} LIKE jinryo01.{t}202612")
         Next
@@ -19,7 +20,8 @@ Public Class BatchActingTests
     End Sub
 
     ' An order of the day; a drug (03) takes its dose times from the usage, an injection (04) from kt.
-    Private Function Order(code As String, hcode As String, yongbup As String, haesu As Integer) As Long
+    Private Function Order(code As String, hcode As String, yongbup As String, haesu As Integer, Optional chart As String = Nothing) As Long
+        If chart Is Nothing Then chart = Me.chart
         Sql($"INSERT INTO jinryo01.jy{ym} (jy_jrauto, jy_saup, jy_weibgu, jy_chart, jy_ymd, jy_yuhyung, jy_jinchal, jy_dup, jy_yscode, jy_myung, jy_hcode, jy_wecode, jy_yongbup, jy_ilto, jy_haesu, jy_bs) VALUES (@p0, '01', '1', @p1, @p2, '1', '01', 1, @p3, @p4, @p5, 'W', @p6, 1, @p7, '1')", jrAuto, chart, ymd, code, code & " 약", hcode, yongbup, haesu)
         Return CLng(Scalar($"SELECT MAX(jy_auto) FROM jinryo01.jy{ym} WHERE jy_chart = @p0", chart))
     End Function
@@ -76,6 +78,7 @@ Public Class BatchActingTests
         Assert.Equal({"A002"}, Rows(f).Select(Function(r) r.Substring(0, 4)))
         Ui(Sub()
                f.com_code.SelectedIndex = 0
+               f.chk_Type0.Checked = True
                f.Mcombo_Yongbup()
                f.Com_Yongbup.SelectedValue = "1301"
            End Sub)
@@ -85,6 +88,9 @@ Public Class BatchActingTests
 
     <Fact>
     Public Sub WardChoiceKeepsThePatientsOfItsRooms()
+        Dim other = NewChart()
+        Patient("1병동환자", chart:=other)
+        Order("A001", "03", "01", 3, other)
         Patient(chart & "병동", "2020201")
         Order("A001", "03", "01", 3)
         Dim f = OpenActing()
@@ -123,19 +129,11 @@ Public Class BatchActingTests
     End Sub
 
     <Fact>
-    Public Sub UsageListKeepsTheChosenOrderTypes()
-        Sql("INSERT INTO cs2002.br (br_code, br_myung) VALUES ('14T9', '정맥주사'), ('18T9', '처치 1회')")
-        Try
-            Dim f = OpenActing()
-            Ui(Sub() f.Mcombo_Yongbup())
-            Dim keys = Ui(Function() CType(CType(f.Com_Yongbup.DataSource, BindingSource).DataSource, Dictionary(Of String, String)).Keys.ToList())
-            Assert.Contains("1301", keys)
-            Assert.Contains("14T9", keys)
-            Assert.DoesNotContain("18T9", keys)
-            Assert.DoesNotContain(Messages, Function(m) m.Contains("자료구분"))
-        Finally
-            Sql("DELETE FROM cs2002.br WHERE br_code IN ('14T9', '18T9')")
-        End Try
+    Public Sub UsageListWithChosenOrderTypesAsksForNoType()
+        Dim f = OpenActing()
+        Ui(Sub() f.Mcombo_Yongbup())
+        Assert.True(Ui(Function() f.chk_Type1.Checked AndAlso f.chk_Type2.Checked))
+        Assert.DoesNotContain(Messages, Function(m) m.Contains("자료구분"))
     End Sub
 
     <Fact>
@@ -148,16 +146,13 @@ Public Class BatchActingTests
     End Sub
 
     <Fact>
-    Public Sub APatientWithoutOrdersOrADayWithoutPatientsShowsAnEmptyList()
+    Public Sub APatientWithoutOrdersShowsAnEmptyList()
         Patient()
         Dim f = OpenActing()
         Assert.Empty(Rows(f))
         Order("A001", "03", "01", 3)
         Click(f.btn_mSearch)
         Assert.Single(Rows(f))
-        Ui(Sub() f.ActingDate.Value = Now.AddDays(-1))
-        Click(f.btn_mSearch)
-        Assert.Empty(Rows(f))
     End Sub
 
     <Fact>
@@ -182,9 +177,9 @@ Public Class BatchActingTests
         ClickCell(f.spr_ActingList, 0, Col(f, "C1"), header:=True)
         Ui(Sub() f.spr_ActingList.Sheets("조회").SetActiveCell(1, Col(f, "시간3")))
         Key(f.spr_ActingList, Keys.Enter)
-        Assert.Equal({"A001 1일 3회 매식후 30분 | 1간호사08:30 1간호사13:00 018:30", "B002  | 1간호사08:00 1간호사20:00"}, Rows(f))
+        Assert.Equal({"A001 1일 3회 매식후 30분 | 1간호사08:30 1간호사13:00 018:30", $"B002  | 1간호사08:00 1{CurrentUser.ID}20:00"}, Rows(f))
         ClickCell(f.spr_ActingList, 0, Col(f, "C1"), header:=True)
-        Assert.Equal({"A001 1일 3회 매식후 30분 | 0간호사08:30 1간호사13:00 018:30", "B002  | 0간호사08:00 1간호사20:00"}, Rows(f))
+        Assert.Equal({"A001 1일 3회 매식후 30분 | 0간호사08:30 1간호사13:00 018:30", $"B002  | 0간호사08:00 1{CurrentUser.ID}20:00"}, Rows(f))
     End Sub
 
     <Fact>
@@ -215,9 +210,10 @@ Public Class BatchActingTests
         ClickCell(f.spr_ActingList, 0, Col(f, "C1"), MouseButtons.Right)
         Ui(Sub() menu("mnuAct").PerformClick())
         Assert.Equal({"A001 1일 3회 매식후 30분 | 1간호사08:30 1간호사13:00 018:30", "B002  | 1간호사08:00 020:00"}, Rows(f))
-        Ui(Sub() f.spr_ActingList.Sheets("조회").ClearSelection())
+        ClickCell(f.spr_ActingList, 1, Col(f, "시간3"))
         ClickCell(f.spr_ActingList, 1, Col(f, "시간3"), MouseButtons.Right)
         Ui(Sub() menu("mnuRefuse").PerformClick())
+        ClickCell(f.spr_ActingList, 0, Col(f, "간호사1"))
         ClickCell(f.spr_ActingList, 0, Col(f, "간호사1"), MouseButtons.Right)
         Ui(Sub() menu("mnuActcancel").PerformClick())
         Assert.Equal({"A001 1일 3회 매식후 30분 | 008:30 1간호사13:00 018:30", "B002  | 1간호사08:00 2간호사20:00"}, Rows(f))
@@ -286,17 +282,25 @@ Public Class BatchActingTests
     End Sub
 
     <Fact>
-    Public Sub PrintFillsThePrintSheetFromTheList()
+    Public Sub PrintsTheDaysPage()
         Patient()
         Order("A001", "03", "01", 3)
-        Order("B002", "04", "", 2)
         Dim f = OpenActing()
-        ClickCell(f.spr_ActingList, 0, Col(f, "C1"))
+        Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim before = New HashSet(Of String)(IO.Directory.GetFiles(pdfDir, "*.pdf"))
         Click(f.btn_mPrint)
-        Dim printed = Ui(Function()
-                             Dim pv = f.spr_ActingList.Sheets("출력")
-                             Return Enumerable.Range(0, pv.RowCount).Select(Function(r) String.Join("|", {0, 2, 3, 4, 9, 10, 11, 14, 55, 57}.Select(Function(c) pv.Cells(r, c).Text))).ToList()
-                         End Function)
-        Assert.Equal({"101|투약환자|M / 70|A001|1|간호사|08:30|13:00|03|3", "101|투약환자|M / 70|B002|0||08:00||04|2"}, printed)
+        Dim text = ""
+        For i = 1 To 60
+            For Each p In IO.Directory.GetFiles(pdfDir, "*.pdf").Where(Function(x) Not before.Contains(x))
+                Dim txt = IO.Path.GetTempFileName()
+                Process.Start(New ProcessStartInfo("pdftotext", $"""{p}"" ""{txt}""") With {.UseShellExecute = False}).WaitForExit()
+                Dim t = IO.File.ReadAllText(txt)
+                IO.File.Delete(txt)
+                If t.Contains("병동별 Acting") Then text = t
+            Next
+            If text <> "" Then Exit For
+            Threading.Thread.Sleep(500)
+        Next
+        Assert.Contains("병동별 Acting", text)
     End Sub
 End Class

@@ -243,13 +243,17 @@ Public Class BatchNursingRecordTests
         Dim old = modCommon.WSREC
         modCommon.WSREC.PassYn = True
         Try
-            SelectRows(f, other, third)
+            SelectRows(f, third)
             Ui(Sub() f.btn_sRecordDelete.RaiseClick())
             Pump(100)
         Finally
             modCommon.WSREC = old
         End Try
-        Assert.Equal("1|1|0", Scalar("SELECT GROUP_CONCAT(ns_dc ORDER BY ns_auto SEPARATOR '|') FROM cs2002.ns WHERE ns_auto IN (@p0, @p1, @p2)", a, b, c))
-        Assert.Equal({$"{third}|05:13|셋||{c}"}, Rows(f, chart, other, third))
+        Assert.Contains(Messages, Function(m) m.Contains("다른사용자가 등록한 간호기록은 삭제할 수 없습니다"))
+        Assert.Equal("1|0|0", Scalar("SELECT GROUP_CONCAT(ns_dc ORDER BY ns_auto SEPARATOR '|') FROM cs2002.ns WHERE ns_auto IN (@p0, @p1, @p2)", a, b, c))
+        SelectRows(f, other, third)
+        Ui(Sub() f.btn_sRecordDelete.RaiseClick())
+        Pump(100)
+        Assert.Equal("1|1|1", Scalar("SELECT GROUP_CONCAT(ns_dc ORDER BY ns_auto SEPARATOR '|') FROM cs2002.ns WHERE ns_auto IN (@p0, @p1, @p2)", a, b, c))
     End Sub
 End Class

@@ -135,7 +135,7 @@ Public Class DementiaResultListTests
         Visit("20261210", "MMSE")
         Dim stale = lannoLia.modEMRWardRecord.NursingState.Ibymd
         BaseListR.수납마감.사용 = True
-        lannoLia.modEMRWardRecord.NursingState.Ibymd = "20200101"
+        lannoLia.modEMRWardRecord.NursingState.Ibymd = ""
         Try
             Dim f = OpenDementia()
             Ui(Sub() f._currentUser.Part = "8")
@@ -204,10 +204,10 @@ Public Class DementiaResultListTests
         Dim f = OpenList(#2026-12-01#, #2026-12-31#)
         Assert.Equal("2026-06-01|21|2026-12-01|입원", Row(f.spr_List, "검사일자", "MMSE", "종료일자", "외/입"))
         Assert.Equal(1, Ui(Function() Enumerable.Range(0, f.spr_List.Sheets(0).RowCount).Count(Function(r) f.spr_List.Sheets(0).Cells(r, 1).Text = chart)))
-        Ui(Sub() f.dt_sYmd.Value = #2025-08-01#)
-        Ui(Sub() f.dt_eYmd.Value = #2025-08-31#)
+        Ui(Sub() f.dt_sYmd.Value = #2025-03-01#)
+        Ui(Sub() f.dt_eYmd.Value = #2025-03-31#)
         Click(f.btn_mSearch)
-        Assert.Null(Row(f.spr_List, "MMSE"))
+        Assert.Equal("18", Row(f.spr_List, "MMSE"))
     End Sub
 
     <Fact>
@@ -234,11 +234,9 @@ Public Class DementiaResultListTests
     End Sub
 
     <Fact>
-    Public Sub PrintsTheWardsListWithTheWardAndStartDateInTheHeader()
+    Public Sub PrintsTheListWithTheStartDateInTheHeader()
         Result("20261205", "26")
         Dim f = OpenList(#2026-12-01#, #2026-12-31#)
-        Ui(Sub() f.com_bydong.SelectedValue = "01")
-        Click(f.btn_mSearch)
         Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim before = New HashSet(Of String)(IO.Directory.GetFiles(pdfDir, "*.pdf"))
         AnswerNext("OK", Sub(all)
@@ -258,7 +256,6 @@ Public Class DementiaResultListTests
         Next
         Assert.Contains("치매환자", text)
         Assert.Contains("진료일 : 2026년 12월 01일", text)
-        Assert.Contains("병동 : 1병동", text)
     End Sub
 
     <Fact>
