@@ -22,6 +22,8 @@ Partial Public Class frmBatchActing
 
         sQry = ""
         spr_ActingList.Sheets("조회").RowCount = 0
+        ' TempDataSelect gives Nothing for a day without orders.
+        If dTJy Is Nothing Then Exit Sub
 
         ' Both lookup tables are read once before the loop and passed to timeStamp, instead of
         ' being queried per row.

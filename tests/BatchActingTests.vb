@@ -156,6 +156,17 @@ Public Class BatchActingTests
     End Sub
 
     <Fact>
+    Public Sub ADayWithPatientsButNoOrdersShowsAnEmptyList()
+        Patient()
+        Dim day = New Date(Now.Year, Now.Month, 1).AddMonths(-2)
+        Sql($"INSERT INTO jinryo01.jr{day:yyyyMM} (jr_saup, jr_weibgu, jr_chart, jr_ymd, jr_yuhyung, jr_jinchal, jr_suname) VALUES ('01', '1', @p0, @p1, '1', '01', '투약환자')", chart, Format(day, "yyyyMMdd"))
+        Dim f = OpenActing()
+        Ui(Sub() f.ActingDate.Value = day)
+        Click(f.btn_mSearch)
+        Assert.Empty(Rows(f))
+    End Sub
+
+    <Fact>
     Public Sub SearchWithoutAChartAsksForOneAndKeepsTheButtons()
         Dim f = OpenActing()
         Ui(Sub()
