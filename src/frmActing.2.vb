@@ -132,11 +132,9 @@ Partial Public Class frmActing
         ' empty.
         Do
             table_Name_jr = "jr" & Format(sDate, "yyyyMM")
+            If TableExists(DBName, table_Name_jr) = False Then ButtonEnabled(True) : Return False
             table_Name_jy = "jy" & Format(sDate, "yyyyMM")
-            If TableExists(DBName, table_Name_jr) = False OrElse TableExists(DBName, table_Name_jy) = False Then
-                ButtonEnabled(True)
-                Return False
-            End If
+            If TableExists(DBName, table_Name_jy) = False Then ButtonEnabled(True) : Return False
 
             If sbQuery.ToString <> "" Then sbQuery.AppendLine("UNION ALL")
             sbQuery.AppendLine(" SELECT jr_auto, jr_chart, jr_suname, jr_ymd, jr_etc3, jr_etc4, jr_gyobu, jr_yuhyung, jr_jinchal, jr_pulv, jr_sex, jr_age, ")
@@ -147,9 +145,10 @@ Partial Public Class frmActing
             sbQuery.AppendLine(" jy_gyobu, jy_username, jy_dc, jy_bilto, jy_changeorder, jy_etc1, jy_etc5, jy_etc11, CASE WHEN jy_etc15 = '' THEN '0' ELSE jy_etc15 END jy_etc15, jy_notpulv, jy_tewonyak, jy_etc24, jy_etc25 ")
             If Hanbang Then sbQuery.AppendLine(", jy_basis, jy_secode, jy_chim, jy_hyul1, jy_hyul2, jy_hyul3 ")
             '입원내역
-            sbQuery.AppendLine(", it_ibymd, it_fymd, it_teymd ")
-            ' The room is the latest bsh row dated on or before the order's own date.
-            sbQuery.AppendLine(", (SELECT bsh_bscode FROM " & cspModCommon.modCommon.WSREC.DBDir & ".bsh WHERE bsh_chart = it_chart AND bsh_ibymd = it_ibymd AND bsh_ymd <= jr_ymd ORDER BY bsh_ymd DESC LIMIT 1) bscode ")
+            sbQuery.AppendLine(", it_fymd, it_teymd ")
+            ' The room comes from the latest bsh row dated on or before sDate. Within each monthly
+            ' block that is the search start day moved by whole months, not the order's own date.
+            sbQuery.AppendLine(", (SELECT bsh_bscode FROM " & cspModCommon.modCommon.WSREC.DBDir & ".bsh WHERE bsh_chart = it_chart AND bsh_ibymd = it_ibymd AND bsh_ymd <= '" & Format(sDate, "yyyyMMdd") & "' ORDER BY bsh_ymd DESC LIMIT 1) bscode ")
             '수정내역
             sbQuery.AppendLine(", md_auto, md_haesu, md_dup, md_etc2, md_username, md_chk1, md_chk2, md_chk3, md_chk4, md_chk5, md_chk6, md_time1, md_time2, md_time3, md_time4, md_time5, md_time6, md_user1, md_user2, md_user3, md_user4, md_user5, md_user6 ")
 
@@ -274,7 +273,7 @@ Partial Public Class frmActing
         Dim ModuGubun As String = ""
 
         If cmbSearchGubun.Visible Then
-            ModuGubun = Strings.Left(cmbSearchGubun.Text, 2)
+            ModuGubun = Strings.Left(cmbSearchGubun.SelectedItem.ToString, 2)
         End If
 
         Dim iRow As DataRow
@@ -331,7 +330,7 @@ Partial Public Class frmActing
                             ' For part 8 users, any patient whose closing check returns a message
                             ' is skipped entirely.
                             If mUsrR.Part = "8" Then
-                                If cspModCommon.PStatusData.GetCheckMsg(mUsrR, myJrR.Saup, myJrR.Chart, "1", myJrR.Ymd, Trim(iRow("it_ibymd") & "")) <> "" Then
+                                If cspModCommon.PStatusData.GetCheckMsg(mUsrR, myJrR.Saup, myJrR.Chart, "1", myJrR.Ymd, NursingState.Ibymd) <> "" Then
                                     Continue For '입원기록 수납마감체크를 해야하는 사용자라면
                                 End If
                             End If

@@ -395,7 +395,7 @@ Partial Public Class frmActing
         ComPublic.frmPrescriptions.SelectedCellChecking(sprActing.Sheets("Acting"), Chk, ComPublic.frmPrescriptions.SelectGubun.No)
     End Sub
 
-    Private Sub chk기간_CheckedChanged(sender As Object, e As EventArgs) Handles chk기간.Click
+    Private Sub chk기간_CheckedChanged(sender As Object, e As EventArgs) Handles chk기간.CheckedChanged
 
         If FormLoadChk = False Then Exit Sub
 
@@ -447,8 +447,7 @@ Partial Public Class frmActing
     End Sub
 
     Private Sub cmbSil_s_Enter(sender As Object, e As EventArgs) Handles cmbSil_s.Enter, cmbSil_e.Enter
-        Dim ward As String = CStr(csCombo.SelectedValue(cmbWard2, 0))
-        clsEMRWardRecode.ComboSet_Sil(sender, CStr(csCombo.SelectedValue(cmbWard, 0)), If(Val(ward) > 0, ward, ""))
+        clsEMRWardRecode.ComboSet_Sil(sender, CStr(csCombo.SelectedValue(cmbWard, 0)), CStr(csCombo.SelectedValue(cmbWard2, 0)))
     End Sub
 
 

@@ -23,7 +23,7 @@ Partial Public Class frmBatchPickup
         Dim i As Integer = 0
         Dim stMsg As String
         For i = 1 To 6
-            stMsg = If(i < BaseListR.PStateArr.Count, BaseListR.PStateArr(i), "")
+            stMsg = BaseListR.PStateArr(i)
             Dim chk As CheckBoxX = CType(stPnlPState.Controls(String.Format("chkPState{0}", i)), CheckBoxX)
             chk.Visible = (stMsg <> "")
             chk.Text = stMsg

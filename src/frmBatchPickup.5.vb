@@ -468,8 +468,7 @@ L0:
             If ReJr6 = True Then
                 Jr4 = "2"
             Else
-                ' The acting state follows the acted orders (Jr6), not the picked-up ones.
-                Jr4 = IIf(Jr6 > 0, "1", "0")
+                Jr4 = IIf(PickupedChecked = True, "1", "0")
             End If
 
             Rs.Dispose()

@@ -351,13 +351,19 @@ Partial Public Class frmBatchPickup
 
     End Sub
 
-    Private Sub chk_Type0_Click(sender As Object, e As EventArgs) Handles chk_Type0.CheckedChanged
-        For i As Integer = 1 To 6
-            Dim chk = CType(FindControlByName("chk_Type" & i, Me), CheckBoxX)
-            If chk Is Nothing Then Continue For
-            If Not chk_Type0.Checked Then chk.Checked = False
-            chk.Enabled = Not chk_Type0.Checked
-        Next
+    Private Sub chk_Type0_Click(sender As Object, e As EventArgs) Handles chk_Type0.Click
+        Dim i As Integer
+        If chk_Type0.Checked = True Then
+            For i = 1 To 6
+                CType(FindControlByName("chk_Type" & i, Me), CheckBoxX).Checked = False
+                CType(FindControlByName("chk_Type" & i, Me), CheckBoxX).Enabled = True
+            Next
+        Else
+            For i = 1 To 6
+                CType(FindControlByName("chk_Type" & i, Me), CheckBoxX).Enabled = False
+            Next
+
+        End If
     End Sub
 
     Private Sub chk_OrderDay_CheckedChanged(sender As Object, e As EventArgs) Handles chk_OrderDay.CheckedChanged
@@ -514,9 +520,7 @@ Partial Public Class frmBatchPickup
                       ORDER by jy_yscode ASC
                     ) "
 
-            If Not TableManagement.Instance.Exists(DBNAME & Saup, "jy" & bYmd) Then
-                ' A month without its table adds nothing.
-            ElseIf Trim(UnionStr) = "" Then
+            If Trim(UnionStr) = "" Then
                 UnionStr = Bqry
             Else
                 ' UNION ALL keeps every month's rows. Each subquery groups by jy_yscode, giving
@@ -608,7 +612,6 @@ Partial Public Class frmBatchPickup
         Dim code As String = ""
         Dim comment As String = ""
         Dim hStr As String = ""
-        com_Code.DataSource = Nothing
         com_Code.Items.Clear()
 
         ''-[사업자]-''
@@ -628,7 +631,6 @@ Partial Public Class frmBatchPickup
         End If
 
         sQry = jyUnionStringMaking(sSaup, sYmd, eYmd, hStr)
-        If sQry = "" Then Exit Sub
 
         dt = My_SELECT(myCon, sQry, WSREC.DBDir)
         If dt.Rows.Count < 1 Then
@@ -650,7 +652,7 @@ Partial Public Class frmBatchPickup
 
                 ' Only consecutive repeats of a code are skipped, which relies on the rows
                 ' arriving sorted by code.
-                If Trim(oldCode) <> Trim(code) AndAlso Not uItemlist2.ContainsKey(code) Then
+                If Trim(oldCode) <> Trim(code) Then
 
                     sTemp = code
                     ' LSet pads the code to 8 characters so the names line up in the list.

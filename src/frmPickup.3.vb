@@ -133,8 +133,7 @@ Partial Public Class frmPickup
 
         Dim Sil_s As String = csCombo.SelectedValue(cmbSil_s, 0)
         Dim Sil_e As String = csCombo.SelectedValue(cmbSil_e, 0)
-        Dim Chart As String = Trim(CStr(txtChart.Tag))
-        If Chart = "" AndAlso txtChart.Text.Contains("(") Then Chart = Trim(Split(txtChart.Text, "(")(0))
+        Dim Chart As String = txtChart.Tag
         ' The code is the text before the first double space in the combo.
         Dim Ysname As String = Trim(Split(cmbYsCode.Text, "  ")(0))
 
@@ -373,7 +372,7 @@ Partial Public Class frmPickup
                         If CurrentUser.Part = "8" Then
                             ' When 수납마감 is in use, part-8 users do not see patients for which
                             ' GetCheckMsg returns a message.
-                            If Not PStatusData.GetCheckMsg(CurrentUser, jr.Saup, jr.Chart, "1", jr.Ymd, jr.Ibymd) = "" Then Continue For
+                            If Not PStatusData.GetCheckMsg(CurrentUser, jr.Saup, jr.Chart, "1", jr.Ymd, NursingState.Ibymd) = "" Then Continue For
                         End If
                     End If
 

@@ -224,7 +224,7 @@ Partial Public Class frmPickup
             Else
                 Dim pTag = sv.Cells(i, sv.Columns(If(chkDC.Checked, "DCP", "P")).Index).Value
                 If pTag Is Nothing OrElse String.IsNullOrEmpty(pTag.ToString()) Then Continue For
-                Churi = If(CStr(pTag) = "True", 1, CInt(Val(pTag)))
+                Churi = If(Trim(sv.Cells(i, sv.Columns(If(chkDC.Checked, "DCP", "P")).Index).Value) = True, 1, 0)
             End If
 
             ' dicJy is rebuilt for each row, so jy saves are per row. dicJr accumulates across

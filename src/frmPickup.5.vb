@@ -158,7 +158,7 @@ Partial Public Class frmPickup
 
             ' UNION ALL does not remove duplicates. GROUP BY works only inside one month, so a
             ' code ordered in several months appears once per month in the result.
-            If TableManagement.Instance.Exists(dbName, "jy" & iYM) Then rStr = If(Trim(rStr) = "", jyStr, rStr & " UNION ALL " & jyStr)
+            rStr = If(Trim(rStr) = "", jyStr, rStr & " UNION ALL " & jyStr)
 
             iMM = iMM + 1
             If iMM > 12 Then

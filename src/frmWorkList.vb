@@ -322,8 +322,8 @@ Public Class frmWorkList
         SQL = SQL & ControlChars.Lf & "WHERE jr_auto = jy_jrauto AND jy_saup = '" & MySqlHelper.EscapeString(Saup & "") & "'"
         SQL = SQL & ControlChars.Lf & "  AND jy_weibgu = '1'"
         SQL = SQL & ControlChars.Lf & "  AND jy_ymd = '" & Ymd & "' "
-        If Jinchal <> "00" Then
-            SQL = SQL & ControlChars.Lf & " AND jy_jinchal = '" & MySqlHelper.EscapeString(Jinchal) & "' "
+        If Trim(com_jinchal.SelectedValue) <> "00" Then
+            SQL = SQL & ControlChars.Lf & " AND jy_jinchal = '" & MySqlHelper.EscapeString(com_jinchal.SelectedValue & "") & "' "
         End If
         If Trim(subSql) <> "" Then
             SQL = SQL & ControlChars.Lf & " AND ( " & subSql & " ) "
@@ -544,8 +544,8 @@ Public Class frmWorkList
         ' empty ch_endymd.
         SQL = SQL & ControlChars.Lf & "  AND (( it_gubun <> '2' AND it_ibymd <= '" & Ymd & "' AND ( ch_startymd <= '" & Ymd & "' AND ( ch_endymd = '' OR  ch_endymd >= '" & Ymd & "' )))"
         SQL = SQL & ControlChars.Lf & "      OR ( it_gubun = '2' AND it_ibymd <= '" & Ymd & "' AND ch_startymd <= '" & Ymd & "' AND  ch_endymd >= '" & Ymd & "' ))"
-        If Jinchal <> "00" Then
-            SQL = SQL & ControlChars.Lf & " AND jy_jinchal = '" & MySqlHelper.EscapeString(Jinchal) & "' "
+        If Trim(com_jinchal.SelectedValue) <> "00" Then
+            SQL = SQL & ControlChars.Lf & " AND jy_jinchal = '" & MySqlHelper.EscapeString(com_jinchal.SelectedValue & "") & "' "
         End If
         If Trim(subSql) <> "" Then
             SQL = SQL & ControlChars.Lf & " AND ( " & subSql & " ) "
@@ -789,36 +789,69 @@ Public Class frmWorkList
     ''' column order.
     ''' </summary>
     Private Sub chk_Type1_Click(sender As Object, e As EventArgs) Handles chk_Type1.Click
-        spr_WorkList.Sheets(0).Columns(4).Visible = chk_Type1.Checked
+        If chk_Type1.Checked = True Then
+            spr_WorkList.Sheets(0).Columns(4).Visible = False
+        Else
+            spr_WorkList.Sheets(0).Columns(4).Visible = True
+        End If
     End Sub
 
     Private Sub chk_Type2_Click(sender As Object, e As EventArgs) Handles chk_Type2.Click
-        spr_WorkList.Sheets(0).Columns(5).Visible = chk_Type2.Checked
+        If chk_Type2.Checked = True Then
+            spr_WorkList.Sheets(0).Columns(5).Visible = False
+        Else
+            spr_WorkList.Sheets(0).Columns(5).Visible = True
+        End If
     End Sub
 
     Private Sub chk_Type3_Click(sender As Object, e As EventArgs) Handles chk_Type3.Click
-        spr_WorkList.Sheets(0).Columns(6).Visible = chk_Type3.Checked
+        If chk_Type3.Checked = True Then
+            spr_WorkList.Sheets(0).Columns(6).Visible = False
+        Else
+            spr_WorkList.Sheets(0).Columns(6).Visible = True
+        End If
     End Sub
 
     Private Sub chk_Type4_Click(sender As Object, e As EventArgs) Handles chk_Type4.Click
-        spr_WorkList.Sheets(0).Columns(7).Visible = chk_Type4.Checked
-        spr_WorkList.Sheets(0).Columns(8).Visible = chk_Type4.Checked
-        spr_WorkList.Sheets(0).Columns(9).Visible = chk_Type4.Checked
-        spr_WorkList.Sheets(0).Columns(10).Visible = chk_Type4.Checked
+        If chk_Type4.Checked = True Then
+            spr_WorkList.Sheets(0).Columns(7).Visible = False
+            spr_WorkList.Sheets(0).Columns(8).Visible = False
+            spr_WorkList.Sheets(0).Columns(9).Visible = False
+            spr_WorkList.Sheets(0).Columns(10).Visible = False
+        Else
+            spr_WorkList.Sheets(0).Columns(7).Visible = True
+            spr_WorkList.Sheets(0).Columns(8).Visible = True
+            spr_WorkList.Sheets(0).Columns(9).Visible = True
+            spr_WorkList.Sheets(0).Columns(10).Visible = True
+        End If
     End Sub
 
     Private Sub chk_Type5_Click(sender As Object, e As EventArgs) Handles chk_Type5.Click
-        spr_WorkList.Sheets(0).Columns(11).Visible = chk_Type5.Checked
-        spr_WorkList.Sheets(0).Columns(12).Visible = chk_Type5.Checked
-        spr_WorkList.Sheets(0).Columns(13).Visible = chk_Type5.Checked
-        spr_WorkList.Sheets(0).Columns(14).Visible = chk_Type5.Checked
+        If chk_Type5.Checked = True Then
+            spr_WorkList.Sheets(0).Columns(11).Visible = False
+            spr_WorkList.Sheets(0).Columns(12).Visible = False
+            spr_WorkList.Sheets(0).Columns(13).Visible = False
+            spr_WorkList.Sheets(0).Columns(14).Visible = False
+        Else
+            spr_WorkList.Sheets(0).Columns(11).Visible = True
+            spr_WorkList.Sheets(0).Columns(12).Visible = True
+            spr_WorkList.Sheets(0).Columns(13).Visible = True
+            spr_WorkList.Sheets(0).Columns(14).Visible = True
+        End If
     End Sub
 
     Private Sub chk_Type6_Click(sender As Object, e As EventArgs) Handles chk_Type6.Click
-        spr_WorkList.Sheets(0).Columns(15).Visible = chk_Type6.Checked
-        spr_WorkList.Sheets(0).Columns(16).Visible = chk_Type6.Checked
-        spr_WorkList.Sheets(0).Columns(17).Visible = chk_Type6.Checked
-        spr_WorkList.Sheets(0).Columns(18).Visible = chk_Type6.Checked
+        If chk_Type6.Checked = True Then
+            spr_WorkList.Sheets(0).Columns(15).Visible = False
+            spr_WorkList.Sheets(0).Columns(16).Visible = False
+            spr_WorkList.Sheets(0).Columns(17).Visible = False
+            spr_WorkList.Sheets(0).Columns(18).Visible = False
+        Else
+            spr_WorkList.Sheets(0).Columns(15).Visible = True
+            spr_WorkList.Sheets(0).Columns(16).Visible = True
+            spr_WorkList.Sheets(0).Columns(17).Visible = True
+            spr_WorkList.Sheets(0).Columns(18).Visible = True
+        End If
     End Sub
 
     Private Sub chkYangbang_CheckValueChanged(sender As Object, e As EventArgs) Handles optYangbang.CheckValueChanged
@@ -853,7 +886,6 @@ Public Class frmWorkList
             With spr_WorkList
                 .Sheets(1).Visible = True
                 .Sheets(0).Visible = False
-                .ActiveSheetIndex = 1
             End With
         Else
             gp_GChkgroup.Visible = True
@@ -862,7 +894,6 @@ Public Class frmWorkList
             With spr_WorkList
                 .Sheets(0).Visible = True
                 .Sheets(1).Visible = False
-                .ActiveSheetIndex = 0
             End With
         End If
     End Sub
@@ -871,33 +902,63 @@ Public Class frmWorkList
     ''' On sheet 1, columns 6–9 are 한방투약 and 10–17 are 한방시술.
     ''' </summary>
     Private Sub chk_TypeH1_Click(sender As Object, e As EventArgs) Handles chk_TypeH1.Click
-        spr_WorkList.Sheets(1).Columns(4).Visible = chk_TypeH1.Checked
+        If chk_TypeH1.Checked = True Then
+            spr_WorkList.Sheets(1).Columns(4).Visible = False
+        Else
+            spr_WorkList.Sheets(1).Columns(4).Visible = True
+        End If
     End Sub
 
     Private Sub chk_TypeH2_Click(sender As Object, e As EventArgs) Handles chk_TypeH2.Click
-        spr_WorkList.Sheets(1).Columns(5).Visible = chk_TypeH2.Checked
+        If chk_TypeH2.Checked = True Then
+            spr_WorkList.Sheets(1).Columns(5).Visible = False
+        Else
+            spr_WorkList.Sheets(1).Columns(5).Visible = True
+        End If
     End Sub
 
     Private Sub chk_TypeH3_Click(sender As Object, e As EventArgs) Handles chk_TypeH3.Click
-        With spr_WorkList.Sheets(1)
-            .Columns(6).Visible = chk_TypeH3.Checked
-            .Columns(7).Visible = chk_TypeH3.Checked
-            .Columns(8).Visible = chk_TypeH3.Checked
-            .Columns(9).Visible = chk_TypeH3.Checked
-        End With
+        If chk_TypeH3.Checked = True Then
+            With spr_WorkList.Sheets(1)
+                .Columns(6).Visible = False
+                .Columns(7).Visible = False
+                .Columns(8).Visible = False
+                .Columns(9).Visible = False
+            End With
+        Else
+            With spr_WorkList.Sheets(1)
+                .Columns(6).Visible = True
+                .Columns(7).Visible = True
+                .Columns(8).Visible = True
+                .Columns(9).Visible = True
+            End With
+        End If
     End Sub
 
     Private Sub chk_TypeH4_Click(sender As Object, e As EventArgs) Handles chk_TypeH4.Click
-        With spr_WorkList.Sheets(1)
-            .Columns(10).Visible = chk_TypeH4.Checked
-            .Columns(11).Visible = chk_TypeH4.Checked
-            .Columns(12).Visible = chk_TypeH4.Checked
-            .Columns(13).Visible = chk_TypeH4.Checked
-            .Columns(14).Visible = chk_TypeH4.Checked
-            .Columns(15).Visible = chk_TypeH4.Checked
-            .Columns(16).Visible = chk_TypeH4.Checked
-            .Columns(17).Visible = chk_TypeH4.Checked
-        End With
+        If chk_TypeH4.Checked = True Then
+            With spr_WorkList.Sheets(1)
+                .Columns(10).Visible = False
+                .Columns(11).Visible = False
+                .Columns(12).Visible = False
+                .Columns(13).Visible = False
+                .Columns(14).Visible = False
+                .Columns(15).Visible = False
+                .Columns(16).Visible = False
+                .Columns(17).Visible = False
+            End With
+        Else
+            With spr_WorkList.Sheets(1)
+                .Columns(10).Visible = True
+                .Columns(11).Visible = True
+                .Columns(12).Visible = True
+                .Columns(13).Visible = True
+                .Columns(14).Visible = True
+                .Columns(15).Visible = True
+                .Columns(16).Visible = True
+                .Columns(17).Visible = True
+            End With
+        End If
     End Sub
 
     ''' <summary>

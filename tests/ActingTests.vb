@@ -341,6 +341,19 @@ Public Class ActingTests
     End Sub
 
     <Fact>
+    Public Sub RightClickOnASearchOptionOpensItsMenu()
+        Dim f = OpenActing(False)
+        Ui(Sub()
+               Dim ev As New MouseEventArgs(MouseButtons.Right, 1, 2, 2, 0)
+               For Each m In {"OnMouseDown", "OnMouseUp"}
+                   f.optOk1.GetType().GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.optOk1, {ev})
+               Next
+           End Sub)
+        Assert.Equal("처리|True", Ui(Function() $"{f.ctmsSearch.Tag}|{f.ctmsSearch.Visible}"))
+        Ui(Sub() f.ctmsSearch.Close())
+    End Sub
+
+    <Fact>
     Public Sub SavesAndResetsTheLayoutAndTheDefaultSearchState()
         Dim f = OpenActing(False)
         Try

@@ -138,7 +138,18 @@ Namespace DevComponents.DotNetBar
         Public ReadOnly Property SubItems As SubItemsCollection
         Public Property AutoExpandOnClick As Boolean
         Public Property AutoCheckOnClick As Boolean
+        Public Event CheckedChanged As EventHandler
+        Private _checked As Boolean
         Public Property Checked As Boolean
+            Get
+                Return _checked
+            End Get
+            Set(value As Boolean)
+                If value = _checked Then Return
+                _checked = value
+                RaiseEvent CheckedChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
         Public Property BeginGroup As Boolean
         Public Property ButtonStyle As eButtonStyle
         Public Property ImagePaddingHorizontal As Integer

@@ -144,7 +144,8 @@ Namespace DevComponents.DotNetBar.Controls
         End Sub
     End Class
 
-    ''' <summary>A check box; with CheckBoxStyle RadioButton it acts as a radio button among the radio-style boxes of its parent.</summary>
+    ''' <summary>A check box; with CheckBoxStyle RadioButton it acts as a radio button among the radio-style boxes of its parent.
+    ''' As in DotNetBar, Click comes before the state changes (handlers read the old state), and a right click raises MouseClick.</summary>
     Public Class CheckBoxX
         Inherits CheckBox
 
@@ -153,6 +154,7 @@ Namespace DevComponents.DotNetBar.Controls
 
         Public Sub New()
             BackColor = Color.Transparent
+            AutoCheck = False
         End Sub
 
         Public ReadOnly Property BackgroundStyle As New ElementStyle
@@ -176,7 +178,6 @@ Namespace DevComponents.DotNetBar.Controls
             End Get
             Set(value As eCheckBoxStyle)
                 _cbStyle = value
-                AutoCheck = value <> eCheckBoxStyle.RadioButton
                 Invalidate()
             End Set
         End Property
@@ -201,8 +202,31 @@ Namespace DevComponents.DotNetBar.Controls
         End Property
 
         Protected Overrides Sub OnClick(e As EventArgs)
-            If _cbStyle = eCheckBoxStyle.RadioButton AndAlso Not Checked Then Checked = True
             MyBase.OnClick(e)
+            If _cbStyle = eCheckBoxStyle.RadioButton Then
+                If Not Checked Then Checked = True
+            ElseIf CheckState = CheckState.Unchecked Then
+                CheckState = CheckState.Checked
+            ElseIf CheckState = CheckState.Checked AndAlso ThreeState Then
+                CheckState = CheckState.Indeterminate
+            Else
+                CheckState = CheckState.Unchecked
+            End If
+        End Sub
+
+        ' Mono's CheckBox raises no MouseClick for the right button.
+        Private _mouseClicked As Boolean
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            _mouseClicked = False
+            MyBase.OnMouseDown(e)
+        End Sub
+        Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
+            _mouseClicked = True
+            MyBase.OnMouseClick(e)
+        End Sub
+        Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
+            MyBase.OnMouseUp(e)
+            If e.Button = MouseButtons.Right AndAlso Not _mouseClicked AndAlso ClientRectangle.Contains(e.Location) Then OnMouseClick(e)
         End Sub
 
         Protected Overrides Sub OnCheckedChanged(e As EventArgs)

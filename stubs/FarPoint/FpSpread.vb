@@ -111,6 +111,13 @@ Namespace FarPoint.Win.Spread
                 If IsHandleCreated Then Invalidate()
             End If
         End Sub
+        Friend Sub SheetHidden(sv As SheetView)
+            If sv IsNot ActiveSheet Then Return
+            For k = 1 To _sheets.Count - 1
+                Dim i = (_active + k) Mod _sheets.Count
+                If _sheets(i).Visible Then ActiveSheetIndex = i : Return
+            Next
+        End Sub
         Friend Sub SheetsChanged()
             If _active >= _sheets.Count Then _active = Math.Max(0, _sheets.Count - 1)
             barsDirty = True

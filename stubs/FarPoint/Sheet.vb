@@ -93,7 +93,7 @@ Namespace FarPoint.Win.Spread
         Friend ReadOnly Store As New CellStore
         Friend ReadOnly Spans As New List(Of CellRange)
         Public Property DefaultStyle As New NamedStyle
-        Public Property Visible As Boolean = True
+        Public Overridable Property Visible As Boolean = True
         Public Property AutoText As HeaderAutoText = HeaderAutoText.Letters
         Friend MustOverride ReadOnly Property RowList As List(Of Row)
         Friend MustOverride ReadOnly Property ColList As List(Of Column)
@@ -388,7 +388,15 @@ Namespace FarPoint.Win.Spread
         Friend Data As New CellData
         Friend Area As GridArea
         Public Property Tag As Object
-        Public Property Visible As Boolean = True
+        Private _visible As Boolean = True
+        Public Property Visible As Boolean
+            Get
+                Return _visible
+            End Get
+            Set(v As Boolean)
+                _visible = v : Touch()
+            End Set
+        End Property
         Public Property Resizable As Boolean = True
         Public Property VisualStyles As FarPoint.Win.VisualStyles = FarPoint.Win.VisualStyles.Auto
         Protected Sub Touch()

@@ -68,6 +68,16 @@ Namespace FarPoint.Win.Spread
 
         Public Property SheetName As String
         Public Property Tag As Object
+        ' Hiding the active sheet makes the next shown sheet the active one.
+        Public Overrides Property Visible As Boolean
+            Get
+                Return MyBase.Visible
+            End Get
+            Set(v As Boolean)
+                MyBase.Visible = v
+                If Not v Then Parent?.SheetHidden(Me)
+            End Set
+        End Property
         Public ReadOnly Property FpSpread As FpSpread
             Get
                 Return Parent

@@ -171,7 +171,7 @@ Namespace cspModCommon
                                         Dim t = txt.Text.Trim()
                                         If t = "" Then txt.Tag = "" : Return
                                         Dim key = t.Split("("c)(0).Trim()
-                                        Dim dt = My_SELECT(myCon, $"SELECT wj_chart, wj_suname FROM wj WHERE wj_chart = '{SqlStr(key)}' OR wj_suname = '{SqlStr(key)}' ORDER BY wj_chart LIMIT 2", WSREC.DBDir)
+                                        Dim dt = My_SELECT(myCon, "SELECT wj_chart, wj_suname FROM wj WHERE wj_chart = @key OR wj_suname = @key ORDER BY wj_chart LIMIT 2", WSREC.DBDir, param:=New With {.key = key})
                                         If dt.Rows.Count = 1 Then
                                             txt.Text = $"{dt.Rows(0)(0)} ({dt.Rows(0)(1)})"
                                         ElseIf dt.Rows.Count = 0 Then
