@@ -250,8 +250,8 @@ Partial Public Class frmBatchPickup
         End With
 
         ' The last chart never sees a change of chart inside the loop, so its flush is done here.
-        If hasData = True AndAlso oldChart <> "" Then
-            Call jrPickupSave(Saup, oldChart)
+        If hasData = True Then
+            Call jrPickupSave(Saup, r.Chart)
         End If
         Return True
     End Function

@@ -650,9 +650,9 @@ Partial Public Class frmBatchPickup
                 code = Trim(dr.Item("jy_yscode") & "")
                 comment = Trim(dr.Item("jy_myung") & "")
 
-                ' Only consecutive repeats of a code are skipped, which relies on the rows
-                ' arriving sorted by code.
-                If Trim(oldCode) <> Trim(code) Then
+                ' Each month's rows come sorted by code, but a code ordered in several months
+                ' comes again after other codes, so a code already listed is skipped too.
+                If Trim(oldCode) <> Trim(code) AndAlso Not uItemlist2.ContainsKey(code) Then
 
                     sTemp = code
                     ' LSet pads the code to 8 characters so the names line up in the list.

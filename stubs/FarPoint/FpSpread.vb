@@ -155,7 +155,7 @@ Namespace FarPoint.Win.Spread
         End Property
         Private ReadOnly Property TabsShown As Boolean
             Get
-                Return TabStripPolicy = TabStripPolicy.Always OrElse (TabStripPolicy = TabStripPolicy.AsNeeded AndAlso _sheets.Count > 1)
+                Return TabStripPolicy = TabStripPolicy.Always OrElse (TabStripPolicy = TabStripPolicy.AsNeeded AndAlso _sheets.Where(Function(s) s.Visible).Count() > 1)
             End Get
         End Property
         Private Const TabH As Integer = 20
@@ -615,6 +615,8 @@ Namespace FarPoint.Win.Spread
             Dim x = 2, y = ClientSize.Height - TabH
             Using bmp As New Bitmap(1, 1), g = Graphics.FromImage(bmp)
                 For Each s In _sheets
+                    ' A hidden sheet has no tab.
+                    If Not s.Visible Then l.Add(Rectangle.Empty) : Continue For
                     Dim w = CInt(g.MeasureString(If(s.SheetName, ""), Font).Width) + 16
                     l.Add(New Rectangle(x, y, w, TabH - 1))
                     x += w
@@ -625,6 +627,7 @@ Namespace FarPoint.Win.Spread
         Private Sub PaintTabs(g As Graphics)
             Dim rects = TabRects()
             For i = 0 To rects.Count - 1
+                If rects(i).IsEmpty Then Continue For
                 g.FillRectangle(If(i = _active, Brushes.White, SystemBrushes.Control), rects(i))
                 g.DrawRectangle(SystemPens.ControlDark, rects(i))
                 BaseCellType.DrawText(g, rects(i), _sheets(i).SheetName, Font, Color.Black, CellHorizontalAlignment.Center, CellVerticalAlignment.Center, False)

@@ -76,6 +76,7 @@ Namespace FarPoint.Win.Spread
             Set(v As Boolean)
                 MyBase.Visible = v
                 If Not v Then Parent?.SheetHidden(Me)
+                Parent?.SheetsChanged()
             End Set
         End Property
         Public ReadOnly Property FpSpread As FpSpread
