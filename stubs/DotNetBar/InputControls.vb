@@ -145,7 +145,8 @@ Namespace DevComponents.DotNetBar.Controls
     End Class
 
     ''' <summary>A check box; with CheckBoxStyle RadioButton it acts as a radio button among the radio-style boxes of its parent.
-    ''' As in DotNetBar, Click comes before the state changes (handlers read the old state), and a right click raises MouseClick.</summary>
+    ''' As in DotNetBar, a check box raises Click before its state changes (handlers read the old state), a radio-style box after it
+    ''' is checked, and a right click raises MouseClick.</summary>
     Public Class CheckBoxX
         Inherits CheckBox
 
@@ -202,10 +203,10 @@ Namespace DevComponents.DotNetBar.Controls
         End Property
 
         Protected Overrides Sub OnClick(e As EventArgs)
+            If _cbStyle = eCheckBoxStyle.RadioButton AndAlso Not Checked Then Checked = True
             MyBase.OnClick(e)
-            If _cbStyle = eCheckBoxStyle.RadioButton Then
-                If Not Checked Then Checked = True
-            ElseIf CheckState = CheckState.Unchecked Then
+            If _cbStyle = eCheckBoxStyle.RadioButton Then Return
+            If CheckState = CheckState.Unchecked Then
                 CheckState = CheckState.Checked
             ElseIf CheckState = CheckState.Checked AndAlso ThreeState Then
                 CheckState = CheckState.Indeterminate
