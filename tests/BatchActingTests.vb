@@ -299,21 +299,9 @@ Public Class BatchActingTests
         Patient()
         Order("A001", "03", "01", 3)
         Dim f = OpenActing()
-        Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim before = New HashSet(Of String)(IO.Directory.GetFiles(pdfDir, "*.pdf"))
         Click(f.btn_mPrint)
-        Dim text = ""
-        For i = 1 To 60
-            For Each p In IO.Directory.GetFiles(pdfDir, "*.pdf").Where(Function(x) Not before.Contains(x))
-                Dim txt = IO.Path.GetTempFileName()
-                Process.Start(New ProcessStartInfo("pdftotext", $"""{p}"" ""{txt}""") With {.UseShellExecute = False}).WaitForExit()
-                Dim t = IO.File.ReadAllText(txt)
-                IO.File.Delete(txt)
-                If t.Contains("병동별 Acting") Then text = t
-            Next
-            If text <> "" Then Exit For
-            Threading.Thread.Sleep(500)
-        Next
+        Dim text = Printed(before, "병동별 Acting")
         Assert.Contains("병동별 Acting", text)
     End Sub
 End Class

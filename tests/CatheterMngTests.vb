@@ -72,23 +72,6 @@ Public Class CatheterMngTests
         Next
     End Function
 
-    Private ReadOnly pdfDir As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-
-    ''' <summary>The text of a PDF printed since before with the title; its font drops some glyphs (0, 유치), so the chart is not searched.</summary>
-    Private Function Printed(before As HashSet(Of String), title As String) As String
-        For i = 1 To 60
-            For Each p In IO.Directory.GetFiles(pdfDir, "*.pdf").Where(Function(x) Not before.Contains(x))
-                Dim txt = IO.Path.GetTempFileName()
-                Process.Start(New ProcessStartInfo("pdftotext", $"""{p}"" ""{txt}""") With {.UseShellExecute = False}).WaitForExit()
-                Dim text = IO.File.ReadAllText(txt)
-                IO.File.Delete(txt)
-                If text.Contains(title) Then before.Add(p) : Return text
-            Next
-            Threading.Thread.Sleep(500)
-        Next
-        Return ""
-    End Function
-
     <Fact>
     Public Sub ListsCathetersInPlaceOnADateAllOrRemovedInAPeriod()
         Dim removed = NewChart()

@@ -237,23 +237,11 @@ Public Class DementiaResultListTests
     Public Sub PrintsTheListWithTheStartDateInTheHeader()
         Result("20261205", "26")
         Dim f = OpenList(#2026-12-01#, #2026-12-31#)
-        Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim before = New HashSet(Of String)(IO.Directory.GetFiles(pdfDir, "*.pdf"))
         AnswerNext("OK", Sub(all)
                          End Sub)
         Click(f.btn_mPrint)
-        Dim text = ""
-        For i = 1 To 60
-            For Each p In IO.Directory.GetFiles(pdfDir, "*.pdf").Where(Function(x) Not before.Contains(x))
-                Dim txt = IO.Path.GetTempFileName()
-                Process.Start(New ProcessStartInfo("pdftotext", $"""{p}"" ""{txt}""") With {.UseShellExecute = False}).WaitForExit()
-                Dim t = IO.File.ReadAllText(txt)
-                IO.File.Delete(txt)
-                If t.Contains("치매검사 결과 리스트") Then text = t
-            Next
-            If text <> "" Then Exit For
-            Threading.Thread.Sleep(500)
-        Next
+        Dim text = Printed(before, "치매검사 결과 리스트")
         Assert.Contains("치매환자", text)
         Assert.Contains("진료일 : 2026년 12월 01일", text)
     End Sub

@@ -161,23 +161,6 @@ Public Class EMRKardexTests
         Assert.Equal("1|어제 비고", Scalar("SELECT CONCAT(kar_dc, '|', kar_bigo) FROM cs2002.kardexlog WHERE kar_chart = @p0", chart))
         Assert.Equal({"그제 비고"}, Cells(Ui(Function() f.sprKardex.Sheets(0)), "비고"))
     End Sub
-    Private ReadOnly pdfDir As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-
-    ''' <summary>The text of a PDF printed since before whose text holds the title.</summary>
-    Private Function Printed(before As HashSet(Of String), title As String) As String
-        For i = 1 To 60
-            For Each p In IO.Directory.GetFiles(pdfDir, "*.pdf").Where(Function(x) Not before.Contains(x))
-                Dim txt = IO.Path.GetTempFileName()
-                Process.Start(New ProcessStartInfo("pdftotext", $"""{p}"" ""{txt}""") With {.UseShellExecute = False}).WaitForExit()
-                Dim text = IO.File.ReadAllText(txt)
-                IO.File.Delete(txt)
-                If text.Contains(title) Then before.Add(p) : Return text
-            Next
-            Threading.Thread.Sleep(500)
-        Next
-        Return ""
-    End Function
-
     <Fact>
     Public Sub PrintsAndExportsTheNoteHistory()
         Patient(chart)

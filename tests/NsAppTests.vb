@@ -140,23 +140,12 @@ Public Class NsAppTests
     <Fact>
     Public Sub PrintsTheAssessmentToThePrinterAfterSavingIt()
         Patient()
-        Dim dir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim before = New HashSet(Of String)(IO.Directory.GetFiles(dir, "*.pdf"))
+        Dim before = New HashSet(Of String)(IO.Directory.GetFiles(PdfDir, "*.pdf"))
         Dim f = OpenNsApp()
         Ui(Sub() f.txt혈압.Text = "145/95")
         Click(f.btn_mPrint)
         Assert.Equal("145/95", Saved("ins_hyulab"))
-        Dim text = ""
-        For i = 1 To 120
-            For Each p In IO.Directory.GetFiles(dir, "*.pdf").Where(Function(x) Not before.Contains(x))
-                Dim txt = IO.Path.GetTempFileName()
-                Process.Start(New ProcessStartInfo("pdftotext", $"""{p}"" ""{txt}""") With {.UseShellExecute = False}).WaitForExit()
-                If IO.File.ReadAllText(txt).Contains(chart) Then text = IO.File.ReadAllText(txt)
-                IO.File.Delete(txt)
-            Next
-            If text <> "" Then Exit For
-            Threading.Thread.Sleep(500)
-        Next
+        Dim text = Printed(before, chart)
         Assert.Contains("145/95", text)
     End Sub
 End Class

@@ -183,6 +183,24 @@ Public Module TestHost
         Pump(100)
     End Sub
 
+    Public ReadOnly PdfDir As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+
+    ''' <summary>The text of a PDF printed (into PdfDir) since before whose text holds the title; "" when none comes within a minute.
+    ''' Its fonts drop some glyphs (digits, some Korean), so search ASCII or titles.</summary>
+    Public Function Printed(before As HashSet(Of String), title As String) As String
+        For i = 1 To 120
+            For Each p In IO.Directory.GetFiles(PdfDir, "*.pdf").Where(Function(x) Not before.Contains(x))
+                Dim txt = IO.Path.GetTempFileName()
+                Process.Start(New ProcessStartInfo("pdftotext", $"""{p}"" ""{txt}""") With {.UseShellExecute = False}).WaitForExit()
+                Dim text = IO.File.ReadAllText(txt)
+                IO.File.Delete(txt)
+                If text.Contains(title) Then before.Add(p) : Return text
+            Next
+            Threading.Thread.Sleep(500)
+        Next
+        Return ""
+    End Function
+
     ''' <summary>Whether the window takes input, that is no modal window left it disabled.</summary>
     Public Function TakesInput(f As Form) As Boolean
         Dim x = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUI")

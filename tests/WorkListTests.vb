@@ -232,23 +232,12 @@ Public Class WorkListTests
     Public Sub PrintsTheShownSheetToThePrinter()
         Patient()
         Order("mis01", "HERB-TEA", "03", "", wecode:="W")
-        Dim pdfDir = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim before = IO.Directory.GetFiles(pdfDir, "*.pdf").ToList()
+        Dim before = New HashSet(Of String)(IO.Directory.GetFiles(PdfDir, "*.pdf"))
         Dim f = OpenWorkList()
         Ui(Sub() f.optHanbang.Checked = True)
         Click(f.btn_mSearch)
         Click(f.btn_mPrint)
-        Dim text = ""
-        For i = 1 To 60
-            For Each p In IO.Directory.GetFiles(pdfDir, "*.pdf").Except(before)
-                Dim txt = IO.Path.GetTempFileName()
-                Process.Start(New ProcessStartInfo("pdftotext", $"""{p}"" ""{txt}""") With {.UseShellExecute = False}).WaitForExit()
-                If IO.File.ReadAllText(txt).Contains("Work List(") Then text = IO.File.ReadAllText(txt)
-                IO.File.Delete(txt)
-            Next
-            If text <> "" Then Exit For
-            Threading.Thread.Sleep(500)
-        Next
+        Dim text = Printed(before, "Work List(")
         Assert.Contains("HERB-TEA", text)
     End Sub
 
