@@ -217,21 +217,14 @@ Namespace cspModCommon
                 Dim ym = Right(kv.Key, 6)
                 Dim setSql = "jy_bs = @churi, jy_dilto = 1, jy_etc5 = @etc5" &
                              If(dcPickup, ", jy_etc11 = @dcIndex", "") & If(churi > 0, ", jy_changeorder = '0', jy_etc15 = '0'", "")
-                ' One statement per order: each auto is a parameter.
-                Dim p = Function(auto As Long) New With {.churi = CStr(churi), .etc5 = userId & vbTab & curTime, .dcIndex = CStr(dcIndex), auto}
-                For Each a In autos
-                    My_EXECUTE(myCon, $"UPDATE jy{ym} SET {setSql} WHERE jy_auto = @auto", db, param:=p(a))
-                Next
+                Dim p = New With {.churi = CStr(churi), .etc5 = userId & vbTab & curTime, .dcIndex = CStr(dcIndex), autos}
+                My_EXECUTE(myCon, $"UPDATE jy{ym} SET {setSql} WHERE jy_auto IN @autos", db, param:=p)
                 If UCase(WSREC.Setup204) = "Y" AndAlso TableManagement.Instance.Exists(db, "ji" & ym) Then
-                    For Each a In autos
-                        My_EXECUTE(myCon, $"UPDATE ji{ym} SET {setSql} WHERE jy_auto = @auto", db, param:=p(a))
-                    Next
+                    My_EXECUTE(myCon, $"UPDATE ji{ym} SET {setSql} WHERE jy_auto IN @autos", db, param:=p)
                 End If
                 Dim ch = If(hanbang, "hch", "ch") & ym
                 If TableManagement.Instance.Exists(WSREC.DBDir, ch) Then
-                    For Each a In autos
-                        My_EXECUTE(myCon, $"UPDATE {ch} SET ch_etc3 = @churi{If(dcPickup, ", ch_etc7 = @dcIndex", "")} WHERE ch_jyauto = @auto", WSREC.DBDir, param:=p(a))
-                    Next
+                    My_EXECUTE(myCon, $"UPDATE {ch} SET ch_etc3 = @churi{If(dcPickup, ", ch_etc7 = @dcIndex", "")} WHERE ch_jyauto IN @autos", WSREC.DBDir, param:=p)
                 End If
             Next
         End Sub

@@ -39,14 +39,25 @@ Namespace cspModCommon
             Return con
         End Function
 
-        ' param: an object whose properties give the values of @Name in the SQL (New With {.chart = …}).
+        ' param: an object whose properties give the values of @Name in the SQL (New With {.chart = …}); a list value
+        ' turns "IN @Name" into "IN (@Name0, @Name1, …)", as Dapper does.
         Private Function Cmd(con As MySqlConnection, sql As String, Optional param As Object = Nothing) As MySqlCommand
             Dim c As New MySqlCommand(sql, con)
             c.CommandTimeout = 120
             If _tx IsNot Nothing AndAlso _tx.Connection Is con Then c.Transaction = _tx
             If param IsNot Nothing Then
                 For Each p In param.GetType().GetProperties()
-                    c.Parameters.AddWithValue("@" & p.Name, p.GetValue(param))
+                    Dim v = p.GetValue(param)
+                    If TypeOf v Is IEnumerable AndAlso Not TypeOf v Is String Then
+                        Dim names As New List(Of String)
+                        For Each item In DirectCast(v, IEnumerable)
+                            names.Add("@" & p.Name & names.Count)
+                            c.Parameters.AddWithValue(names.Last(), item)
+                        Next
+                        c.CommandText = Text.RegularExpressions.Regex.Replace(c.CommandText, "@" & p.Name & "\b", "(" & String.Join(", ", names) & ")")
+                    Else
+                        c.Parameters.AddWithValue("@" & p.Name, v)
+                    End If
                 Next
             End If
             Return c
