@@ -1,10 +1,12 @@
--- The rows the start needs: business 01, one station/ward with rooms, one doctor, one nurse with every right,
+-- The rows the start needs: business 01, one station/ward with rooms, a doctor and a 한방 doctor, one nurse with every right,
 -- and the code rows the combos list. No patients or orders.
 USE cs2002;
 
 -- doctor (its saup is the business list: MCombox_Saup reads DISTINCT doctor_saup)
 INSERT IGNORE INTO doctor (doctor_saup, doctor_code, doctor_ymd, doctor_myung, doctor_kwamok, doctor_jungji)
-VALUES ('01', '01', '20000101', '김의사', '01', '');
+VALUES ('01', '01', '20000101', '김의사', '01', ''),
+-- a 한방 doctor (kwamok 80 and up): the 한방 side lists the businesses of these
+('01', '81', '20000101', '한의사', '80', '');
 
 -- station 01 (bsb_index 1) holding ward 101 (bsb_index 2); rooms 0101-0103 of ward 101 (bscode = ward + room)
 INSERT IGNORE INTO bsbase (bsb_index, bsb_station, bsb_ward, bsb_stationname, bsb_wardname) VALUES

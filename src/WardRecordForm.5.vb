@@ -38,8 +38,7 @@ Partial Public Class WardRecordForm
         SQL += vbLf + "WHERE nNH_saup = '" & EscapeSqlValue(Mid(com_saup.Text, 1, 2)) & "' "
         SQL += vbLf + "  AND nNH_chart = '" & EscapeSqlValue(txt_chart.Text) & "' "
         ' A row counts as existing only when business code, chart, admission date and the key held
-        ' in txt_chart.Tag all match. Any mismatch, including a Tag that does not hold the loaded
-        ' row's key, sends the save to the insert branch and creates a second row.
+        ' in txt_chart.Tag (set by the list's double-click or by the insert below) all match.
         SQL += vbLf + "  AND nNH_ibymd = '" & EscapeSqlValue(Mtrim(AdmissionDateInput.Text)) & "'"
         SQL += vbLf + "  AND nnh_auto = '" & EscapeSqlValue(txt_chart.Tag) & "'"
         ' Only the first row is used below, so the newest nNH_ymd wins if more than one row
@@ -426,12 +425,14 @@ Partial Public Class WardRecordForm
             ' The slash is removed from bscode before it is stored, so "A/B" is saved as "AB". The
             ' jumin, nursesign and etc columns are always written empty on insert.
             My_EXECUTE(myCon, SQL, WSREC.DBDir)
+            txt_chart.Tag = My_SELECT(myCon, "SELECT LAST_INSERT_ID()", WSREC.DBDir).Rows(0)(0) & ""
         End If
 
         ' The confirmation is shown after either branch, so it looks the same for an update and an
         ' insert.
         dt = Nothing
         MsgBox("저장이 완료 되었습니다.!!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "가 람 시 스 템 (주)")
+        IbwonList()
     End Sub
 
     Private Function EscapeSqlValue(value As Object) As String

@@ -31,6 +31,7 @@ Partial Public Class WardRecordForm
             End If
 
             MsgBox("삭제 되었습니다.!! ", MsgBoxStyle.Information, "가 온 정 보 (주)")
+            IbwonList()
         End If
 
     End Sub
@@ -200,6 +201,7 @@ Partial Public Class WardRecordForm
 
     Private Sub spr_IbwonList_CellDoubleClick(sender As Object, e As FarPoint.Win.Spread.CellClickEventArgs) Handles spr_IbwonList.CellDoubleClick
         Dim intRow As Integer
+        Call mNew()
         ' The row comes from the sheet's active row, not from the event arguments. The fixed
         ' column numbers below must match the list layout: 1 chart, 12 record key, 13 doctor,
         ' 14 insurance code, and so on.

@@ -4,6 +4,7 @@ Imports cspModels
 Imports cspCalculateStructure.clsCalculateStructure
 Imports FarPoint.Win.Spread
 Imports FarPoint.Win.Spread.CellType
+Imports FarPoint.Win.Spread.FlagNameType
 Imports MySql.Data.MySqlClient
 
 Partial Public Class frmActing

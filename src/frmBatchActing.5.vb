@@ -9,7 +9,7 @@ Imports cspModComSpread.modComSpread
 Imports cspModComRecord.modComRecord
 Imports cspDrawPrint.modDrawPrint
 Imports lannoLia.modEMRWardRecord
-Imports cspModComRecord.modDataSeek
+Imports lannoLia.modDataSeek
 Imports GrapeCity.Win.PluginInputMan
 Imports GrapeCity.Spreadsheet
 Imports GrapeCity.Spreadsheet.Win

@@ -330,6 +330,7 @@ Partial Public Class frmBatchActing
             With Me.spr_ActingList.Sheets("조회")
                 .Rows(iRow).Tag = vRecord
             End With
+            ActingSpreadDisplay(tlR, clR(i), clR(i).tsR, clR(i).mdUser)
             iRow += 1
         Next
 

@@ -161,8 +161,8 @@ Partial Public Class frmBatchActing
     End Sub
 
     Private Sub chk_Type0_Click(sender As Object, e As EventArgs) Handles chk_Type0.Click
-        ' Click comes before the toggle: unchecking chk_Type0 clears and enables chk_Type1 to chk_Type6,
-        ' while checking it disables them but keeps their state. All six controls must exist under these names.
+        ' Checking chk_Type0 clears and enables chk_Type1 to chk_Type6, while unchecking disables
+        ' them but keeps their state. All six controls must exist under these names.
         If chk_Type0.Checked = True Then
             For mCol As Integer = 1 To 6
                 Dim ct As DevComponents.DotNetBar.Controls.CheckBoxX =

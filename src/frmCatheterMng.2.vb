@@ -363,7 +363,7 @@ Partial Public Class frmCatheterMng
         Dim auto As Double = Val(lblAuto.Text)
         Dim Jinchal As String = Me.Jinchal
         ' This local Saup is what gets saved; SpecificCodeChk still reads the form's Saup field.
-        Dim Saup As String = DoctorSaupSeek3(Jinchal, iYmd.ToString("yyyyMMdd"))
+        Dim Saup As String = DoctorSaupSeek3(Jinchal, iYmd)
 
         Cmodel.InsertDate = iYmd.ToString("yyyy-MM-dd")
         Cmodel.iTime = iTime

@@ -59,8 +59,8 @@ Partial Public Class frmEMRWardRecord
                                                   Gan.Ibymd, Gan.bsCode, Gan.Teymd)
 
                 frmHMedication.mSearch()
-            ' This tab has no load action.
             Case "한방간호및처치"
+                frmHTreatment.mSearch()
 
             Case "I/O Sheet"
                 frmIOSheet.Environment_Setting(mUsrR, Gan.Saup, Gan.Ymd, Gan.Chart, Gan.Suname, Gan.Yuhyung,

@@ -1,5 +1,5 @@
 Imports cspDrawPrint.modPrint
-Imports lannoLia.JyRepositoryP
+Imports lannoLia.JyRepository
 Imports DevExpress.XtraEditors
 Imports ComPublic.ComFunc
 Imports cspControls

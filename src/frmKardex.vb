@@ -119,7 +119,10 @@ Partial Public Class frmKardex
 	''' Public, so code outside the assembly can replace this value at any time.
 	''' </summary>
 	Public mUsrR As cspVarSetup.clsVarSetup.userRecord
-	Public Property Hanbang As Boolean Implements ComPublic.IPublicMainBy.Hanbang
+	''' <summary>
+	''' As a Friend field, this can be set by any code in the assembly, not only by this form.
+	''' </summary>
+	Friend Property Hanbang As Boolean Implements ComPublic.IPublicMainBy.Hanbang
 	Public Property Weibgu As String = "1" Implements ComPublic.IPublicMainBy.Weibgu
 	'-- 속도 향상에 도움이 되라고 이와 같이 중첩 TYPE 선언 함 --
 	Private _kardexRecord As KardexRec

@@ -227,7 +227,7 @@ Partial Public Class frmMixPrint
             If Val(Station) < 1 Then
                 Station = "00"
             Else
-                stationSeek = modCommon.stationSeek(Station)
+                stationSeek = modDataSeek.stationSeek(Station)
             End If
         Else
             stationSeek = cmbBD2.SelectedValue

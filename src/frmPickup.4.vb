@@ -28,7 +28,7 @@ Partial Public Class frmPickup
                     jrData.jyYongbup = row.Yongbup
                     jrData.jyoilto = row.OIlto
                     jrData.jyoHaesu = row.OHaesu
-                    jrData.jyoYongbup = row.OYongbup
+                    jrData.jyoYongbup = row.Yongbup
                     ' When more than one date is given, the period shows as "min~max" from a
                     ' string comparison. Otherwise this row's Ymd is shown in the four-two-two
                     ' digit pattern.
@@ -225,6 +225,7 @@ Partial Public Class frmPickup
                 Dim pTag = sv.Cells(i, sv.Columns(If(chkDC.Checked, "DCP", "P")).Index).Value
                 If pTag Is Nothing OrElse String.IsNullOrEmpty(pTag.ToString()) Then Continue For
                 Churi = If(Trim(sv.Cells(i, sv.Columns(If(chkDC.Checked, "DCP", "P")).Index).Value) = True, 1, 0)
+                If Val(pTag) = 2 Then Churi = 2
             End If
 
             ' dicJy is rebuilt for each row, so jy saves are per row. dicJr accumulates across

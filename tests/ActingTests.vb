@@ -106,6 +106,33 @@ Public Class ActingTests
     End Sub
 
     <Fact>
+    Public Sub DoseSlotsAreThoseBatchActingShowsForTheSameOrders()
+        Sql("INSERT IGNORE INTO cs2002.kt (kt_code, kt_myung) VALUES ('25A2', '07001900')")
+        Patient()
+        Order("A002", yongbup:="02", haesu:=2)
+        Order("B001", hcode:="04", yongbup:="", haesu:=2)
+        Order("C001", hcode:="10", yongbup:="", haesu:=2)
+        Dim slots = Function(sv As FarPoint.Win.Spread.SheetView, time As String) Enumerable.Range(0, sv.RowCount).Select(Function(r) sv.Cells(r, sv.Columns("코드").Index).Text &
+                        String.Concat(Enumerable.Range(1, 6).Select(Function(k) "|" & Trim(Replace(sv.Cells(r, sv.Columns(time & k).Index).Text, ":", ""))))).ToList()
+        Dim f = OpenActing()
+        Dim acting = Ui(Function() slots(f.sprActing.Sheets(0), "Time"))
+        Assert.Equal({"A002|0830||1830|||", "B001|0800||2000|||", "C001|0700|1900||||"}, acting)
+        Dim b = Open(Of frmBatchActing)("BatchActing", chart)
+        Ui(Sub() b.chk_Type0.Checked = True)
+        Click(b.btn_mSearch)
+        Assert.Equal(acting, Ui(Function() slots(b.spr_ActingList.Sheets("조회"), "시간")))
+    End Sub
+
+    <Fact>
+    Public Sub TheOrdersStoredKindComesBeforeTheKindOfItsCode()
+        Patient()
+        Order("A001")
+        Order("H001", hcode:="04", yongbup:="", haesu:=1, more:="jy_etc25 = '침술'")
+        Dim f = OpenActing()
+        Assert.Equal({"내복", "침술"}, Ui(Function() Enumerable.Range(0, 2).Select(Function(r) f.sprActing.Sheets(0).Cells(r, f.sprActing.Sheets(0).Columns("구분").Index).Text).ToArray()))
+    End Sub
+
+    <Fact>
     Public Sub PeriodSearchListsEachDaysOrdersUnderTheirDate()
         Patient()
         Order("A001")

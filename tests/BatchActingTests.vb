@@ -295,13 +295,18 @@ Public Class BatchActingTests
     End Sub
 
     <Fact>
-    Public Sub PrintsTheDaysPage()
+    Public Sub PrintsTheDaysOrdersWithTheirGivenDoses()
         Patient()
-        Order("A001", "03", "01", 3)
+        Order("PRNA", "03", "01", 3)
+        Order("PRNB", "04", "", 2)
         Dim f = OpenActing()
-        Dim before = New HashSet(Of String)(IO.Directory.GetFiles(pdfDir, "*.pdf"))
+        ClickCell(f.spr_ActingList, 0, Col(f, "C2"))
+        Click(f.btn_mSave)
+        Dim before = New HashSet(Of String)(IO.Directory.GetFiles(PdfDir, "*.pdf"))
         Click(f.btn_mPrint)
         Dim text = Printed(before, "병동별 Acting")
-        Assert.Contains("병동별 Acting", text)
+        ' The PDF's fonts drop the glyphs they use first, so the second order's code and the given dose's time are read.
+        Assert.Contains("PRNB", text)
+        Assert.Contains("13:00", text)
     End Sub
 End Class

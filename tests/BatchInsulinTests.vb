@@ -9,7 +9,7 @@ Public Class BatchInsulinTests
 
     ' An admitted patient (it + ich) of ward 101; gubun "2" is discharged, ending on endYmd.
     Private Sub Patient(c As String, Optional kwamok As String = "01", Optional gubun As String = "1", Optional endYmd As String = "")
-        Sql("INSERT INTO cs2002.it (it_saup, it_chart, it_suname, it_ibymd, it_bscode, it_gubun, it_jinchal, it_sex, it_birthday) VALUES ('01', @p0, @p1, '20260101', '1010101', @p2, '01', 'F', '19500101')", c, c & "환자", gubun)
+        Sql("INSERT INTO cs2002.it (it_saup, it_chart, it_suname, it_ibymd, it_fymd, it_bscode, it_gubun, it_jinchal, it_sex, it_birthday) VALUES ('01', @p0, @p1, '20260101', '20260101', '1010101', @p2, '01', 'F', '19500101')", c, c & "환자", gubun)
         Dim itAuto = Scalar("SELECT MAX(it_auto) FROM cs2002.it WHERE it_chart = @p0", c)
         Sql("INSERT INTO cs2002.ich (ch_itauto, ch_saup, ch_chart, ch_ibymd, ch_yuhyung, ch_jabo, ch_kwamok, ch_startymd, ch_endymd) VALUES (@p0, '01', @p1, '20260101', '04', '1', @p2, '20260101', @p3)", itAuto, c, kwamok, endYmd)
     End Sub

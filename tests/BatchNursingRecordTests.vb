@@ -16,7 +16,7 @@ Public Class BatchNursingRecordTests
 
     ' An inpatient of ward 101 whose stay (ich) runs from startYmd to endYmd.
     Private Sub Patient(c As String, name As String, Optional startYmd As String = "20260101", Optional endYmd As String = "")
-        Sql("INSERT INTO cs2002.it (it_saup, it_chart, it_suname, it_ibymd, it_bscode, it_sex, it_birthday) VALUES ('01', @p0, @p1, '20260101', '101010101', 'F', '19500101')", c, name)
+        Sql("INSERT INTO cs2002.it (it_saup, it_chart, it_suname, it_ibymd, it_fymd, it_bscode, it_sex, it_birthday) VALUES ('01', @p0, @p1, '20260101', '20260101', '101010101', 'F', '19500101')", c, name)
         Sql("INSERT INTO cs2002.ich (ch_itauto, ch_saup, ch_chart, ch_ibymd, ch_startymd, ch_endymd, ch_jabo) SELECT MAX(it_auto), '01', @p0, '20260101', @p1, @p2, '0' FROM cs2002.it WHERE it_chart = @p0", c, startYmd, endYmd)
         Sql("INSERT INTO cs2002.bsh (bsh_chart, bsh_ibymd, bsh_ymd, bsh_bscode, bsh_jinchal) VALUES (@p0, '20260101', '20260101', '101010101', '01')", c)
     End Sub

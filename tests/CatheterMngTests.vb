@@ -154,6 +154,21 @@ Public Class CatheterMngTests
     End Sub
 
     <Fact>
+    Public Sub ANewInsertionIsSavedUnderTheBusinessOfTheDoctorOnItsDay()
+        Patient(chart)
+        Sql("UPDATE cs2002.it SET it_jinchal = '77' WHERE it_chart = @p0", chart)
+        Sql("INSERT IGNORE INTO cs2002.doctor (doctor_saup, doctor_code, doctor_ymd, doctor_myung, doctor_kwamok) VALUES ('01', '77', '20261201', '새의사', '01')")
+        Try
+            Dim f = OpenCatheter()
+            Ui(Sub() f.dti_insertYmd.Value = #2026-12-03#)
+            Click(f.btnSave)
+            Assert.Equal("01|77", Saved("ctl_saup, ctl_jinchal"))
+        Finally
+            Sql("DELETE FROM cs2002.doctor WHERE doctor_code = '77'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SaveRulesM0060OrderAndNoDate()
         Patient(chart)
         Catheter(chart, "20261203")

@@ -18,7 +18,7 @@ Public Class DementiaResultListTests
 
     Private Function Visit(weibgu As String, ymd As String, codes As String()) As Long
         If weibgu = "1" AndAlso Convert.ToInt64(Scalar("SELECT COUNT(*) FROM cs2002.it WHERE it_chart = @p0", chart)) = 0 Then
-            Sql("INSERT INTO cs2002.it (it_saup, it_gubun, it_chart, it_ibymd, it_bscode, it_suname, it_sex) VALUES ('01', '1', @p0, '20261201', '101010101', '치매환자', 'F')", chart)
+            Sql("INSERT INTO cs2002.it (it_saup, it_gubun, it_chart, it_ibymd, it_fymd, it_bscode, it_suname, it_sex) VALUES ('01', '1', @p0, '20261201', '20261201', '101010101', '치매환자', 'F')", chart)
             Sql("INSERT INTO cs2002.ich (ch_saup, ch_gubun, ch_chart, ch_ibymd, ch_kwamok) VALUES ('01', '0', @p0, '20261201', '01')", chart)
         End If
         Sql("INSERT INTO jinryo01.jr202612 (jr_saup, jr_weibgu, jr_chart, jr_ibymd, jr_ymd, jr_yuhyung, jr_jinchal, jr_suname, jr_sex, jr_age) VALUES ('01', @p2, @p0, '20261201', @p1, '1', '01', '치매환자', 'F', '80')", chart, ymd, weibgu)

@@ -14,7 +14,7 @@ Public Class EMRKardexTests
 
     Private Sub Patient(ch As String, Optional endYmd As String = "")
         Sql("INSERT INTO cs2002.wj (wj_chart, wj_suname, wj_jumin, wj_tel, wj_juso) VALUES (@p0, '카덱스환자', '5001012234567', '010-1111-2222', '서울시 중구')", ch)
-        Sql("INSERT INTO cs2002.it (it_saup, it_chart, it_suname, it_ibymd, it_bscode, it_jinchal, it_sex, it_birthday) VALUES ('01', @p0, '카덱스환자', @p1, '1010101', '01', 'F', '19500101')", ch, Ibymd)
+        Sql("INSERT INTO cs2002.it (it_saup, it_chart, it_suname, it_ibymd, it_fymd, it_bscode, it_jinchal, it_sex, it_birthday) VALUES ('01', @p0, '카덱스환자', @p1, @p1, '1010101', '01', 'F', '19500101')", ch, Ibymd)
         Sql("INSERT INTO cs2002.ich (ch_itauto, ch_saup, ch_chart, ch_ibymd, ch_yuhyung, ch_startymd, ch_endymd) SELECT it_auto, '01', it_chart, it_ibymd, '1', it_ibymd, @p1 FROM cs2002.it WHERE it_chart = @p0", ch, endYmd)
     End Sub
 

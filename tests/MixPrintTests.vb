@@ -228,14 +228,7 @@ Public Class MixPrintTests
         Dim jr = CLng(Scalar($"SELECT MAX(jr_auto) FROM mis01.jr{ym} WHERE jr_chart = @p0", chart))
         Sql($"INSERT INTO mis01.jy{ym} (jy_jrauto, jy_saup, jy_weibgu, jy_chart, jy_ymd, jy_yuhyung, jy_jinchal, jy_yscode, jy_myung, jy_hcode, jy_mcode, jy_yongbup, jy_ilto, jy_haesu, jy_dc, jy_lilto) VALUES (@p0, '01', '1', @p1, @p2, '1', '81', '첩약-병동', '보중익기탕', '03', '40', '01', 1, 2, '0', '0')", jr, chart, ymd)
         Dim jy = CLng(Scalar($"SELECT MAX(jy_auto) FROM mis01.jy{ym} WHERE jy_chart = @p0", chart))
-        ' The 한방 screen offers only businesses with a doctor of 과목 80 or above; the seed has none.
-        Sql("INSERT INTO cs2002.doctor (doctor_saup, doctor_code, doctor_ymd, doctor_jungji, doctor_kwamok, doctor_myung) VALUES ('01', '81', '20000101', '', '80', '한의사')")
-        Dim f As frmMixPrint
-        Try
-            f = OpenAs("", True)
-        Finally
-            Sql("DELETE FROM cs2002.doctor WHERE doctor_code = '81' AND doctor_myung = '한의사'")
-        End Try
+        Dim f = OpenAs("", True)
         Assert.Equal({$"{chart}|첩약-병동|보중익기탕"}, Ui(Function()
                                                             Dim sv = f.sprList.Sheets("첩약")
                                                             Return Enumerable.Range(0, sv.RowCount).Select(Function(r) sv.Cells(r, sv.Columns("차트번호").Index).Text & "|" & sv.Cells(r, sv.Columns("코드").Index).Text & "|" & sv.Cells(r, sv.Columns("명칭").Index).Text).ToArray()

@@ -9,7 +9,7 @@ Public Class NsAppTests
     Private itAuto As Long
 
     Private Sub Patient(Optional withWj As Boolean = True, Optional endymd As String = "")
-        Sql("INSERT INTO cs2002.it (it_saup, it_chart, it_suname, it_ibymd, it_bscode, it_sex, it_birthday) VALUES ('01', @p0, '기록환자', '20260101', '1010101', 'F', '19500101')", chart)
+        Sql("INSERT INTO cs2002.it (it_saup, it_chart, it_suname, it_ibymd, it_fymd, it_bscode, it_sex, it_birthday) VALUES ('01', @p0, '기록환자', '20260101', '20260101', '1010101', 'F', '19500101')", chart)
         itAuto = CLng(Scalar("SELECT it_auto FROM cs2002.it WHERE it_chart = @p0", chart))
         Sql("INSERT INTO cs2002.ich (ch_itauto, ch_saup, ch_chart, ch_ibymd, ch_yuhyung, ch_startymd, ch_endymd, ch_jabo) VALUES (@p0, '01', @p1, '20260101', '1', '20260101', @p2, '0')", itAuto, chart, endymd)
         Sql("INSERT INTO cs2002.bsh (bsh_chart, bsh_ibymd, bsh_ymd, bsh_bscode, bsh_jinchal) VALUES (@p0, '20260101', '20260101', '1010101', '01'), (@p0, '20260101', '20260601', '1010205', '01'), (@p0, '20260101', '20260701', '1010309', '01')", chart)

@@ -8,7 +8,7 @@ Public Class NsNHAppTests
     Private ReadOnly other As String = chart & "B"
 
     Private Sub Patient(c As String, Optional ibymd As String = "20260101", Optional gubun As String = "1", Optional teymd As String = "", Optional bscode As String = "101010101")
-        Sql("INSERT INTO cs2002.it (it_saup, it_gubun, it_chart, it_suname, it_ibymd, it_teymd, it_bscode, it_jinchal, it_sex) VALUES ('01', @p1, @p0, '정신환자', @p2, @p3, @p4, '01', 'F')", c, gubun, ibymd, teymd, bscode)
+        Sql("INSERT INTO cs2002.it (it_saup, it_gubun, it_chart, it_suname, it_ibymd, it_fymd, it_teymd, it_bscode, it_jinchal, it_sex) VALUES ('01', @p1, @p0, '정신환자', @p2, @p2, @p3, @p4, '01', 'F')", c, gubun, ibymd, teymd, bscode)
         Sql("INSERT INTO cs2002.ich (ch_saup, ch_chart, ch_ibymd, ch_yuhyung, ch_jabo) VALUES ('01', @p0, @p1, '04', '0')", c, ibymd)
         Sql("INSERT INTO cs2002.wj (wj_chart, wj_suname, wj_tel, wj_juso) VALUES (@p0, '정신환자', '010-1234', '서울')", c)
     End Sub
@@ -136,6 +136,24 @@ Public Class NsNHAppTests
         OpenPatient(f, chart)
         Click(f.btn_mDelete)
         Assert.Contains(Messages, Function(m) m.Contains("내역이 없습니다"))
+    End Sub
+
+    <Fact>
+    Public Sub APatientWithoutAnAssessmentStartsEmptyIsSavedOnceAndIsFoundAgainInTheList()
+        Patient(chart)
+        Assessment(chart)
+        Patient(other)
+        Dim f = OpenNsNH()
+        OpenPatient(f, chart)
+        OpenPatient(f, other)
+        Assert.Equal("|-1|False", Ui(Function() String.Join("|", {f.txt_Occupation.Text, f.com_Gyungro.SelectedIndex, f.chk_InCheck2.Checked})))
+        Ui(Sub() f.txt_Occupation.Text = "교사")
+        Click(f.btn_mSave)
+        Click(f.btn_mSave)
+        Assert.Equal("교사", Saved("nnh_occupation", other))
+        OpenPatient(f, other)
+        Click(f.btn_mDelete)
+        Assert.Equal(0L, Convert.ToInt64(Scalar("SELECT COUNT(*) FROM cs2002.nsnh WHERE nnh_chart = @p0", other)))
     End Sub
 
     <Fact>

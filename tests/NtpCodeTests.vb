@@ -188,6 +188,18 @@ Public Class NtpCodeTests
     End Sub
 
     <Fact>
+    Public Sub ATypedDrugCodeIsUpperCasedFromItsFirstKey()
+        Section(sec, "드레싱", "B1|소독|1|||")
+        Dim f = OpenSection(sec)
+        Ui(Sub() f.spr_sNtpcode.Sheets(0).SetActiveCell(0, 3))
+        For Each c In "drg010"
+            Ui(Sub() f.spr_sNtpcode.GetType().GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.spr_sNtpcode, {New KeyPressEventArgs(c)}))
+        Next
+        Key(Ui(Function() f.spr_sNtpcode.Controls.OfType(Of TextBox)().Single()), Keys.Enter)
+        Assert.Equal("DRG010", Ui(Function() f.spr_sNtpcode.Sheets(0).Cells(0, 3).Text))
+    End Sub
+
+    <Fact>
     Public Sub EnterOnADrugCodeLooksUpItsNameAndTheKeysMoveAddAndRemoveRows()
         Dim f = Open(Of frmNtpCode)("NtpCode")
         Dim sv = Ui(Function() f.spr_sNtpcode.Sheets(0))

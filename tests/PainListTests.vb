@@ -6,7 +6,7 @@ Public Class PainListTests
     Private ReadOnly chart As String = NewChart()
 
     Private Function OpenPainList() As frmPainList
-        Sql("INSERT INTO cs2002.it (it_chart, it_suname, it_ibymd, it_bscode) VALUES (@p0, '통증환자', '20260101', '101010101')", chart)
+        Sql("INSERT INTO cs2002.it (it_chart, it_suname, it_ibymd, it_fymd, it_bscode) VALUES (@p0, '통증환자', '20260101', '20260101', '101010101')", chart)
         Return Open(Of frmPainList)("PainList", chart)
     End Function
 

@@ -155,6 +155,20 @@ Public Class PickupTests
     End Sub
 
     <Fact>
+    Public Sub HeldRowsAreSavedAsHeld()
+        Patient()
+        Dim a = Order("A001")
+        Dim b = Order("A002")
+        Dim f = OpenPickup()
+        SelectRows(f, 0, 1)
+        Ui(Sub() f.Hold.PerformClick())
+        SelectRows(f, 1, 1)
+        Ui(Sub() f.픽업.PerformClick())
+        Click(f.btnSave)
+        Assert.Equal("2|1", Bs(a) & "|" & Bs(b))
+    End Sub
+
+    <Fact>
     Public Sub HeaderChoicesSelectAllCancelOnlyUnprocessedOrCancelAll()
         Patient()
         Order("A001", more:="jy_bs = '2'")

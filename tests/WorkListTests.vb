@@ -16,18 +16,20 @@ Public Class WorkListTests
         Next
         Sql("INSERT INTO cs2002.wj (wj_chart, wj_suname, wj_birthday) VALUES (@p0, '작업환자', '19500101')", chart)
         Sql("INSERT INTO cs2002.bsh (bsh_chart, bsh_ibymd, bsh_ymd, bsh_bscode) VALUES (@p0, '20260101', '20260101', @p1)", chart, bscode)
-        Sql("INSERT INTO cs2002.it (it_saup, it_chart, it_suname, it_ibymd, it_bscode, it_gubun) VALUES ('01', @p0, '작업환자', '20260101', @p1, '1')", chart, bscode)
+        Sql("INSERT INTO cs2002.it (it_saup, it_chart, it_suname, it_ibymd, it_fymd, it_bscode, it_gubun) VALUES ('01', @p0, '작업환자', '20260101', '20260101', @p1, '1')", chart, bscode)
         Sql("INSERT INTO cs2002.ich (ch_saup, ch_itauto, ch_chart, ch_ibymd, ch_kwamok, ch_startymd) SELECT '01', it_auto, it_chart, it_ibymd, '80', '20260101' FROM cs2002.it WHERE it_chart = @p0", chart)
         Sql($"INSERT INTO jinryo01.jr{ym} (jr_saup, jr_weibgu, jr_chart, jr_ymd, jr_pulv) VALUES ('01', '1', @p0, @p1, '1')", chart, ymd)
         jrAuto = CLng(Scalar($"SELECT MAX(jr_auto) FROM jinryo01.jr{ym} WHERE jr_chart = @p0", chart))
     End Sub
 
-    ' One order of the day in db (jinryo01 for 양방, mis01 for 한방).
+    ' One order of the day in db (jinryo01 for 양방, mis01 for 한방), in the order of the calls (jy_dup).
+    Private dup As Integer
     Private Sub Order(db As String, myung As String, hcode As String, bcode As String, Optional mcode As String = "", Optional gu As String = "",
                       Optional wecode As String = "", Optional ymdOf As String = Nothing, Optional dc As String = "", Optional chim As String = "", Optional hyul1 As String = "", Optional jinchal As String = "01", Optional orderday As String = Nothing)
-        Sql($"INSERT INTO {db}.jy{ym} (jy_jrauto, jy_saup, jy_weibgu, jy_chart, jy_ymd, jy_orderday, jy_jinchal, jy_myung, jy_hcode, jy_bcode, jy_mcode, jy_gu, jy_wecode, jy_ilto, jy_haesu, jy_yongbup, jy_dc, jy_chim, jy_hyul1)
-             VALUES (@p0, '01', '1', @p1, @p2, @p13, @p12, @p3, @p4, @p5, @p6, @p7, @p8, 1.5, 3, 'TID', @p9, @p10, @p11)",
-            jrAuto, chart, If(ymdOf, ymd), myung, hcode, bcode, mcode, gu, wecode, dc, chim, hyul1, jinchal, If(orderday, If(ymdOf, ymd)))
+        dup += 1
+        Sql($"INSERT INTO {db}.jy{ym} (jy_jrauto, jy_saup, jy_weibgu, jy_chart, jy_ymd, jy_orderday, jy_jinchal, jy_myung, jy_hcode, jy_bcode, jy_mcode, jy_gu, jy_wecode, jy_ilto, jy_haesu, jy_yongbup, jy_dc, jy_chim, jy_hyul1, jy_dup)
+             VALUES (@p0, '01', '1', @p1, @p2, @p13, @p12, @p3, @p4, @p5, @p6, @p7, @p8, 1.5, 3, 'TID', @p9, @p10, @p11, @p14)",
+            jrAuto, chart, If(ymdOf, ymd), myung, hcode, bcode, mcode, gu, wecode, dc, chim, hyul1, jinchal, If(orderday, If(ymdOf, ymd)), dup)
     End Sub
 
     ' Every open lists the whole day, so the test's rows go when it ends.

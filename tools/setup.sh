@@ -12,7 +12,8 @@ if [ -n "$need" ]; then
   DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $need >/dev/null
 fi
 bash "$here/db/start.sh"
-# PDF printer: PrintDocument output lands as PDF files in ~/PDF.
+# PDF printer: PrintDocument output lands as PDF files in ~/PDF (made here: the tests list it before the first print).
+mkdir -p "$HOME/PDF"
 if ! pgrep -x cupsd >/dev/null; then cupsd; sleep 1; fi
 if ! lpstat -p PDF >/dev/null 2>&1; then
   lpadmin -p PDF -v cups-pdf:/ -E -m lsb/usr/cups-pdf/CUPS-PDF_opt.ppd

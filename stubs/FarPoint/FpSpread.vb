@@ -915,6 +915,8 @@ Namespace FarPoint.Win.Spread
                 Dim tb As New TextBox With {.BorderStyle = BorderStyle.None, .Multiline = TypeOf ct Is TextCellType AndAlso DirectCast(ct, TextCellType).Multiline}
                 Dim tct = TryCast(ct, TextCellType)
                 If tct IsNot Nothing Then tb.CharacterCasing = tct.CharacterCasing : tb.MaxLength = Math.Max(1, tct.MaxLength)
+                ' The first key starts the box: the casing applies to it as to the keys that follow.
+                If tct IsNot Nothing AndAlso typed IsNot Nothing Then typed = If(tct.CharacterCasing = CharacterCasing.Upper, typed.ToUpper(), If(tct.CharacterCasing = CharacterCasing.Lower, typed.ToLower(), typed))
                 tb.Text = If(typed, sv.GetText(r, c))
                 If typed Is Nothing AndAlso EditModeReplace Then tb.SelectAll() Else tb.SelectionStart = tb.Text.Length
                 AddHandler tb.TextChanged, Sub() RaiseEvent EditChange(Me, New EditorNotifyEventArgs(view, tb, r, c))

@@ -234,8 +234,4 @@ Namespace FarPoint.Win.Spread
     Public NotInheritable Class DefaultSkins
         Public Shared ReadOnly Property [Default] As New SheetSkin With {.Name = "Default"}
     End Class
-
-    Public Enum FlagNameType
-        None = 0
-    End Enum
 End Namespace

@@ -64,9 +64,10 @@ Namespace cspModCommon
     End Class
 
     Public Class EMR인증
-        ' The kind of an order as shown in the 구분 column.
+        ' The kind of an order as shown in the 구분 column: the order's stored kind (jy_etc25), else from its codes.
         Public Class JyGubun
             Public Shared Function GetText(current As String, x As Object, hCode As String, mCode As String, ysCode As String) As String
+                If Trim(current) <> "" Then Return Trim(current)
                 Select Case Trim(hCode)
                     Case "03" : Return If(Trim(mCode) = "20", "외용", "내복")
                     Case "04" : Return If(Trim(mCode) >= "30" AndAlso Trim(mCode) <= "32", "수액", "주사")

@@ -78,8 +78,9 @@ Namespace cspModCommon
             Return Trim(yongbup)
         End Function
 
-        ' The dose times of an order into slots 1..Haesu ("HH:mm"): the order's own acting times (jy_etc24, e.g. "0800,1300"),
-        ' else the usage's dose pattern (br_toyak "110100") with the time table of kt 25xx (4 digits per dose).
+        ' The dose times of an order into slots 1..6 ("HH:mm"), at most Haesu of them: the order's own acting times (jy_etc24,
+        ' e.g. "0800,1300"), else the dose pattern and the times of kt 25xx (4 digits per slot) as modEMRWardRecord.timeStamp
+        ' finds them: a drug (03) takes the pattern of its usage (br_toyak) when it has a br row.
         Public Shared Sub TimeStamp(ByRef ts() As TimeStampRecord, hCode As String, haesu As Double, yongbup As String, hanbang As Boolean, actingTime As String,
                                     ysCode As String, dYs As Dictionary(Of String, DataRow), dKt As Dictionary(Of String, DataRow), dBr As Dictionary(Of String, DataRow))
             If ts Is Nothing OrElse ts.Length < 7 Then ReDim Preserve ts(6)
@@ -94,26 +95,40 @@ Namespace cspModCommon
                 Next
                 Return
             End If
-            Dim pattern = ""
-            Dim br As DataRow = Nothing
-            If Trim(hCode) = "03" AndAlso dBr IsNot Nothing AndAlso dBr.TryGetValue("13" & Trim(yongbup), br) Then pattern = Col(br, "br_toyak")
-            If pattern.Replace("0", "") = "" Then
-                pattern = New String("1"c, n).PadRight(6, "0"c)
-                If n = 2 Then pattern = "101000"
-            End If
-            Dim uj As String
-            If Trim(hCode) = "03" Then
-                Dim u = Col(br, "br_username")
-                uj = "3" & If(u = "1" OrElse (u = "3" AndAlso Not hanbang), u, "2")
+            Dim h = Trim(hCode)
+            Dim pattern = New String("1"c, n).PadRight(6, "0"c)
+            Dim br As DataRow = Nothing, kt As DataRow = Nothing
+            Dim uj As String, times As String
+            If h = "03" Then
+                uj = "32"
+                If Trim(yongbup) <> "" AndAlso dBr IsNot Nothing AndAlso dBr.TryGetValue("13" & Trim(yongbup), br) Then
+                    Dim u = Col(br, "br_username")
+                    If u = "1" OrElse (u = "3" AndAlso Not hanbang) Then uj = "3" & u
+                    pattern = Col(br, "br_toyak") & "00"
+                ElseIf n = 2 Then
+                    pattern = "101000"
+                End If
+                times = If(dKt IsNot Nothing AndAlso dKt.TryGetValue("25" & uj, kt), Col(kt, "kt_myung"), "0800130018002200")
             Else
-                uj = If(Trim(hCode).Length >= 2, Trim(hCode).Substring(1, 1), "0") & n
+                If h = "04" AndAlso n = 2 Then pattern = "101000"
+                Select Case If(hanbang AndAlso h <> "15", "", h)
+                    Case "10" : uj = "A" & n
+                    Case "11" : uj = "B" & n
+                    Case "12" : uj = "C" & n
+                    Case "13", "14", "15" : uj = "D" & n
+                    Case Else : uj = Mid(h, 2, 1) & n
+                End Select
+                If dKt Is Nothing OrElse Not dKt.TryGetValue("25" & uj, kt) Then
+                    times = If(h = "04", "0800130018002200", "")
+                Else
+                    times = Col(kt, "kt_myung")
+                    If Not hanbang AndAlso h = "04" AndAlso n = 2 Then times = Strings.Left(times, 4) & "0000" & Mid(times, 5, 4) & "0000"
+                End If
             End If
-            Dim kt As DataRow = Nothing
-            Dim times = If(dKt IsNot Nothing AndAlso dKt.TryGetValue("25" & uj, kt), Col(kt, "kt_myung"), "0800130018002200")
             Dim k = 0
             For i = 1 To 6
                 If Mid(pattern, i, 1) = "1" AndAlso (n = 0 OrElse k < n) Then
-                    Dim t = Mid(times, k * 4 + 1, 4)
+                    Dim t = Mid(times, (i - 1) * 4 + 1, 4)
                     k += 1
                     If t.Length = 4 AndAlso t <> "0000" Then ts(i).tTime = Ttrim(t) : ts(i).timeCheck = "1"
                 End If

@@ -38,14 +38,7 @@ Namespace cspModCommon
             Return True
         End Function
 
-        ' The ward's stations as a quoted IN list ('101','102'); the code itself when it has none; "" for all ("" or "00").
-        Public Function stationSeek(ward As Object) As String
-            Dim w = If(ward Is Nothing, "", ward.ToString().Trim())
-            If w = "" OrElse w = "00" Then Return ""
-            Dim dt = My_SELECT(myCon, "SELECT bsb_ward FROM bsbase WHERE bsb_index = '2' AND bsb_station = @station ORDER BY bsb_ward", WSREC.DBDir, New With {.station = w})
-            If dt.Rows.Count = 0 Then Return $"'{SqlStr(w)}'"
-            Return String.Join(",", dt.Rows.Cast(Of DataRow).Select(Function(r) $"'{SqlStr(r(0))}'"))
-        End Function
+
 
         ' Name of a ward (kind "1") or station (kind "2").
         Public Function bsBaseNameSeek(kind As Object, code As Object) As String
@@ -62,9 +55,10 @@ Namespace cspModCommon
             Return One("SELECT bd_myung FROM basedata WHERE bd_gubun = @gubun AND bd_code = @code LIMIT 1", param:=New With {.gubun = gubun & "", .code = code & ""})
         End Function
 
+        ' ymd: yyyyMMdd, dashed text ("2026-12-05") or a Date.
         Private Function DoctorOn(jinchal As Object, ymd As Object, col As String) As String
             Return One($"SELECT {col} FROM doctor WHERE doctor_code = @jinchal AND doctor_ymd <= @ymd AND (doctor_jungji = '' OR doctor_jungji >= @ymd) ORDER BY doctor_ymd DESC LIMIT 1",
-                       param:=New With {.jinchal = jinchal & "", .ymd = ymd & ""})
+                       param:=New With {.jinchal = jinchal & "", .ymd = If(TypeOf ymd Is Date, Format(ymd, "yyyyMMdd"), Mtrim(ymd))})
         End Function
 
         Public Function DoctorSaupSeek3(jinchal As Object, ymd As Object) As String

@@ -25,7 +25,7 @@ Public Class IbteController
         ' Only users whose Bu is "11" are filtered by the station looked up from Jinchal. Everyone
         ' else passes an empty station.
         If view.CurrentUser.Bu = "11" Then
-            msta = modCommon.stationSeek(view.CurrentUser.Jinchal)
+            msta = modDataSeek.stationSeek(view.CurrentUser.Jinchal)
         End If
         Dim lst As List(Of IbteModel) = IbteStorage.GetIbteList(date_, msta)
         view.ViewList(lst, date_)

@@ -38,6 +38,15 @@ Namespace cspModComRecord
             Return If(hanbang, "hmd", "md")
         End Function
 
+        ' The ward's stations as a quoted IN list ('101','102'); the code itself when it has none; "" for all ("" or "00").
+        Public Function stationSeek(ward As Object) As String
+            Dim w = If(ward Is Nothing, "", ward.ToString().Trim())
+            If w = "" OrElse w = "00" Then Return ""
+            Dim dt = My_SELECT(myCon, "SELECT bsb_ward FROM bsbase WHERE bsb_index = '2' AND bsb_station = @station ORDER BY bsb_ward", WSREC.DBDir, New With {.station = w})
+            If dt.Rows.Count = 0 Then Return $"'{SqlStr(w)}'"
+            Return String.Join(",", dt.Rows.Cast(Of DataRow).Select(Function(r) $"'{SqlStr(r(0))}'"))
+        End Function
+
         Private Function Scalar(sql As String, db As String, param As Object) As Object
             Dim dt As DataTable = My_SELECT(myCon, sql, db, param)
             If dt Is Nothing OrElse dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)(0)) Then Return Nothing
