@@ -74,8 +74,8 @@ Namespace cspModCommon
                     Case "05" : Return "방사선"
                     Case "06", "07" : Return "검사"
                     Case "08" : Return "처치"
-                    Case "" : Return If(Trim(ysCode) = "", "지시", If(current, ""))
-                    Case Else : Return If(String.IsNullOrEmpty(current), "기타", current)
+                    Case "" : Return If(Trim(ysCode) = "", "지시", "")
+                    Case Else : Return "기타"
                 End Select
             End Function
         End Class

@@ -38,8 +38,6 @@ Namespace cspModCommon
             Return True
         End Function
 
-
-
         ' Name of a ward (kind "1") or station (kind "2").
         Public Function bsBaseNameSeek(kind As Object, code As Object) As String
             If CStr(kind) = "2" Then Return One("SELECT bsb_wardname FROM bsbase WHERE bsb_index = '2' AND bsb_ward = @code LIMIT 1", param:=New With {.code = code & ""})
