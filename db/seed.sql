@@ -40,6 +40,8 @@ INSERT IGNORE INTO kt (kt_code, kt_myung) VALUES
 ('25D1', '0800'), ('25D2', '08002000'), ('25D3', '080014002000'), ('25D4', '0600120018002400'),
 ('2700', '식사시간'), ('2701', '아침'), ('2702', '점심'), ('2703', '저녁');
 INSERT IGNORE INTO hkt SELECT * FROM kt;
+-- hkt times stand by slot (the 한방 branch reads them as stored): 2542 is 08:00 in slot 1 and 20:00 in slot 3 (pattern 101000)
+REPLACE INTO hkt (kt_code, kt_myung) VALUES ('2542', '080000002000');
 
 -- br: usages ('13' + usage code); br_toyak marks the dose slots, br_username 1 before / 2 after meals / 3 bedtime
 INSERT IGNORE INTO br (br_code, br_myung, br_toyak, br_username) VALUES

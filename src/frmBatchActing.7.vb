@@ -61,9 +61,8 @@ Partial Public Class frmBatchActing
             .Cells(.RowCount - 1, 7).Value = clR.Chamgo   ''참고'
             .Cells(.RowCount - 1, 8).Value = Format(clR.Ilto, "#,##0.0000")  ''일투'
             ' Slot k uses columns 9+3k (check), 10+3k (user) and 11+3k (time), so slot 2 lands in
-            ' 15, 16 and 17. Slots run only to UBound(tsR)-1, so the last element of tsR is not
-            ' shown. Six slots fill 9 to 26 and leave 27 to 30 for the hidden codes.
-            For mCol = 0 To UBound(tsR) - 1
+            ' 15, 16 and 17. Six slots fill 9 to 26 and leave 27 to 30 for the hidden codes.
+            For mCol = 0 To UBound(tsR)
                 If Trim(tsR(mCol).Chk) = "1" Then
                     .Cells(.RowCount - 1, 9 + mCol * 3).Value = True            'Chk 디폴트 True'
                     .Cells(.RowCount - 1, 10 + mCol * 3).Value = Trim(tsR(mCol).User) '실시자 기본'

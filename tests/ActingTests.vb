@@ -112,15 +112,20 @@ Public Class ActingTests
         Order("A002", yongbup:="02", haesu:=2)
         Order("B001", hcode:="04", yongbup:="", haesu:=2)
         Order("C001", hcode:="10", yongbup:="", haesu:=2)
+        Dim untimed = Order("D001", hcode:="08", yongbup:="", haesu:=2)
         Dim slots = Function(sv As FarPoint.Win.Spread.SheetView, time As String) Enumerable.Range(0, sv.RowCount).Select(Function(r) sv.Cells(r, sv.Columns("코드").Index).Text &
                         String.Concat(Enumerable.Range(1, 6).Select(Function(k) "|" & Trim(Replace(sv.Cells(r, sv.Columns(time & k).Index).Text, ":", ""))))).ToList()
         Dim f = OpenActing()
         Dim acting = Ui(Function() slots(f.sprActing.Sheets(0), "Time"))
-        Assert.Equal({"A002|0830||1830|||", "B001|0800||2000|||", "C001|0700|1900||||"}, acting)
+        Assert.Equal({"A002|0830||1830|||", "B001|0800||2000|||", "C001|0700|1900||||", "D001|0000|0000||||"}, acting)
+        ' Saved with no tick: the order without kt times stays undone, and BatchActing reads the drug's md row as unchanged.
+        Click(f.btnSave)
+        Assert.Equal("0", Scalar($"SELECT jy_bilto FROM jinryo01.jy{ym} WHERE jy_auto = @p0", untimed).ToString())
         Dim b = Open(Of frmBatchActing)("BatchActing", chart)
         Ui(Sub() b.chk_Type0.Checked = True)
         Click(b.btn_mSearch)
         Assert.Equal(acting, Ui(Function() slots(b.spr_ActingList.Sheets("조회"), "시간")))
+        Assert.NotEqual(Color.Purple, Ui(Function() b.spr_ActingList.Sheets("조회").Cells(0, b.spr_ActingList.Sheets("조회").Columns("명칭").Index).ForeColor))
     End Sub
 
     <Fact>

@@ -296,17 +296,22 @@ Public Class BatchActingTests
 
     <Fact>
     Public Sub PrintsTheDaysOrdersWithTheirGivenDoses()
+        Sql("INSERT IGNORE INTO cs2002.kt (kt_code, kt_myung) VALUES ('2546', '060009001200150018002100')")
         Patient()
         Order("PRNA", "03", "01", 3)
         Order("PRNB", "04", "", 2)
+        Order("PRNC", "04", "", 6)
         Dim f = OpenActing()
-        ClickCell(f.spr_ActingList, 0, Col(f, "C2"))
+        ClickCell(f.spr_ActingList, Rows(f).FindIndex(Function(r) r.StartsWith("PRNA")), Col(f, "C2"))
+        Ui(Sub() f.spr_ActingList.SetViewportLeftColumn(0, Col(f, "C4")))
+        ClickCell(f.spr_ActingList, Rows(f).FindIndex(Function(r) r.StartsWith("PRNC")), Col(f, "C6"))
         Click(f.btn_mSave)
         Dim before = New HashSet(Of String)(IO.Directory.GetFiles(PdfDir, "*.pdf"))
         Click(f.btn_mPrint)
         Dim text = Printed(before, "병동별 Acting")
-        ' The PDF's fonts drop the glyphs they use first, so the second order's code and the given dose's time are read.
+        ' The PDF's fonts drop the glyphs they use first, so the second order's code and the given doses' times are read (21:00 a sixth).
         Assert.Contains("PRNB", text)
         Assert.Contains("13:00", text)
+        Assert.Contains("21:00", text)
     End Sub
 End Class

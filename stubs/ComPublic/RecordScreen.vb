@@ -30,12 +30,16 @@ Namespace ComPublic
         Protected Sub UseGrid(table As String, prefix As String, ParamArray fields As String())
             Rec = New RecordGrid With {.Dock = DockStyle.Fill, .Table = table, .Prefix = prefix}
             Rec.SetFields(fields)
-            AddHandler Rec.Grid.DefaultValuesNeeded,
+            ' A typed new row takes the defaults into its empty cells when its first cell is edited (Mono raises no DefaultValuesNeeded).
+            AddHandler Rec.Grid.CellBeginEdit,
                 Sub(s, e)
+                    Dim row = Rec.Grid.Rows(e.RowIndex)
+                    If Not row.IsNewRow Then Return
                     For Each c As DataGridViewColumn In Rec.Grid.Columns
-                        If c.Name = "time" Then e.Row.Cells(c.Index).Value = Now.ToString("HHmm")
-                        If c.Name = "nurse" Then e.Row.Cells(c.Index).Value = Rec.Patient.UserName
-                        If c.Name = "shift" Then e.Row.Cells(c.Index).Value = Rec.Patient.Shift
+                        If row.Cells(c.Index).Value & "" <> "" Then Continue For
+                        If c.Name = "time" Then row.Cells(c.Index).Value = Now.ToString("HHmm")
+                        If c.Name = "nurse" Then row.Cells(c.Index).Value = Rec.Patient.UserName
+                        If c.Name = "shift" Then row.Cells(c.Index).Value = Rec.Patient.Shift
                     Next
                 End Sub
             Body(Rec)

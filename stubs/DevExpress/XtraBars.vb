@@ -28,8 +28,8 @@ Namespace DevExpress.XtraBars
                 Dim box As New NumericUpDown With {.Minimum = 1, .Maximum = 9999}
                 box.Value = Math.Max(box.Minimum, Math.Min(box.Maximum, CDec(Val(it.EditValue & ""))))
                 AddHandler box.ValueChanged, Sub() it.EditValue = CInt(box.Value)
-                ' Enter takes a typed number as Tab does: reading Value parses the typed text.
-                AddHandler box.KeyDown, Sub(s, e) If e.KeyCode = Keys.Enter Then it.EditValue = CInt(box.Value)
+                ' Closing the pop-up (Enter, a click outside) takes a typed number: reading Value parses the typed text.
+                AddHandler dd.Closed, Sub() it.EditValue = CInt(box.Value)
                 dd.Items.Add(New ToolStripLabel(it.Caption))
                 dd.Items.Add(New ToolStripControlHost(box) With {.AutoSize = False, .Size = New Size(60, box.Height)})
             Next

@@ -80,7 +80,8 @@ Namespace cspModCommon
 
         ' The dose times of an order into slots 1..6 ("HH:mm"), at most Haesu of them: the order's own acting times (jy_etc24,
         ' e.g. "0800,1300"), else the dose pattern and the times of kt 25xx (4 digits per slot) as modEMRWardRecord.timeStamp
-        ' finds them: a drug (03) takes the pattern of its usage (br_toyak) when it has a br row.
+        ' finds them: a drug (03) takes the pattern of its usage (br_toyak) when it has a br row; with no kt row each pattern
+        ' slot is at 00:00 (an injection (04): 08:00 13:00 18:00 22:00).
         Public Shared Sub TimeStamp(ByRef ts() As TimeStampRecord, hCode As String, haesu As Double, yongbup As String, hanbang As Boolean, actingTime As String,
                                     ysCode As String, dYs As Dictionary(Of String, DataRow), dKt As Dictionary(Of String, DataRow), dBr As Dictionary(Of String, DataRow))
             If ts Is Nothing OrElse ts.Length < 7 Then ReDim Preserve ts(6)
@@ -119,7 +120,7 @@ Namespace cspModCommon
                     Case Else : uj = Mid(h, 2, 1) & n
                 End Select
                 If dKt Is Nothing OrElse Not dKt.TryGetValue("25" & uj, kt) Then
-                    times = If(h = "04", "0800130018002200", "")
+                    times = If(h = "04", "0800130018002200", "000000000000000000000000")
                 Else
                     times = Col(kt, "kt_myung")
                     If Not hanbang AndAlso h = "04" AndAlso n = 2 Then times = Strings.Left(times, 4) & "0000" & Mid(times, 5, 4) & "0000"
@@ -130,7 +131,7 @@ Namespace cspModCommon
                 If Mid(pattern, i, 1) = "1" AndAlso (n = 0 OrElse k < n) Then
                     Dim t = Mid(times, (i - 1) * 4 + 1, 4)
                     k += 1
-                    If t.Length = 4 AndAlso t <> "0000" Then ts(i).tTime = Ttrim(t) : ts(i).timeCheck = "1"
+                    If t.Length = 4 Then ts(i).tTime = Ttrim(t) : ts(i).timeCheck = "1"
                 End If
             Next
         End Sub
@@ -179,9 +180,9 @@ Namespace cspModCommon
                 md_etc1 = @etc1, md_etc2 = @etc2, md_dc = '0'{SlotSql()}", WSREC.DBDir, id,
                        New With {.saup = S(md.Saup), .chart = S(md.Chart), .ibymd = S(md.IbYmd), .ymd = S(md.Ymd), .dup = md.Dup,
                            .teymd = S(md.Teymd), .yuhyung = S(md.Yuhyung), .bscode = S(md.bsCode), .jinchal = S(md.Jinchal), .suname = S(md.Suname),
-                           .nurse = S(userName), .ilto = md.ilto, .haesu = md.Haesu, .hcode = S(md.hCode), .mcode = S(md.mCode), .yongbup = S(md.Yongbup),
+                           .nurse = S(userName), .ilto = md.ilto, .haesu = md.Haesu, .hcode = S(md.hCode), .mcode = S(md.mCode), .yongbup = S(md.YongbupName),
                            .chamgo = S(md.Chamgo), .yscode = S(md.ysCode), .username = S(If(md.Username, userId)), .jyauto = md.jyAuto,
-                           .etc1 = S(md.Etc1), .etc2 = S(md.YongbupName),
+                           .etc1 = S(md.Etc1), .etc2 = S(md.Yongbup),
                            .chk1 = S(md.Chk(1)), .user1 = S(md.User(1)), .time1 = S(md.Time(1)), .chk2 = S(md.Chk(2)), .user2 = S(md.User(2)), .time2 = S(md.Time(2)),
                            .chk3 = S(md.Chk(3)), .user3 = S(md.User(3)), .time3 = S(md.Time(3)), .chk4 = S(md.Chk(4)), .user4 = S(md.User(4)), .time4 = S(md.Time(4)),
                            .chk5 = S(md.Chk(5)), .user5 = S(md.User(5)), .time5 = S(md.Time(5)), .chk6 = S(md.Chk(6)), .user6 = S(md.User(6)), .time6 = S(md.Time(6))})
