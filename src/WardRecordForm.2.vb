@@ -181,8 +181,8 @@ Partial Public Class WardRecordForm
         tSql = tSql & vbLf & "ORDER BY it_bscode ASC, it_chart ASC "
 
         Read_Rs = My_SELECT(myCon, tSql, WSREC.DBDir)
+        spr_IbwonList.Sheets(0).RowCount = 0
         If Read_Rs.Rows.Count > 0 Then
-            spr_IbwonList.Sheets(0).RowCount = 0
             spr_IbwonList.Sheets(0).RowCount = Read_Rs.Rows.Count
             With spr_IbwonList.Sheets(0)
 
