@@ -208,7 +208,7 @@ Partial Public Class WardRecordForm
         intRow = spr_IbwonList.Sheets(0).ActiveRowIndex
         txt_chart.Text = spr_IbwonList.Sheets(0).Cells(intRow, 1).Value
         txt_chart.Tag = spr_IbwonList.Sheets(0).Cells(intRow, 12).Value & ""
-        ' A code outside 04 to 09 leaves txt_yuhyung.Text as it was, while the Tag below still
+        ' A code outside 04 to 09 clears txt_yuhyung.Text, while the Tag below still
         ' takes the new code.
         Select Case spr_IbwonList.Sheets(0).Cells(intRow, 14).Value
             Case "04"
@@ -223,6 +223,8 @@ Partial Public Class WardRecordForm
                 txt_yuhyung.Text = "산재"
             Case "09"
                 txt_yuhyung.Text = "보험100%"
+            Case Else
+                txt_yuhyung.Text = ""
         End Select
         txt_yuhyung.Tag = spr_IbwonList.Sheets(0).Cells(intRow, 14).Value
         txt_suName.Text = spr_IbwonList.Sheets(0).Cells(intRow, 3).Value
