@@ -211,6 +211,10 @@ Partial Public Class frmActing
                 Dim diffMonth As Integer = (tDate.Year - mDate.Year) * 12 + (tDate.Month - mDate.Month)
                 Dim _TableNm As String
                 Dim WorkDate As Date
+                ' Months at the end of the range whose table is not there yet are left out.
+                Do While diffMonth > 0 AndAlso TableExist(tmpCon, ErrMsg, myDir, "jy" & mDate.AddMonths(diffMonth).ToString("yyyyMM"), False) = False
+                    diffMonth -= 1
+                Loop
                 strSql = " ("
                 For intRow As Integer = 0 To diffMonth
                     ' Only yyyyMM of the shifted date is used, so clamping a day such as the 31st
@@ -318,7 +322,7 @@ Partial Public Class frmActing
     ''' <param name="Gubun"></param>
     Public Sub ComboSet(ByVal cmb As DevComponents.DotNetBar.Controls.ComboBoxEx, ByVal Gubun As String)
 
-        Dim fStr As String = Trim(cmbYongbup.Text)
+        Dim fStr As String = Trim(cmb.Text)
 
         cmb.Items.Clear()
         ' The blank first item lets the user clear the filter.
@@ -348,6 +352,8 @@ Partial Public Class frmActing
             Next
         End If
 
+
+        cmb.Text = fStr
 
         If dt IsNot Nothing Then dt.Dispose()
         dt = Nothing
