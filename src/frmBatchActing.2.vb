@@ -78,7 +78,7 @@ Partial Public Class frmBatchActing
         dict = New Dictionary(Of String, String)
         ' Each of md_time1 to md_time5 for the date becomes one md_time column, so DISTINCT covers
         ' all five slots.
-        Dim funcStr = Function(Y As String) "(SELECT " & Y & " As md_time FROM HMD  WHERE nm ='" & Ymd2 & "')"
+        Dim funcStr = Function(Y As String) "(SELECT " & Y & " As md_time FROM " & MedicalDataTable & "  WHERE nm ='" & Ymd2 & "')"
         sndData = ""
         Dim i As Integer
         nnVal = "SELECT DISTINCT md_time FROM ("
