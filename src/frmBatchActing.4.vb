@@ -170,7 +170,7 @@ Partial Public Class frmBatchActing
 
                     ' The key is read back after the insert because the log row is written with
                     ' the same md_auto. Without this, the two rows could not be matched.
-                    eR.mdAuto = mdAutoSeek(tlR.Saup, tlR.Chart, tlR.Ymd, eR.jyAuto, Hanbang)
+                    eR.mdAuto = mdAutoSeek(tlR.Saup, tlR.Chart, Ymd, eR.jyAuto, Hanbang)
 
                     SQL = ""
                     ' REPLACE on an existing md_auto overwrites that log row instead of adding a
