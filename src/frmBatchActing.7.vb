@@ -123,26 +123,26 @@ Partial Public Class frmBatchActing
         Dim mRow As Integer = spr_ActingList.Sheets("조회").ActiveRowIndex
         If e.KeyCode = Keys.Enter Then
             With spr_ActingList.Sheets("조회")
-                ' Enter in a time column ticks that slot and records the current user's ID as the
+                ' Enter in a time column ticks that slot and records the current user's name as the
                 ' nurse.
                 If .ActiveColumnIndex = .Columns("시간1").Index Then
                     .Cells(mRow, .Columns("C1").Index).Value = 1
-                    .Cells(mRow, .Columns("간호사1").Index).Value = CurrentUser.ID
+                    .Cells(mRow, .Columns("간호사1").Index).Value = CurrentUser.Name
                 ElseIf .ActiveColumnIndex = .Columns("시간2").Index Then
                     .Cells(mRow, .Columns("C2").Index).Value = 1
-                    .Cells(mRow, .Columns("간호사2").Index).Value = CurrentUser.ID
+                    .Cells(mRow, .Columns("간호사2").Index).Value = CurrentUser.Name
                 ElseIf .ActiveColumnIndex = .Columns("시간3").Index Then
                     .Cells(mRow, .Columns("C3").Index).Value = 1
-                    .Cells(mRow, .Columns("간호사3").Index).Value = CurrentUser.ID
+                    .Cells(mRow, .Columns("간호사3").Index).Value = CurrentUser.Name
                 ElseIf .ActiveColumnIndex = .Columns("시간4").Index Then
                     .Cells(mRow, .Columns("C4").Index).Value = 1
-                    .Cells(mRow, .Columns("간호사4").Index).Value = CurrentUser.ID
+                    .Cells(mRow, .Columns("간호사4").Index).Value = CurrentUser.Name
                 ElseIf .ActiveColumnIndex = .Columns("시간5").Index Then
                     .Cells(mRow, .Columns("C5").Index).Value = 1
-                    .Cells(mRow, .Columns("간호사5").Index).Value = CurrentUser.ID
+                    .Cells(mRow, .Columns("간호사5").Index).Value = CurrentUser.Name
                 ElseIf .ActiveColumnIndex = .Columns("시간6").Index Then
                     .Cells(mRow, .Columns("C6").Index).Value = 1
-                    .Cells(mRow, .Columns("간호사6").Index).Value = CurrentUser.ID
+                    .Cells(mRow, .Columns("간호사6").Index).Value = CurrentUser.Name
                 End If
             End With
         End If

@@ -188,9 +188,9 @@ Public Class BatchActingTests
         ClickCell(f.spr_ActingList, 0, Col(f, "C1"), header:=True)
         Ui(Sub() f.spr_ActingList.Sheets("조회").SetActiveCell(1, Col(f, "시간3")))
         Key(f.spr_ActingList, Keys.Enter)
-        Assert.Equal({"A001 1일 3회 매식후 30분 | 1간호사08:30 1간호사13:00 018:30", $"B002  | 1간호사08:00 1{CurrentUser.ID}20:00"}, Rows(f))
+        Assert.Equal({"A001 1일 3회 매식후 30분 | 1간호사08:30 1간호사13:00 018:30", $"B002  | 1간호사08:00 1{CurrentUser.Name}20:00"}, Rows(f))
         ClickCell(f.spr_ActingList, 0, Col(f, "C1"), header:=True)
-        Assert.Equal({"A001 1일 3회 매식후 30분 | 0간호사08:30 1간호사13:00 018:30", $"B002  | 0간호사08:00 1{CurrentUser.ID}20:00"}, Rows(f))
+        Assert.Equal({"A001 1일 3회 매식후 30분 | 0간호사08:30 1간호사13:00 018:30", $"B002  | 0간호사08:00 1{CurrentUser.Name}20:00"}, Rows(f))
     End Sub
 
     <Fact>
