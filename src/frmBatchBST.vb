@@ -237,7 +237,7 @@ WHERE vs_auto = {auto}"
         sRegYmd = Format(dt_sYmd.Value, "yyyy년 MM월 dd일")
         sTitle = "병동별 BST 결과 리스트"
         sSaup = Trim(com_saup.Text)
-        If Trim(sBydong) = "" Then
+        If Trim(com_bydong.Text) = "" Then
             sBydong = "전체"
         Else
             sBydong = com_bydong.Text
