@@ -89,10 +89,10 @@ Partial Public Class frmBatchDementiaResult
         strMode = "치매검사 결과 리스트"
         strSaup = Trim(com_saup.SelectedValue) & " 사업자"
 
-        If Trim(strChk1) = "" Then
+        If Trim(com_bydong.Text) = "" Then
             strChk1 = "전체"
         Else
-            strChk1 = com_bydong.SelectedText
+            strChk1 = com_bydong.Text
         End If
 
         ' In these Spread header codes /fn sets the font, /fz the size, /fb1 bold and /fu1
