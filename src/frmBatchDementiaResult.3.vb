@@ -332,6 +332,8 @@ Partial Public Class frmBatchDementiaResult
                 Next
             End With
 
+        Else
+            spr_List.Sheets(0).RowCount = 0
         End If
 
         RS = Nothing
