@@ -99,7 +99,7 @@ Partial Public Class frmBatchDementiaResult
                     oldRowKey = drlR.Saup & drlR.Weibgu & drlR.Chart & drlR.Yuhyung & drlR.Jinchal & drlR.Symd
                     If Trim(newRowKey) <> Trim(oldRowKey) Then
                         spr_Result.Sheets(0).AddRows(nRow, 1)
-                        dementiaRead(JyTbl, nRow, drlR)
+                        dementiaRead(JyTbl, nRow - 1, drlR)
                         newRowKey = Trim(oldRowKey)
                         nRow += 1
                     End If
@@ -180,6 +180,8 @@ Partial Public Class frmBatchDementiaResult
 
         If dt_Sql.Rows.Count = 0 Then
             dt_Sql = Nothing
+            Bar.Visible = False
+            Bar.Value = 0
             Exit Sub
         End If
 
