@@ -37,7 +37,7 @@ Public Class frmBatchNursingAdd
         sSql = sSql & ControlChars.Lf & "SELECT  DISTINCT (case when cc_bunryu = '' then '미등록' else cc_bunryu end) as cc_bunryu "
         sSql = sSql & ControlChars.Lf & "FROM cc"
         sSql = sSql & ControlChars.Lf & "WHERE cc_gubun = '07'"
-        sSql = sSql & ControlChars.Lf & "ORDER BY cc_bunryu ASC, cc_code ASC "
+        sSql = sSql & ControlChars.Lf & "ORDER BY cc_bunryu ASC "
         rs = My_SELECT(myCon, sSql, WSREC.DBDir)
 
         Dim Node As Node
