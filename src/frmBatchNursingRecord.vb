@@ -473,7 +473,7 @@ AND ( ch_endymd = '' OR ( ch_endymd <> '' AND ch_endymd >= '{3}' )) ",
         Dim myDs As DataTable
         Dim strSQL As String
 
-        strSQL = "SELECT LAST_INSERT_ID() AS nsauto FROM ns "
+        strSQL = "SELECT ns_auto AS nsauto FROM ns "
         strSQL = strSQL & " WHERE ns_chart = '" & SqlStr(Chart, 0) & "' "
         strSQL = strSQL & "  AND ns_ymd = '" & SqlStr(Ymd, 0) & "' "
         strSQL = strSQL & "  AND ns_time = '" & SqlStr(nsTime, 0) & "' "
@@ -597,7 +597,7 @@ AND ( ch_endymd = '' OR ( ch_endymd <> '' AND ch_endymd >= '{3}' )) ",
                                       Dim autoList As List(Of String) = If(Not isUpdate, New List(Of String) From {CStr(nsAuto)}, Nothing)
 
                                       clsCert.RequestE(mUsrR, If(isUpdate, SaveLogKind._20_UpdateByEMR, SaveLogKind._30_DeleteByEMR), RequestKind._201_NursingRecord,
-                                                       New Cert.RequestKey(nsR.Chart, nsR.Ymd) With {.suname = nsR.Suname, .sex = nsR.Sex,
+                                                       New Cert.RequestKey(nsR.Chart, Ymd) With {.suname = nsR.Suname, .sex = nsR.Sex,
                                                        .age = nsR.Age, .bsCode = nsR.bsCode, .autoList = autoList}, Nothing, Nothing)
                                   End Sub
 
@@ -795,6 +795,7 @@ AND ( ch_endymd = '' OR ( ch_endymd <> '' AND ch_endymd >= '{3}' )) ",
 
         Make_Neyong(nsRecord1, nsRecord2)
 
+        NursingForm.Dispose()
         NursingForm = Nothing
         Return ColChange
     End Function

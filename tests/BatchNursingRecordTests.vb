@@ -222,6 +222,8 @@ Public Class BatchNursingRecordTests
         Assert.Contains(Messages, Function(m) m.Contains("06시 11분에 일괄입력한 간호기록지를 삭제하시겠습니까"))
         Assert.Equal("1|1|0", Scalar("SELECT GROUP_CONCAT(ns_dc ORDER BY ns_auto SEPARATOR '|') FROM cs2002.ns WHERE ns_auto IN (@p0, @p1, @p2)", a, b, kept))
         Assert.Equal("NURSE|D", Scalar("SELECT CONCAT(MAX(n.ns_dcuser), '|', GROUP_CONCAT(l.ns_logindex)) FROM cs2002.ns n JOIN cs2002.nslogs l ON l.ns_auto = n.ns_auto WHERE n.ns_auto = @p0", a))
+        ' The deletion is signed for the records' date.
+        Assert.Equal(ymd, Scalar("SELECT GROUP_CONCAT(cl_ymd) FROM cs2002.certlog WHERE cl_chart = @p0", other))
         Assert.Empty(Rows(f, chart, other))
     End Sub
 
