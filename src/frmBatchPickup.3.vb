@@ -116,6 +116,8 @@ Partial Public Class frmBatchPickup
             End If
             dcGu = Trim(Myrs.Rows(i).Item("jr_etc5") & "")
             tGyobu = Trim(Myrs.Rows(i).Item("jr_gyobu"))
+            SocName = ""
+            SocNum = ""
             If Trim(Myrs.Rows(i).Item("jr_etc5")) <> "" Then
                 Dim tmp() As String = Split(Myrs.Rows(i).Item("jr_etc5"), vbTab)
                 If UBound(tmp) > 0 Then
