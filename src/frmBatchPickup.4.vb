@@ -164,7 +164,7 @@ Partial Public Class frmBatchPickup
             .Cells(.RowCount - 1, 10).Value = dR1!pul_chamgo
             .Cells(.RowCount - 1, 11).CellType = New CheckBoxCellType
             ' Only the exact value "1" ticks the box.
-            .Cells(.RowCount - 1, 12).Value = IIf(dR1!pul_pickuped = "1", True, False)
+            .Cells(.RowCount - 1, 11).Value = IIf(dR1!pul_pickuped = "1", True, False)
             .Cells(.RowCount - 1, 13).Value = IIf(Trim(dR1!pul_orderday) <> "", Dtrim(dR1!pul_orderday), "")
             .Cells(.RowCount - 1, 14).Value = IIf(Trim(dR1!fymd) <> "", Dtrim(dR1!fymd), "")
             .Cells(.RowCount - 1, 15).Value = dR1!pul_user
@@ -250,8 +250,8 @@ Partial Public Class frmBatchPickup
         End With
 
         ' The last chart never sees a change of chart inside the loop, so its flush is done here.
-        If hasData = True Then
-            Call jrPickupSave(Saup, r.Chart)
+        If hasData = True And oldChart <> "" Then
+            Call jrPickupSave(Saup, oldChart)
         End If
         Return True
     End Function
