@@ -66,7 +66,7 @@ Partial Public Class frmCatheterMng
         If AllListSheet.RowCount = 0 AndAlso Chart = "" Then
             Msg("유치도뇨관 삽입을 입력한 기록이 없습니다. 환자를 선택한 후 폼을 열어주세요!!", MessageBoxButtons.OK, 1, "")
             If CurrentUser.Bu <> "06" Then
-                Me.Dispose()
+                Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
             End If
         End If
     End Sub
