@@ -429,6 +429,7 @@ Partial Public Class frmEMRWardRecord
 			.mUsrR = mUsrR
 			.ShowDialog()
 		End With
+		frmNTP.Dispose()
 		Exit Sub
 	End Sub
 
@@ -448,6 +449,7 @@ Partial Public Class frmEMRWardRecord
 			.mUsrR = mUsrR
 			.ShowDialog()
 		End With
+		frmTONG.Dispose()
 	End Sub
 
 	Private Sub btn_mExit_Click(sender As Object, e As EventArgs) Handles btn_mExit.Click
