@@ -331,12 +331,13 @@ Partial Public Class frmIbteyNsRecord
 
     Sub mPrint()
 
-        Dim pDoc As New Printing.PrintDocument
-        Dim ppv As New PrintPreviewDialog
+        Using pDoc As New Printing.PrintDocument, ppv As New PrintPreviewDialog
 
-        AddHandler pDoc.PrintPage, AddressOf pDoc_Printpage
-        ppv.Document = pDoc
-        pDoc.Print()
+            AddHandler pDoc.PrintPage, AddressOf pDoc_Printpage
+            ppv.Document = pDoc
+            pDoc.Print()
+
+        End Using
 
     End Sub
 
