@@ -415,7 +415,11 @@ Partial Public Class frmIbteyNsRecord
 
     Private Sub txt병동_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txt병동.KeyDown
 
-        opt입원경로_외래.Select()
+        If e.KeyCode = System.Windows.Forms.Keys.Enter Then
+
+            opt입원경로_외래.Select()
+
+        End If
 
     End Sub
 
