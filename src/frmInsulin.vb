@@ -496,7 +496,7 @@ Public Class frmInsulin
                         inCount += 1
                     End If
                 Next
-                dAvg = (I_dt.Rows(nsRow)("BST1") + I_dt.Rows(nsRow)("BST2") + I_dt.Rows(nsRow)("BST3") + I_dt.Rows(nsRow)("BST4") + I_dt.Rows(nsRow)("BST5") + I_dt.Rows(nsRow)("BST6") + I_dt.Rows(nsRow)("BST7") + I_dt.Rows(nsRow)("BST8")) / inCount
+                If inCount > 0 Then dAvg = (I_dt.Rows(nsRow)("BST1") + I_dt.Rows(nsRow)("BST2") + I_dt.Rows(nsRow)("BST3") + I_dt.Rows(nsRow)("BST4") + I_dt.Rows(nsRow)("BST5") + I_dt.Rows(nsRow)("BST6") + I_dt.Rows(nsRow)("BST7") + I_dt.Rows(nsRow)("BST8")) / inCount
                 ' "Standard" formats with two decimals and group separators.
                 gRow.Cells.Add(New GridCell(Format(dAvg, "Standard")))
 
