@@ -36,8 +36,8 @@ Partial Public Class frmKardex
             If IsNumeric(Values) Then val = Values
             ' Example: childLow 3.5, childHigh 5.0, result 5.2 returns "1" with oSign "▲". When
             ' the result is in range, oSign keeps whatever value the caller passed in.
-            If (high = 0 And low = 0) = False And (val > high Or val < low) Then
-                If val > high Then oSign = "▲"
+            If (high = 0 And low = 0) = False And ((high <> 0 And val > high) Or val < low) Then
+                If high <> 0 And val > high Then oSign = "▲"
                 If val < low Then oSign = "▼"
                 Return "1"
             End If

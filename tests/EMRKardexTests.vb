@@ -481,13 +481,14 @@ Public Class EMRKardexTests
         Dim chAuto = Scalar($"SELECT MAX(ch_auto) FROM cs2002.ch{Ym} WHERE ch_chart = @p0", chart)
         Sql("INSERT INTO cs2002.gd03 (gd_chart, gd_ymd, gd_sex, gd_nai) VALUES (@p0, @p1, 'F', '76')", chart, Ymd)
         Dim gdAuto = Scalar("SELECT MAX(gd_auto) FROM cs2002.gd03 WHERE gd_chart = @p0", chart)
-        Sql("INSERT INTO cs2002.kgs (gs_code, gs_subcode, gs_malelow, gs_malehigh, gs_femalelow, gs_femalehigh) VALUES (@p0, 'S1', '80', '120', '70', '110'), (@p0, 'S2', '80', '120', '70', '110')", code)
-        Sql($"INSERT INTO cs2002.la{Ym} (la_chart, la_ymd, la_chauto, la_gdauto, la_dup, la_subcode, la_submyung, la_values, la_abnormal) VALUES (@p0, @p1, @p2, @p3, 1, 'S1', 'Glucose', '115', ''), (@p0, @p1, @p2, @p3, 2, 'S2', 'Hb', '60', ''), (@p0, @p1, @p2, 0, 3, 'S3', 'Na', '150', '1')", chart, Ymd, chAuto, gdAuto)
+        ' S4 has a low bound only: a result above it is normal.
+        Sql("INSERT INTO cs2002.kgs (gs_code, gs_subcode, gs_malelow, gs_malehigh, gs_femalelow, gs_femalehigh) VALUES (@p0, 'S1', '80', '120', '70', '110'), (@p0, 'S2', '80', '120', '70', '110'), (@p0, 'S4', '3.5', '', '3.5', '')", code)
+        Sql($"INSERT INTO cs2002.la{Ym} (la_chart, la_ymd, la_chauto, la_gdauto, la_dup, la_subcode, la_submyung, la_values, la_abnormal) VALUES (@p0, @p1, @p2, @p3, 1, 'S1', 'Glucose', '115', ''), (@p0, @p1, @p2, @p3, 2, 'S2', 'Hb', '60', ''), (@p0, @p1, @p2, 0, 3, 'S3', 'Na', '150', '1'), (@p0, @p1, @p2, @p3, 4, 'S4', 'Alb', '4.2', '')", chart, Ymd, chAuto, gdAuto)
         Dim f = OpenKardex()
         Ui(Sub() f.tabData2.SelectedTab = f.tabi검사기록)
         Pump(100)
         Dim sv = Ui(Function() f.sprData2.Sheets("검사기록"))
-        Assert.Equal({code & "|Glucose|▲115|Red", "|Hb|▼60|Blue", "|Na|150|Red"},
+        Assert.Equal({code & "|Glucose|▲115|Red", "|Hb|▼60|Blue", "|Na|150|Red", "|Alb|4.2|0"},
                      Ui(Function() Enumerable.Range(0, sv.RowCount).Select(Function(r) $"{sv.Cells(r, 1).Value}|{sv.Cells(r, 2).Value}|{sv.Cells(r, 3).Value}|{sv.Cells(r, 3).ForeColor.Name}").ToList()))
     End Sub
 
