@@ -542,8 +542,9 @@ Partial Public Class frmKardex
     End Sub
 
     Private Sub btnNstprHM_Click(sender As Object, e As EventArgs) Handles btnNstprHM.Click
-        Dim form As New frmNstrpHMChoice
-        form.ShowDialog()
+        Using form As New frmNstrpHMChoice
+            form.ShowDialog()
+        End Using
         ' The list is reloaded after the dialog closes, whatever choice was made.
         ntprLoad(_kardexRecord)
     End Sub
