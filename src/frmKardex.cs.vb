@@ -260,8 +260,10 @@ Partial Public Class frmKardex
         Dim Row As Integer = -1
         Dim svNextYmd As String = Nothing
         Dim yhExists = adatas.Any(Function(x) x.hanbang) AndAlso adatas.Any(Function(x) Not x.hanbang)
+        Dim svHanbang As Integer = -1
         sv.RowCount = adatas.Count
         For Each yy In adatas
+            yhHeaderSetting(yhExists, svHanbang, yy.hanbang, sv, Row)
             Row += 1
             If Row >= sv.RowCount Then sv.RowCount += 100
             ' svNextYmd is passed along so that consecutive rows can share a date cell.
