@@ -394,6 +394,8 @@ Partial Public Class frmMixPrint
                 tmpResult = ""
                 Call IbwonJinchal(tListRec.Chart, tListRec.Ibymd, Ymd, tListRec.bsCode, tmpResult)
                 ' 2007년 08월 21일 외래 동의 확인
+                tListRec.Yuhyung = Trim(row("jr_yuhyung") & "")
+                tListRec.Jinchal = Trim(row("jr_jinchal") & "")
                 If Trim(tListRec.Jabo) < "1" Then
                     tmpResult = ""
                     tListRec.oConsult = ConsultExist(tListRec.Saup, "1", tListRec.Chart, tListRec.Yuhyung, tListRec.Jinchal, Ymd, tListRec.Ibymd, tmpResult, "")
