@@ -71,6 +71,7 @@ Partial Public Class frmMixPrint
             End If
 
             sSql = sSql & " WHERE it_chart = ch_chart "
+            sSql = sSql & " AND jr_saup = '" & saupSql & "' "
 
             If bOrderList = True Then
                 sSql = sSql & " AND jr_auto = jy_jrauto "
