@@ -181,6 +181,7 @@ $"AND jy_hcode = '03'  "
                         If Trim(drCom.Rows(0)("br_etc2") & "") <> "" Then
 
                             Code = Split(drCom.Rows(0)("br_etc2"), ",")
+                            If Code.Length < 4 Then ReDim Preserve Code(3)
 
                             If Code.Count > 0 Then
                                 Dim YoCode = If(Code(0) <> "", Code(0), "0000")
