@@ -90,7 +90,7 @@ Partial Public Class frmMixPrint
                         ReDim mpR.codeRecord(0)
 
                         mpR.Ymd = Format(dtiSymd.Value, "yyyyMMdd")
-                        mpR.flAuto = IIf(IsNumeric(.Cells(i, .Columns("jyAuto").Index).Value), CInt(.Cells(i, .Columns("jyAuto").Index).Value), 0)
+                        mpR.flAuto = If(IsNumeric(.Cells(i, .Columns("jyAuto").Index).Value), CInt(.Cells(i, .Columns("jyAuto").Index).Value), 0)
                         mpR.Chart = Trim(.Cells(i, .Columns("차트번호.").Index).Value)
                         ' SelfMed "8" marks the card's chart number with "(S)".
                         If splChar = "8" Then
@@ -104,7 +104,7 @@ Partial Public Class frmMixPrint
                         mpR.flCode = Trim(.Cells(i, .Columns("수액코드.").Index).Value)
 
                         mpR = MedCardSelect(mpR, i, Saup, Chart, i, splChar, rePrint)
-                        If mpR.codeRecord.Length > 0 Then
+                        If mpR.codeRecord.Length > 1 Then
                             Dim pmrs As List(Of MixPrintRecord)
                             pmrs = SplitMixPrintRecord(mpR)
                             For Each pmr In pmrs
@@ -258,7 +258,7 @@ ContinueFor:
                             mpR.mixR(limit).ysCode = Trim(.Cells(nRow, .Columns("투약코드").Index).Value)
                             mpR.mixR(limit).ysMyung = Trim(.Cells(nRow, .Columns("투약명칭").Index).Value)
                             mpR.mixR(limit).Ilto = Trim(.Cells(nRow, .Columns("투약일투").Index).Value)
-                            mpR.mixR(limit).Haesu = IIf(IsNumeric(.Cells(nRow, .Columns("투약D").Index).Value), CInt(.Cells(nRow, .Columns("투약D").Index).Value), 0)
+                            mpR.mixR(limit).Haesu = If(IsNumeric(.Cells(nRow, .Columns("투약D").Index).Value), CInt(.Cells(nRow, .Columns("투약D").Index).Value), 0)
                             mpR.mixR(limit).Yongbup = Trim(.Cells(nRow, .Columns("용법명칭").Index).Value)
                             mpR.mixR(limit).ToyakTimeList = Trim(.Cells(nRow, .Columns("용법시간").Index).Value)
                             mpR.mixR(limit).jyAuto = IIf(IsNumeric(.Cells(nRow, .Columns("jyAuto").Index).Value), CInt(.Cells(nRow, .Columns("jyAuto").Index).Value), 0)
