@@ -65,7 +65,7 @@ Partial Public Class frmMixPrint
         ReDim jcR.mixR(0)
         ReDim jcR.codeRecord(0)
         For r As Integer = Inrow + 1 To sh.RowCount - 1
-            If Trim(CellX(sh, r, "구분.").Value) <> "M" OrElse Val(CellX(sh, r, "Row.").Value) <> srcRow Then Exit For
+            If Trim(CellX(sh, r, "구분.").Value) <> "M" OrElse Val(CellX(sh, r, "Row.").Value) <> Val(CellX(sh, Inrow, "Row.").Value) Then Exit For
             AddLabelItem(jcR, CellX(sh, r, "주사코드2").Value, CellX(sh, r, "주사명칭2").Value, CellX(sh, r, "주사D2").Value, CellX(sh, r, "주사D").Value, CellX(sh, r, "jyAuto").Value)
         Next
         Dim lines = LabelHead(jcR)

@@ -451,6 +451,9 @@ Partial Public Class frmMixPrint
                                           tlR.Jinchal, tlR.Sex, tlR.Age, tlR.bsCode, Trim(flYscode), Trim(flMyung), "M", Inrow, tlR.Suname}
                 '-------------------------------------------------------------
                 .RowCount = .RowCount + 1
+                For i = 0 To bItems.Length - 1
+                    .Cells(.RowCount - 1, i + 1).Value = bItems(i)
+                Next i
 
             Next
         End With

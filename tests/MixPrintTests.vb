@@ -99,8 +99,8 @@ Public Class MixPrintTests
         Dim j = Order("J001", "04", "10", "", 1, 2)
         modCommon.WSREC.DisplayBarcodeTime = True
         Dim f = OpenMix(2)
-        ' JusamixRead adds an empty row under a dose for each injection of the order (the dose's own included); the list's end is trimmed.
-        Assert.Equal({$"{chart}|J001|0.5|1|08:00|{j}", "|||||", $"|J001|0.5|2|20:00|{j}"}, Rows(f, "차트번호", "주사코드", "주사일투", "주사D", "주사시간", "jyAuto"))
+        ' JusamixRead adds a row under a dose for each injection of the order (the dose's own included).
+        Assert.Equal({$"{chart}|J001|0.5|1|08:00|{j}", $"|J001|1.00|2||{j}", $"|J001|0.5|2|20:00|{j}", $"|J001|1.00|2||{j}"}, Rows(f, "차트번호", "주사코드", "주사일투", "주사D", "주사시간", "jyAuto"))
     End Sub
 
     <Fact>
