@@ -192,6 +192,7 @@ Public Class frmNsDRG
                 Case 1
                     sender.Text = Trim(RdoData.Rows(0)("wj_chart")) & " (" & Trim(RdoData.Rows(0)("wj_suname")) & ")"
                     Call BshLoad(Trim(RdoData.Rows(0)("wj_chart")))
+                    If Me.Visible Then Call DataLoad()
                 Case Else
                     Call InjukSearchShow(sender)
             End Select

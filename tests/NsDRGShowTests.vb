@@ -77,6 +77,8 @@ Public Class NsDRGShowTests
         Dim f = OpenChecklist(chart)
         Ui(Sub() f.txtChart.Text = "다" & chart.Substring(2))
         Ui(Sub() f.txtChart.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.txtChart, {New KeyEventArgs(Keys.Enter)}))
+        ' Enter on a single match loads that patient's checklist at once.
+        Assert.Equal({"4,4"}, Ticked(f.sprD))
         Click(f.btnSeach)
         Assert.Equal($"{other} (다{chart.Substring(2)})", Ui(Function() f.txtChart.Text))
         Assert.Equal({"4,4"}, Ticked(f.sprD))
