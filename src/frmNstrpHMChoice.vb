@@ -134,7 +134,7 @@ Public Class frmNstrpHMChoice
                 '아래로 이동
             Else
                 ' Nothing moves when the last item is selected.
-                If .SelectedIndex < .ItemCount - 1 Then
+                If .SelectedIndex >= 0 AndAlso .SelectedIndex < .ItemCount - 1 Then
                     '선택된 놈과 아래놈 교환(리스트 순서만)
                     Coment1 = item(.SelectedIndex + 1)
                     Coment2 = item(.SelectedIndex)
