@@ -241,7 +241,7 @@ Public Class frmPainList
         With Me.sprList.Sheets(0)
 
             ' When only the title row is present there is nothing to load.
-            If .RowCount <= 1 Then Exit Sub
+            If .RowCount <= 1 OrElse e.Row < 1 Then Exit Sub
             Call Me.Clear()
 
             Dim Ymd As String = Trim(.Cells(e.Row, .Columns("적용일자").Index).Value)
