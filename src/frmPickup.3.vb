@@ -530,6 +530,7 @@ Partial Public Class frmPickup
 
                         If drop.Count > 0 Then
                             dic.Add(lastIndex, drop)
+                            If rowIndex + 1 + drop.Count >= .RowCount Then .RowCount = rowIndex + 2 + drop.Count + 1500
 
                             modComSpread.sNode_Create(spr_Pickup.Sheets(0), rowIndex, 6, jy.Yscode, "", My.Resources.Plus_mini, My.Resources.Minus_mini, Nothing)
                             CellX(spr_Pickup.Sheets(0), rowIndex + 1, "코드").Value = "┗"
