@@ -28,7 +28,7 @@ Partial Public Class frmPickup
                     jrData.jyYongbup = row.Yongbup
                     jrData.jyoilto = row.OIlto
                     jrData.jyoHaesu = row.OHaesu
-                    jrData.jyoYongbup = row.Yongbup
+                    jrData.jyoYongbup = row.OYongbup
                     ' When more than one date is given, the period shows as "min~max" from a
                     ' string comparison. Otherwise this row's Ymd is shown in the four-two-two
                     ' digit pattern.
