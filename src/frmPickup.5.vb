@@ -156,9 +156,9 @@ Partial Public Class frmPickup
                       ORDER by jy_yscode ASC
                     ) "
 
-            ' UNION ALL does not remove duplicates. GROUP BY works only inside one month, so a
-            ' code ordered in several months appears once per month in the result.
-            rStr = If(Trim(rStr) = "", jyStr, rStr & " UNION ALL " & jyStr)
+            ' UNION removes duplicate rows. GROUP BY works only inside one month, so UNION is what
+            ' keeps a code ordered in several months to one row in the result.
+            rStr = If(Trim(rStr) = "", jyStr, rStr & " UNION " & jyStr)
 
             iMM = iMM + 1
             If iMM > 12 Then
