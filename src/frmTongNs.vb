@@ -71,6 +71,7 @@ Public Class frmTongNs
         Dim mBName As String
         Dim mCh As String = ""
         Dim uChart As String = ""
+        Dim uMonth As String = ""
 
         Dim mChart As String = ""
         Dim mHaesu As String = ""
@@ -132,10 +133,10 @@ Public Class frmTongNs
 
                 mCh = Trim(iDs.Rows(i).Item("nsd_chart") & "")
 
-                ' Rows come back ordered by chart, so this block runs once per patient, on the
-                ' first row for that chart. That row's name, sex, age and bscode are copied into
-                ' every entry inserted for the patient.
-                If uChart <> mCh Then
+                ' Rows come back ordered by chart and date, so this block runs once per patient and
+                ' month, on the first row for that chart in that month. That row's name, sex, age and
+                ' bscode are copied into every entry inserted for the patient from that month's table.
+                If uChart <> mCh Or uMonth <> Mid(Trim(iDs.Rows(i).Item("nsd_ymd") & ""), 1, 6) Then
                     '투약
 
                     JYTABLE = "jy" & Mid(Trim(iDs.Rows(i).Item("nsd_ymd") & ""), 1, 6)
@@ -291,6 +292,7 @@ Public Class frmTongNs
                 End If
 
                 uChart = mCh
+                uMonth = Mid(Trim(iDs.Rows(i).Item("nsd_ymd") & ""), 1, 6)
 
             Next
 
@@ -362,8 +364,9 @@ Public Class frmTongNs
 
         iDs = My_SELECT(myCon, SqlStr, WSREC.DBDir)
 
-        ' RowCount is only set when rows are found. With no rows, the sheet keeps its earlier
-        ' rows, and those rows also pass the print check.
+        ' The sheet is emptied first, so a search with no rows leaves it empty and the print
+        ' check stops.
+        spr_List.Sheets(vSheet).RowCount = 0
         If iDs.Rows.Count > 0 Then
 
             spr_List.Sheets(vSheet).RowCount = iDs.Rows.Count
@@ -564,6 +567,8 @@ Public Class frmTongNs
         dlg.PrinterSettings = PrintSetting
 
         If dlg.ShowDialog = System.Windows.Forms.DialogResult.OK Then         ' If user clicked print
+            PrintSetting = dlg.PrinterSettings
+            spr_List.ActiveSheet.PrintInfo.Printer = dlg.PrinterSettings.PrinterName
             spr_List.SafePrint(spr_List, spr_List.ActiveSheetIndex)    ' Call the document's print method
             Msg("출력이 완료되었습니다.", MessageBoxButtons.OK, 1, "")
         Else

@@ -67,6 +67,17 @@ Public Class NsStatisticsTests
     End Sub
 
     <Fact>
+    Public Sub APeriodOverTwoMonthsReadsEachMonthsOrders()
+        Patient("20261130")
+        Patient("20261201")
+        Order("20261130", "04", "10", 1)
+        Order("20261203", "04", "10", 1)
+        Dim f = OpenStatistics(#2026-11-01#, #2026-12-10#)
+        Click(f.btn_mSearch)
+        Assert.Equal("20261130|J-1|주사제 투여 횟수|1| / 20261203|J-1|주사제 투여 횟수|1|", Entries())
+    End Sub
+
+    <Fact>
     Public Sub SearchingAgainAddsNoEntries()
         Patient("20261201")
         Order("20261203", "04", "10", 1)
@@ -80,7 +91,13 @@ Public Class NsStatisticsTests
 
     <Fact>
     Public Sub PrintWithNothingListedSaysSo()
+        ' A period with nothing, searched after one with rows.
+        Patient("20261201")
+        Order("20261203", "04", "10", 1)
         Dim f = OpenStatistics(#2026-12-01#, #2026-12-10#)
+        Click(f.btn_mSearch)
+        Ui(Sub() f.dt_sYmd.Value = #2026-06-01#)
+        Ui(Sub() f.dt_eYmd.Value = #2026-06-02#)
         Click(f.btn_mSearch)
         Assert.Empty(Shown(f, 0))
         Click(f.btn_mPrint)
