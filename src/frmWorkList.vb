@@ -77,6 +77,7 @@ Public Class frmWorkList
     ''' fired while controls are being set.
     ''' </summary>
     Private loadingEnd As Boolean = False
+    Private mSearching As Boolean = False
 
     Private sizeCtr As New SizeController(Me)
 
@@ -229,6 +230,8 @@ Public Class frmWorkList
         Dim stationSql As String = ""
         Dim subSql As String = ""
 
+        If mSearching Then Exit Sub
+
         ' Searching requires aSelect = "1".
         If Trim(mUsrR.aSelect) = "1" Then
         Else
@@ -268,11 +271,16 @@ Public Class frmWorkList
         DBNANE = WSREC.JinryoDir
         If Hanbang Then DBNANE = WSREC.MisDir
 
-        If Hanbang Then
-            Call workListLoadH(Saup, Ymd, Jinchal, stationSql, subSql)
-        Else
-            Call workListLoad(Saup, Ymd, Jinchal, stationSql, subSql)
-        End If
+        mSearching = True
+        Try
+            If Hanbang Then
+                Call workListLoadH(Saup, Ymd, Jinchal, stationSql, subSql)
+            Else
+                Call workListLoad(Saup, Ymd, Jinchal, stationSql, subSql)
+            End If
+        Finally
+            mSearching = False
+        End Try
 
 
     End Sub
