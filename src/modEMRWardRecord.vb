@@ -384,7 +384,7 @@ Module modEMRWardRecord
         Next I
     End Sub
 
-    Public Sub nsIORecordClear(ioR As nsIORecord)
+    Public Sub nsIORecordClear(ByRef ioR As nsIORecord)
         ioR.Auto = 0
         ioR.itAuto = 0
         ioR.Ibymd = ""
@@ -1614,10 +1614,10 @@ Module modEMRWardRecord
         Dim SQL As String
 
         SQL = ""
-        SQL += ControlChars.Lf + "SELECT max(sk_ymd) as sk_ymd, sk_code, sk_kormyung"
+        SQL += ControlChars.Lf + "SELECT sk_ymd, sk_code, sk_kormyung"
         SQL += ControlChars.Lf + "from sk"
         SQL += ControlChars.Lf + "Where  sk_code  = '" & skcode & "'"
-        SQL += ControlChars.Lf + "group by sk_code"
+        SQL += ControlChars.Lf + "order by sk_ymd DESC LIMIT 1"
 
         dT = My_SELECT(myCon, SQL, WSREC.DBDir)
         If dT.Rows.Count > 0 Then
@@ -1707,7 +1707,7 @@ L0:
         SQL += ControlChars.Lf + "  AND md_chart = '" & Chart & "' "
         SQL += ControlChars.Lf + "  AND md_ymd = '" & Ymd & "' "
         SQL += ControlChars.Lf + "  AND md_jyauto = " & jyAuto & " "
-        SQL += ControlChars.Lf + "  AND md_dc <> '-1' "
+        SQL += ControlChars.Lf + "  AND md_dc <> '1' "
         dT = My_SELECT(myCon, SQL, WSREC.DBDir)
         If dT.Rows.Count = 0 Then
             mdDupSeek = 0
