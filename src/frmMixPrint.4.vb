@@ -259,7 +259,7 @@ Partial Public Class frmMixPrint
                                 For j As Integer = 1 To times
                                     ReDim printRec.codeRecord(0)
                                     printRec.Ymd = Format(dtiSymd.Value, "yyyyMMdd")
-                                    printRec.flAuto = CDbl(IIf(IsNumeric(.Cells(i, .Columns("jyAuto").Index).Value), CInt(.Cells(i, .Columns("jyAuto").Index).Value), 0))
+                                    printRec.flAuto = CDbl(If(IsNumeric(.Cells(i, .Columns("jyAuto").Index).Value), CInt(.Cells(i, .Columns("jyAuto").Index).Value), 0))
                                     printRec.Chart = Trim(CStr(.Cells(i, .Columns("차트번호.").Index).Value))
                                     printRec.Suname = Trim(CStr(.Cells(i, .Columns("수진자명.").Index).Value))
                                     printRec.Jinchal = Trim(CStr(.Cells(i, .Columns("진.").Index).Value))

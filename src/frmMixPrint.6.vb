@@ -403,7 +403,7 @@ $"AND jy_hcode = '03'  "
 
                         PrintstatusRepository.Save(New Printstatus With {
                             .Ymd = Strings.Left(Ymd, 8),
-                            .JyAuto = IIf(IsNumeric(shx.Cells(i, shx.Columns("jyAuto").Index).Value), CInt(shx.Cells(i, shx.Columns("jyAuto").Index).Value), 0),
+                            .JyAuto = If(IsNumeric(shx.Cells(i, shx.Columns("jyAuto").Index).Value), CInt(shx.Cells(i, shx.Columns("jyAuto").Index).Value), 0),
                             .BuCode = CurrentUser.Bu,
                             .Chk = "2",
                             .InUser = CurrentUser.ID,
@@ -421,7 +421,7 @@ $"AND jy_hcode = '03'  "
                                 .codeRecord = New String(0) {}
                                 .Ymd = Format(dtiSymd.Value, "yyyyMMdd")
 
-                                .flAuto = IIf(IsNumeric(shx.Cells(i, shx.Columns("jyAuto").Index).Value), CInt(shx.Cells(i, shx.Columns("jyAuto").Index).Value), 0)
+                                .flAuto = If(IsNumeric(shx.Cells(i, shx.Columns("jyAuto").Index).Value), CInt(shx.Cells(i, shx.Columns("jyAuto").Index).Value), 0)
                                 .Chart = Trim(shx.Cells(i, shx.Columns("차트번호.").Index).Value)
 
                                 If sfSelfDrug = "8" Then .Chart = .Chart & "(S)"

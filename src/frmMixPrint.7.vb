@@ -239,7 +239,7 @@ ContinueFor:
 
                         Chart2 = Trim(.Cells(nRow, .Columns("차트번호.").Index).Value)
                         gubun = Trim(.Cells(nRow, .Columns("구분.").Index).Value)
-                        srcRow = IIf(IsNumeric(.Cells(nRow, .Columns("Row.").Index).Value), CInt(.Cells(nRow, .Columns("Row.").Index).Value), 0)
+                        srcRow = If(IsNumeric(.Cells(nRow, .Columns("Row.").Index).Value), CInt(.Cells(nRow, .Columns("Row.").Index).Value), 0)
                         splChar = .Cells(nRow, .Columns("SelfMed").Index).Text
 
                         ' Rows whose 구분 is F never go on a card, and they do not end the group
@@ -261,10 +261,10 @@ ContinueFor:
                             mpR.mixR(limit).Haesu = If(IsNumeric(.Cells(nRow, .Columns("투약D").Index).Value), CInt(.Cells(nRow, .Columns("투약D").Index).Value), 0)
                             mpR.mixR(limit).Yongbup = Trim(.Cells(nRow, .Columns("용법명칭").Index).Value)
                             mpR.mixR(limit).ToyakTimeList = Trim(.Cells(nRow, .Columns("용법시간").Index).Value)
-                            mpR.mixR(limit).jyAuto = IIf(IsNumeric(.Cells(nRow, .Columns("jyAuto").Index).Value), CInt(.Cells(nRow, .Columns("jyAuto").Index).Value), 0)
+                            mpR.mixR(limit).jyAuto = If(IsNumeric(.Cells(nRow, .Columns("jyAuto").Index).Value), CInt(.Cells(nRow, .Columns("jyAuto").Index).Value), 0)
                             mpR.mixR(limit).toyakTimes = Trim(CellX(sprList.Sheets(1), nRow, "투약시간").Value)
                             mpR.mixR(limit).Times = Split(mpR.mixR(limit).toyakTimes, vbTab)
-                            mpR.mixR(limit).chongto = IIf(IsNumeric(.Cells(nRow, .Columns("총투").Index).Value), CInt(.Cells(nRow, .Columns("총투").Index).Value), 0)
+                            mpR.mixR(limit).chongto = If(IsNumeric(.Cells(nRow, .Columns("총투").Index).Value), CInt(.Cells(nRow, .Columns("총투").Index).Value), 0)
 
                             ' LSet pads or cuts each field to its exact width. Code 8, name 200,
                             ' daily dose 8 and count 3 give 219 characters, and the method field

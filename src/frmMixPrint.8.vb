@@ -529,7 +529,7 @@ Partial Public Class frmMixPrint
                                 ' The label date comes from the date picker at print time in
                                 ' yyyyMMdd form, not from the date used when listing.
                                 jcR.Ymd = Format(dtiSymd.Value, "yyyyMMdd")
-                                jcR.flAuto = IIf(IsNumeric(.Cells(Row, .Columns("jyAuto").Index).Value), CInt(.Cells(Row, .Columns("jyAuto").Index).Value), 0)
+                                jcR.flAuto = If(IsNumeric(.Cells(Row, .Columns("jyAuto").Index).Value), CInt(.Cells(Row, .Columns("jyAuto").Index).Value), 0)
                                 jcR.Chart = Trim(.Cells(Row, .Columns("차트번호.").Index).Value)
                                 jcR.Suname = Trim(.Cells(Row, .Columns("수진자명.").Index).Value)
                                 jcR.Jinchal = Trim(.Cells(Row, .Columns("진.").Index).Value)
