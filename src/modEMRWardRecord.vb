@@ -1649,7 +1649,7 @@ Module modEMRWardRecord
         Dim SQL As String = ""
 
         SQL = ""
-        SQL += ControlChars.Lf + "SELECT LAST_INSERT_ID() AS nsauto"
+        SQL += ControlChars.Lf + "SELECT ns_auto AS nsauto"
         SQL += ControlChars.Lf + "FROM ns "
         SQL += ControlChars.Lf + "WHERE ns_chart = '" & Chart & "' "
         SQL += ControlChars.Lf + "  AND ns_ymd = '" & Ymd & "' "
