@@ -201,7 +201,7 @@ Partial Public Class frmActing
 
             ' A range crossing months becomes one parenthesized SELECT per monthly table, joined
             ' by UNION ALL. Every part filters the full sYmd..eYmd range. Each part groups on its
-            ' own, so a code found in two months comes back twice.
+            ' own, so a code found in two months comes back twice, and ComboSet lists it once.
             If dtiSymd.Value.Year <> dtiEymd.Value.Year OrElse dtiSymd.Value.Month <> dtiEymd.Value.Month Then
 
                 Dim mDate As Date = dtiSymd.Value
@@ -340,12 +340,12 @@ Partial Public Class frmActing
 
                         ' One name lookup per row, so a long usage list means many lookups.
                         Dim YongbupNm = YongbupNameSeek(myCon, jyhcode, yongbup, jywecode, Hanbang)
-                        cmb.Items.Add(yongbup & "  " & YongbupNm)
+                        If Not cmb.Items.Contains(yongbup & "  " & YongbupNm) Then cmb.Items.Add(yongbup & "  " & YongbupNm)
 
                     Case "약수가"
                         Dim ysCode As String = Trim(dr("jy_yscode") & "")
                         Dim ysMyung As String = Trim(dr("jy_myung") & "")
-                        cmb.Items.Add(ysCode & "  " & ysMyung)
+                        If Not cmb.Items.Contains(ysCode & "  " & ysMyung) Then cmb.Items.Add(ysCode & "  " & ysMyung)
 
                 End Select
 
