@@ -145,9 +145,8 @@ Public Class frmNtpCode
         End If
 
         jcDB = My_SELECT(myCon, query, WSREC.DBDir)
+        spr_mNtpcode.Sheets(0).RowCount = 0
         If jcDB.Rows.Count > 0 Then
-            ' The row count is only reset when rows come back. If nothing matches, the previous
-            ' list stays on screen.
             spr_mNtpcode.Sheets(0).RowCount = jcDB.Rows.Count
             For i As Integer = 0 To jcDB.Rows.Count - 1
                 spr_mNtpcode.Sheets(0).Cells(i, 0).Value = jcDB.Rows(i).Item("code")
