@@ -501,6 +501,7 @@ Public Class clsEMRWardRecode
         f.firstSetting()
         ' ShowDialog blocks until the window closes, so the next line runs only after that.
         f.ShowDialog()
+        f.Dispose()
         f = Nothing
     End Sub
 
@@ -524,6 +525,7 @@ Public Class clsEMRWardRecode
         f.mUsrR = tUser
         f.FirstLoad(Chart)
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
 #Region " 검사결과 읽어 오기 "

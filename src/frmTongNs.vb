@@ -574,6 +574,7 @@ Public Class frmTongNs
         Else
             Msg("출력이 취소되었습니다.", MessageBoxButtons.OK, 1, "")
         End If
+        dlg.Dispose()
 
     End Sub
 
