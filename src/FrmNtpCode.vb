@@ -238,6 +238,25 @@ Public Class frmNtpCode
             Exit Sub
         End If
 
+        ' Every row is checked before the section is deleted, so a row that stops the save leaves
+        ' the stored rows as they were.
+        With spr_sNtpcode.Sheets(0)
+            For r As Integer = 0 To .GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data)
+                If .Cells(r, 0).Value <> "" AndAlso .Cells(r, 1).Value = "" Then
+                    Msg("시행명칭을 입력하세요!", MessageBoxButtons.OK, 1, "")
+                    .SetActiveCell(r, 1)
+                    spr_sNtpcode.SetViewportTopRow(0, r)
+                    Exit Sub
+                End If
+                If .Cells(r, 0).Value <> "" AndAlso .Cells(r, 2).Value = True AndAlso .Cells(r, 3).Value = "" Then
+                    Msg("처방 업그레이드를 위해서는 약수가 코드를 입력해야 합니다.", MessageBoxButtons.OK, 1, "")
+                    .SetActiveCell(r, 3)
+                    spr_sNtpcode.SetViewportTopRow(0, r)
+                    Exit Sub
+                End If
+            Next
+        End With
+
         ' Saving replaces the whole group. Every row of the section is deleted, then the non-blank
         ' grid rows are inserted again, so rows removed from the grid disappear from the table.
         query = " DELETE FROM ntpcode "

@@ -2,7 +2,7 @@ Imports cspModCommon
 Imports cspModels.Cs2002
 
 Public Class GdChRepository
-    Public Shared Function FindList(gubun As String, symd As String, eymd As String, Optional chart As String = "") As List(Of GdChJoin)
+    Public Shared Function FindList(gubun As String, symd As String, eymd As String, Optional chart As String = "", Optional saup As String = "", Optional stationSql As String = "") As List(Of GdChJoin)
 
 
         ' 년월 추출
@@ -26,6 +26,9 @@ Public Class GdChRepository
         If Not String.IsNullOrWhiteSpace(chart) Then
             sql += " AND gd.gd_chart = @chart"
         End If
+        ' The business and the ward's stations narrow the list only when they are given.
+        If saup <> "" Then sql += " AND gd.gd_saup = @saup"
+        If Trim(stationSql) <> "" Then sql += " AND LEFT(gd.gd_bscode, 3) IN ( " & stationSql & " )"
 
         sql += " ORDER BY ch_chart, ch_yscode "
 
@@ -41,7 +44,7 @@ Public Class GdChRepository
                     .Ch = chItem
                 }
             End Function,
-            New With {gubun, symd, eymd, chart},
+            New With {gubun, symd, eymd, chart, saup},
             "cs2002",
             "ch_auto")
 

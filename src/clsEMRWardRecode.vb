@@ -340,6 +340,7 @@ Public Class clsEMRWardRecode
         Dim tfrmBatchInsulin As New frmInsulin
         If modCommon.FormActing("frmBatchInsulin") = True Then
             tfrmBatchInsulin.Close()
+            Exit Sub
         End If
 
         With tfrmBatchInsulin

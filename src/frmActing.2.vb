@@ -146,9 +146,8 @@ Partial Public Class frmActing
             If Hanbang Then sbQuery.AppendLine(", jy_basis, jy_secode, jy_chim, jy_hyul1, jy_hyul2, jy_hyul3 ")
             '입원내역
             sbQuery.AppendLine(", it_fymd, it_teymd ")
-            ' The room comes from the latest bsh row dated on or before sDate. Within each monthly
-            ' block that is the search start day moved by whole months, not the order's own date.
-            sbQuery.AppendLine(", (SELECT bsh_bscode FROM " & cspModCommon.modCommon.WSREC.DBDir & ".bsh WHERE bsh_chart = it_chart AND bsh_ibymd = it_ibymd AND bsh_ymd <= '" & Format(sDate, "yyyyMMdd") & "' ORDER BY bsh_ymd DESC LIMIT 1) bscode ")
+            ' The room comes from the latest bsh row dated on or before the order's own date.
+            sbQuery.AppendLine(", (SELECT bsh_bscode FROM " & cspModCommon.modCommon.WSREC.DBDir & ".bsh WHERE bsh_chart = it_chart AND bsh_ibymd = it_ibymd AND bsh_ymd <= jr_ymd ORDER BY bsh_ymd DESC LIMIT 1) bscode ")
             '수정내역
             sbQuery.AppendLine(", md_auto, md_haesu, md_dup, md_etc2, md_username, md_chk1, md_chk2, md_chk3, md_chk4, md_chk5, md_chk6, md_time1, md_time2, md_time3, md_time4, md_time5, md_time6, md_user1, md_user2, md_user3, md_user4, md_user5, md_user6 ")
 
@@ -362,7 +361,7 @@ Partial Public Class frmActing
 
                             BorderSet(sprActing.Sheets(0), iRow2, .Columns("일자").Index, iRow2, .ColumnCount - 1, Nothing, False, False, False, True)
 
-                            If SearchCancel Then Return False
+                            If SearchCancel Then sprActing.ResumeLayout() : ButtonEnabled(True) : Return False
                             이전날짜 = ""
                         End If
 

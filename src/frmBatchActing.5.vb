@@ -580,9 +580,9 @@ Partial Public Class frmBatchActing
                     OldAuto = Auto
 
                     '-- Record 배열인자수 증가
-                    ReDim Preserve Recs(j)
+                    ReDim Preserve Recs(If(Recs Is Nothing, 0, Recs.Length))
 
-                    With Recs(j)
+                    With Recs(Recs.Length - 1)
                         .jrAuto = T.Rows(j)("jr_auto")
 
                         .Saup = Trim(Saup)

@@ -429,8 +429,8 @@ L0:
 
         ret = ""
         ' The return is "2" when every counted jy row has jy_bs >= '1', "1" when only some do, and
-        ' "0" when none do. Jr4 is "2" when every row has jy_bilto >= 1; otherwise it follows the
-        ' same pickup test. With no countable rows, both are "2".
+        ' "0" when none do. Jr4 is "2" when every row has jy_bilto >= 1, "1" when only some do, and
+        ' "0" when none do. With no countable rows, both are "2".
         Sql = " SELECT IFNULL(jy_bs, '0') jy_bs, IFNULL(jy_bilto, 0) jy_bilto FROM " & JyTbl & " "
         Sql = Sql & " WHERE jy_jrauto = " & jrAuto & " "
         Sql = Sql & " AND jy_chart = '" & SqlText(Chart) & "' "
@@ -468,7 +468,7 @@ L0:
             If ReJr6 = True Then
                 Jr4 = "2"
             Else
-                Jr4 = IIf(PickupedChecked = True, "1", "0")
+                Jr4 = IIf(Jr6 > 0, "1", "0")
             End If
 
             Rs.Dispose()

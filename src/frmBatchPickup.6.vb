@@ -612,6 +612,7 @@ Partial Public Class frmBatchPickup
         Dim code As String = ""
         Dim comment As String = ""
         Dim hStr As String = ""
+        com_Code.DataSource = Nothing
         com_Code.Items.Clear()
 
         ''-[사업자]-''

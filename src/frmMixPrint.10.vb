@@ -48,6 +48,9 @@ Partial Public Class frmMixPrint
 
     Private Sub SetTabItemsVisible()
         spnlGubun.Visible = (TabGubun = SelectedTab.투약)
+        If TabGubun = SelectedTab.투약 And ToyakMethod = "Y" Then YongbupComboSet()
+        lblYongbup.Visible = (TabGubun = SelectedTab.투약 And ToyakMethod = "Y")
+        cmbYongbup.Visible = lblYongbup.Visible
     End Sub
 
     Private Sub SetPrintMaesu()

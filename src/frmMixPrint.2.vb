@@ -88,7 +88,7 @@ Partial Public Class frmMixPrint
         End If
 
         ' The 용법 combo is filled and shown only when tab 1 is selected and the method is "Y".
-        ' Otherwise it stays hidden, and this is checked only once, here.
+        ' Otherwise it stays hidden; SetTabItemsVisible checks again on each tab change.
         If stabList.SelectedTabIndex = 1 And ToyakMethod = "Y" Then
             YongbupComboSet()
             lblYongbup.Visible = True

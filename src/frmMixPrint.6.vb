@@ -401,15 +401,6 @@ $"AND jy_hcode = '03'  "
 
                         jyChart = ChartNo & sfSelfDrug
 
-                        PrintstatusRepository.Save(New Printstatus With {
-                            .Ymd = Strings.Left(Ymd, 8),
-                            .JyAuto = If(IsNumeric(shx.Cells(i, shx.Columns("jyAuto").Index).Value), CInt(shx.Cells(i, shx.Columns("jyAuto").Index).Value), 0),
-                            .BuCode = CurrentUser.Bu,
-                            .Chk = "2",
-                            .InUser = CurrentUser.ID,
-                            .UpUser = CurrentUser.ID
-                        })
-
 
                         If Trim(jyAutoLast) <> Trim(jyChart) Then
 
@@ -447,6 +438,18 @@ $"AND jy_hcode = '03'  "
 
                             jyAutoLast = Trim(jyChart)
 
+                        End If
+
+                        ' The row is recorded as printed only once its patient's label has printed.
+                        If ToyakOK = True Then
+                            PrintstatusRepository.Save(New Printstatus With {
+                                .Ymd = Strings.Left(Ymd, 8),
+                                .JyAuto = If(IsNumeric(shx.Cells(i, shx.Columns("jyAuto").Index).Value), CInt(shx.Cells(i, shx.Columns("jyAuto").Index).Value), 0),
+                                .BuCode = CurrentUser.Bu,
+                                .Chk = "2",
+                                .InUser = CurrentUser.ID,
+                                .UpUser = CurrentUser.ID
+                            })
                         End If
                     End If
                 End If

@@ -123,7 +123,7 @@ Partial Public Class frmMixPrint
         sprList.RowCount = 0
 
         BarShow(Me.sprList, "조회 준비중...")
-        Dim gdList As List(Of GdChJoin) = GdChRepository.FindList("01", Symd, EndDate, sChart)
+        Dim gdList As List(Of GdChJoin) = GdChRepository.FindList("01", Symd, EndDate, sChart, saup, stationSql)
         Dim chKey = Function(chRow As Ch) String.Format("{0}/{1}/{2}/{3}/{4}", chRow.Chart, chRow.YsCode, chRow.Ilto, chRow.Haesu, chRow.Yongbup)
 
         Dim jusaCheckList = gdList.Where(Function(joinRow) (joinRow.Ch.Outage = 0 Or joinRow.Ch.Outage = 1)).ToList

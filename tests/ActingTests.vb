@@ -143,13 +143,15 @@ Public Class ActingTests
         Order("A001")
         Visit(Format(Now.AddDays(-1), "yyyyMMdd"))
         Order("A002", yongbup:="03", haesu:=1)
+        ' The patient moved to room 102 today: each day's orders show the room of their own day.
+        Sql("INSERT INTO cs2002.bsh (bsh_chart, bsh_ibymd, bsh_ymd, bsh_bscode) VALUES (@p0, '20260101', @p1, '1010102')", chart, ymd)
         Dim f = OpenActing(False)
         Click(f.chk기간)
         Ui(Sub() f.dtiSymd.Value = Now.AddDays(-1))
         Click(f.btnSearch)
-        Assert.Equal({Format(Now.AddDays(-1), "yyyy-MM-dd") & " A002", Format(Now, "yyyy-MM-dd") & " A001"}, Ui(Function()
+        Assert.Equal({Format(Now.AddDays(-1), "yyyy-MM-dd") & " A002 101", Format(Now, "yyyy-MM-dd") & " A001 102"}, Ui(Function()
                                                                                                                      Dim sv = f.sprActing.Sheets(0)
-                                                                                                                     Return Enumerable.Range(0, sv.RowCount).Select(Function(r) sv.Cells(r, sv.Columns("일자").Index).Text & " " & sv.Cells(r, sv.Columns("코드").Index).Text).ToList()
+                                                                                                                     Return Enumerable.Range(0, sv.RowCount).Select(Function(r) sv.Cells(r, sv.Columns("일자").Index).Text & " " & sv.Cells(r, sv.Columns("코드").Index).Text & " " & sv.Cells(r, sv.Columns("병실").Index).Text).ToList()
                                                                                                                  End Function))
         Assert.True(Ui(Function() f.sprActing.Sheets(0).Columns("일자").Visible))
     End Sub

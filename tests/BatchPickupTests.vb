@@ -161,7 +161,8 @@ Public Class BatchPickupTests
         Assert.StartsWith("1|1|" & CurrentUser.ID & vbTab, Jy(a, "jy_bs, jy_dilto, jy_etc5"))
         Assert.Equal("0", Jy(b, "jy_bs"))
         Assert.Equal("1,0", Scalar($"SELECT GROUP_CONCAT(TRIM(ch_etc3) ORDER BY ch_jyauto) FROM cs2002.ch{ym} WHERE ch_chart = @p0", chart))
-        Assert.StartsWith("1|1|" & CurrentUser.ID & vbTab, CStr(Scalar($"SELECT CONCAT_WS('|', jr_etc3, jr_etc4, jr_etc5) FROM jinryo01.jr{ym} WHERE jr_auto = @p0", jrAuto)))
+        ' Picked up in part (jr_etc3 1), given none yet (jr_etc4 0).
+        Assert.StartsWith("1|0|" & CurrentUser.ID & vbTab, CStr(Scalar($"SELECT CONCAT_WS('|', jr_etc3, jr_etc4, jr_etc5) FROM jinryo01.jr{ym} WHERE jr_auto = @p0", jrAuto)))
         Assert.Equal("1", Scalar("SELECT gd_etc1 FROM cs2002.gd01 WHERE gd_auto = @p0", gd))
     End Sub
 

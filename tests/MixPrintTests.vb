@@ -258,5 +258,32 @@ Public Class MixPrintTests
                                                       Return Enumerable.Range(0, sv.RowCount).Select(Function(r) sv.Cells(r, sv.Columns("차트").Index).Text & "|" & sv.Cells(r, sv.Columns("코드").Index).Text & "|" & sv.Cells(r, sv.Columns("명칭").Index).Text & "|" & sv.Cells(r, sv.Columns("총").Index).Text).ToArray()
                                                   End Function))
         Assert.True(NewPdfs(Sub() Click(f.btnBarcode)) >= 1)
+        ' A patient of ward 201 is left out once station 01 (ward 101) is chosen.
+        Dim other = chart & "W"
+        Sql("INSERT INTO cs2002.gd01 (gd_saup, gd_weibgu, gd_gubun, gd_chart, gd_ymd, gd_jinchal, gd_bscode, gd_suname, gd_sex, gd_nai, gd_dc) VALUES ('01', '1', '01', @p0, @p1, '01', '201010201', @p2, 'M', '70', '0')", other, ymd, suname)
+        Sql($"INSERT INTO cs2002.ch{ym} (ch_saup, ch_weibgu, ch_gubun, ch_chart, ch_ymd, ch_gdauto, ch_hcode, ch_yscode, ch_myung, ch_ilto, ch_haesu, ch_chongto, ch_yongbup, ch_outage, ch_dc) VALUES ('01', '1', '01', @p0, @p1, @p2, '04', 'J001', '주사명', 2, 2, 4, '01', '0', '0')",
+            other, ymd, Scalar("SELECT MAX(gd_auto) FROM cs2002.gd01 WHERE gd_chart = @p0", other))
+        Ui(Sub()
+               f.txtChart.Text = ""
+               f.cmbBD.SelectedIndex = 1
+           End Sub)
+        Click(f.btnSearch)
+        Assert.Equal({chart}, Ui(Function()
+                                     Dim sv = f.sprList.Sheets("표지")
+                                     Return Enumerable.Range(0, sv.RowCount).Select(Function(r) sv.Cells(r, sv.Columns("차트").Index).Text).Where(Function(c) c = chart OrElse c = other).ToArray()
+                                 End Function))
+    End Sub
+
+    <Fact>
+    Public Sub TheDrugTabShowsTheUsageComboWhenTheSetupAsksForIt()
+        Order("D001", "03", "10", "01", 1, 3)
+        Sql("REPLACE INTO cs2002.clientsetup (cls_comname, cls_code, cls_sub, cls_value) VALUES (@p0, '0002', '99', 'NNNNY')", modCommon.COMNAME)
+        Try
+            Dim f = OpenMix(1)
+            Assert.True(Ui(Function() f.cmbYongbup.Visible))
+            Assert.Contains(Ui(Function() f.cmbYongbup.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToList()), Function(i) i.StartsWith("01 "))
+        Finally
+            Sql("DELETE FROM cs2002.clientsetup WHERE cls_comname = @p0 AND cls_code = '0002' AND cls_sub = '99'", modCommon.COMNAME)
+        End Try
     End Sub
 End Class

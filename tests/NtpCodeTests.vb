@@ -166,12 +166,14 @@ Public Class NtpCodeTests
            End Sub)
         Press(f.btn_mSave)
         Assert.Contains(Messages, Function(m) m.Contains("약수가 코드를 입력해야 합니다"))
+        Assert.Equal(before, Saved(sec))
         Ui(Sub()
                f.spr_sNtpcode.Sheets(0).Cells(1, 2).Value = False
                f.spr_sNtpcode.Sheets(0).Cells(1, 1).Value = ""
            End Sub)
         Press(f.btn_mSave)
         Assert.Contains(Messages, Function(m) m.Contains("시행명칭을 입력하세요"))
+        Assert.Equal(before, Saved(sec))
     End Sub
 
     <Fact>
